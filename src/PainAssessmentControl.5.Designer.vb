@@ -1,0 +1,54 @@
+Partial Class PainAssessmentControl
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents Pain_TC As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents Pain_TCi1 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel2 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents Pain_TCi2 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents MainPanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents TabTwoPanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents TabOnePanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents pnlFLACC As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents sprFLACC As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprFLACC_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents FpsPanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents sprFPS As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprFPS_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents VasPanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents VasSpread As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprVAS_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlBottom As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents DetailPanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents lblSign As DevComponents.DotNetBar.LabelX
+    Friend WithEvents BogojaTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX15 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents pb_sign As System.Windows.Forms.PictureBox
+    Friend WithEvents PanelEx6 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents txtPReAction As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents chkPReAction04 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkPReAction03 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkPReAction02 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents LabelX9 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents chkPReAction01 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents GainJjcTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents GainJjbYakTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents chkGanhoJJB06 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents GainJjbTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents chkGanhoJJB05 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkGanhoJJB04 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkGanhoJJB03 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkGanhoJJB02 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkGanhoJJB01 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents txtGanhoJJA As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents chkGanhoJJA05 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkGanhoJJA04 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkGanhoJJA03 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkGanhoJJA02 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkGanhoJJA01 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents LabelX7 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX6 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX5 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmFixFormCreate
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlLeft As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl4 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents spr As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cmbPsSearch As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtSsName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents btnSdel As DevComponents.DotNetBar.ButtonX
+    Public WithEvents btnSSave As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCombox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LBC_cmbT As DevExpress.XtraEditors.ListBoxControl
+    Public WithEvents btnCellDel As DevComponents.DotNetBar.ButtonX
+    Public WithEvents btnBigAdd As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents pnlArrow As DevExpress.XtraEditors.PanelControl
+    Public WithEvents btnReset As DevComponents.DotNetBar.ButtonX
+    Public WithEvents btnPreview As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents CMS As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 셀합치기ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 셀병합풀기ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents btnCellMerge As DevComponents.DotNetBar.ButtonX
+    Public WithEvents btnListReset As DevComponents.DotNetBar.ButtonX
+    Public WithEvents btnDown As DevComponents.DotNetBar.ButtonX
+    Public WithEvents btnUp As DevComponents.DotNetBar.ButtonX
+    Public WithEvents btnUnmerge As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents chkNoUse As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCopyNew As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtPeriod As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkH01 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkH02 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CMSList As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 삭제ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelControl7 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkTimeInput2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkTime04 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkTime03 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbTIntervalTime As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkTime01 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkTime02 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkTimeInput As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+End Class

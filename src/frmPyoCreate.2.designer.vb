@@ -1,0 +1,53 @@
+Partial Class frmPyoCreate
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlLeft As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlLBottom As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlLTop As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents pnlRight As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents txtNum As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TreeView As System.Windows.Forms.TreeView
+    Friend WithEvents txtHangmok As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents ImageList1 As ImageList
+    Public WithEvents btnDel As DevComponents.DotNetBar.ButtonX
+    Public WithEvents btnAdd As DevComponents.DotNetBar.ButtonX
+    Public WithEvents btnPreview As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents SpreadSheet As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents txtSsName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPsSearch As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents btnSdel As DevComponents.DotNetBar.ButtonX
+    Public WithEvents btnSSave As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkTime01 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkTime02 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkTimeInput As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbTIntervalTime As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents btnReset As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents chkTime03 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtDate As TextBox
+    Public WithEvents btnCTcomb As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LBC_cmbT As DevExpress.XtraEditors.ListBoxControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCombox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cms_Lbc As ContextMenuStrip
+    Friend WithEvents 삭제ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents chkTime04 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents CheckEdit2 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents btnCTtxt As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ColorPicker As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+End Class
