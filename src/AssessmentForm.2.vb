@@ -7,7 +7,7 @@ Imports pelnodexModComSpread
 Partial Public Class AssessmentForm
     Inherits System.Windows.Forms.UserControl
 
-    Private Sub frmA2_Load(sender As Object, e As EventArgs)
+    Private Sub frmA2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         modComSpread.SpreadSetCursor(Me, True)
         A2ChangeLoad()
     End Sub

@@ -48,7 +48,7 @@ Partial Class DangerEntryControl
         Me.AnswerSpread = New FarPoint.Win.Spread.FpSpread()
         Me.sprNS02_Sheet1 = New FarPoint.Win.Spread.SheetView()
         Me.A1_2Auto = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.A1_2YMD = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.ymdTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         CType(Me.AnswerSpread, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.sprNS02_Sheet1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -1631,21 +1631,21 @@ Partial Class DangerEntryControl
         '
         'A1_2YMD
         '
-        Me.A1_2YMD.Border.Class = "TextBoxBorder"
-        Me.A1_2YMD.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.A1_2YMD.Location = New System.Drawing.Point(335, 832)
-        Me.A1_2YMD.Name = "A1_2YMD"
-        Me.A1_2YMD.PreventEnterBeep = True
-        Me.A1_2YMD.Size = New System.Drawing.Size(100, 21)
-        Me.A1_2YMD.TabIndex = 18
-        Me.A1_2YMD.Visible = False
+        Me.ymdTextBox.Border.Class = "TextBoxBorder"
+        Me.ymdTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.ymdTextBox.Location = New System.Drawing.Point(335, 832)
+        Me.ymdTextBox.Name = "A1_2YMD"
+        Me.ymdTextBox.PreventEnterBeep = True
+        Me.ymdTextBox.Size = New System.Drawing.Size(100, 21)
+        Me.ymdTextBox.TabIndex = 18
+        Me.ymdTextBox.Visible = False
         '
         'DangerEntryControl
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.A1_2Auto)
-        Me.Controls.Add(Me.A1_2YMD)
+        Me.Controls.Add(Me.ymdTextBox)
         Me.Controls.Add(Me.AnswerSpread)
         Me.Name = "frmA1_2"
         Me.Size = New System.Drawing.Size(951, 920)

@@ -12,6 +12,10 @@ Partial Public Class DangerEntryControl
 
     Private NSdanger02 As modCommonForm.NSdanger02
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Private Sub frmA1_2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SpreadSetCursor(Me, True)
         ' A2ChangeLoad runs after this and reads its cell positions from NSdanger02.

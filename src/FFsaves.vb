@@ -18,7 +18,7 @@ Public Class FFsaves : Implements IFFSaves
             If IpField(i) Is Nothing Then IpField(i) = ""
             IpField(i) = Esc(IpField(i))
         Next
-        If Enums = EnumFixedFormSaves.입원 Then     'Insert
+        If Enums = EnumFixedFormSaves.입력 Then     'Insert
             SqlTxt = " REPLACE INTO fixedform (
              ff_auto, ff_chart, ff_weibgu, ff_yuhyung, ff_jinchal, ff_ibymd, ff_ibtime, ff_ymd, ff_time, 
              ff_balymd, ff_baltime, ff_gubun, ff_sebugubun,"
@@ -137,7 +137,7 @@ Public Class FFsaves : Implements IFFSaves
         If CF.ffupSign Is Nothing Then CF.ffupSign = "''"
         If CF.DcSign Is Nothing Then CF.DcSign = "''"
 
-        If Enums = EnumFixedFormSaves.입원 Then
+        If Enums = EnumFixedFormSaves.입력 Then
             SqlText = String.Format(" REPLACE INTO fixedformsign (
              ffs_auto, ffs_ffauto, ffs_sign1, ffs_sign2, ffs_sign3, ffs_sign4, ffs_sign5,
              ffs_sign6, ffs_sign7, ffs_sign8, ffs_sign9, ffs_sign10, 
@@ -196,7 +196,7 @@ Public Class FFsaves : Implements IFFSaves
         R = My_SELECT(myCon, Sqltext, WSREC.DBDir)
 
         If R.Rows.Count <> 0 Then
-            If Enums = EnumFixedFormSaves.입원 Then
+            If Enums = EnumFixedFormSaves.입력 Then
                 RtnString = If(R.Rows(0)("ffs_insign") Is DBNull.Value, Nothing, R.Rows(0)("ffs_insign"))
             ElseIf Enums = EnumFixedFormSaves.수정 Then
                 RtnString = If(R.Rows(0)("ffs_upsign") Is DBNull.Value, Nothing, R.Rows(0)("ffs_upsign"))

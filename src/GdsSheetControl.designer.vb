@@ -151,7 +151,7 @@ Partial Class GdsSheetControl
         Dim ComplexBorder61 As FarPoint.Win.ComplexBorder = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.Thin), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.Thin), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), False, False)
         Dim ComplexBorder62 As FarPoint.Win.ComplexBorder = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.Thin), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.Thin), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), False, False)
         Dim ComplexBorder63 As FarPoint.Win.ComplexBorder = New FarPoint.Win.ComplexBorder(New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.Thin), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.Thin), New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.None), False, False)
-        Me.E1YMD = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.ymdTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.PanelEx1 = New DevComponents.DotNetBar.PanelEx()
         Me.E1auto = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.SprGDS = New FarPoint.Win.Spread.FpSpread()
@@ -166,14 +166,14 @@ Partial Class GdsSheetControl
         '
         '
         '
-        Me.E1YMD.Border.Class = "TextBoxBorder"
-        Me.E1YMD.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.E1YMD.Location = New System.Drawing.Point(35, 853)
-        Me.E1YMD.Name = "E1YMD"
-        Me.E1YMD.PreventEnterBeep = True
-        Me.E1YMD.Size = New System.Drawing.Size(100, 21)
-        Me.E1YMD.TabIndex = 4
-        Me.E1YMD.Visible = False
+        Me.ymdTextBox.Border.Class = "TextBoxBorder"
+        Me.ymdTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.ymdTextBox.Location = New System.Drawing.Point(35, 853)
+        Me.ymdTextBox.Name = "E1YMD"
+        Me.ymdTextBox.PreventEnterBeep = True
+        Me.ymdTextBox.Size = New System.Drawing.Size(100, 21)
+        Me.ymdTextBox.TabIndex = 4
+        Me.ymdTextBox.Visible = False
         '
         'PanelEx1
         '
@@ -1273,7 +1273,7 @@ Partial Class GdsSheetControl
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.Controls.Add(Me.E1YMD)
+        Me.Controls.Add(Me.ymdTextBox)
         Me.Controls.Add(Me.PanelEx1)
         Me.Name = "frmE1"
         Me.Size = New System.Drawing.Size(1133, 892)

@@ -114,7 +114,7 @@ Partial Public Class PainAssessmentControl
     ''' <summary>
     ''' Looks up the cell by tag on the first sheet of sprFPS.
     ''' </summary>
-    Private Property infosetimg(ByVal Sv As SheetView, ByVal Gubun As String, ByVal chk As String) As Boolean
+    Friend Default Property infosetimg(ByVal Sv As SheetView, ByVal Gubun As String, ByVal chk As String) As Boolean
         Get
             Return sprFPS.Sheets(0).GetCellFromTag(Nothing, Gubun).Value
         End Get

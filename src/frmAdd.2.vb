@@ -22,7 +22,6 @@ Partial Public Class frmAdd
     Public WithEvents dtpWrYmd As DevComponents.Editors.DateTimeAdv.DateTimeInput
 
 
-    Private _FFsaves As FFsaves
 
 
     Friend Property SignImg As Image
@@ -34,14 +33,6 @@ Partial Public Class frmAdd
         End Set
     End Property
 
-    Private Property FFsaves As FFsaves
-        Get
-            Return _FFsaves
-        End Get
-        Set(ByVal Value As FFsaves)
-            _FFsaves = Value
-        End Set
-    End Property
 
     ''' <summary>
     ''' This runs on Disposed, not on closing, so the main screen's flag is cleared only once the

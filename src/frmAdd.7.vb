@@ -11,7 +11,6 @@ Imports MySql.Data.MySqlClient
 Partial Public Class frmAdd
     Inherits System.Windows.Forms.Form
 
-    Private Property FFsaves As FFsaves
 
     Private Sub HistoryDisplay(Optional TcodeM As Boolean = False) 'To Date histroy
 

@@ -229,6 +229,23 @@ EditSave:
         End With
         Return rtn
     End Function
+
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        If SaveForm(SavedAuto) = 0 Then Exit Sub
+        Msg("저장되었습니다.", MessageBoxButtons.OK, 1, "")
+        btnReset_Click(sender, e)
+    End Sub
+
+    Private Sub btnNewSign_Click(sender As Object, e As EventArgs) Handles btnNewSign.Click
+        SignImg = Public_Main.EMRSignImage
+        If SignImgBool() Then Msg("사인이 재설정되었습니다.", MessageBoxButtons.OK, 1, "")
+    End Sub
+
+    Private Function SignImgBool() As Boolean
+        If SignImg IsNot Nothing Then Return True
+        Msg("사인이 입력되지 않았습니다!!", MessageBoxButtons.OK, 1, "")
+        Return False
+    End Function
 #End Region
 
     Friend Function ImageComp(ByVal SignImg As Image) As Byte()
@@ -383,7 +400,6 @@ EditSave:
             Return ms.ToArray
         End Using
     End Function
-    Friend Property SignImg As Image
 #End Region
 
     Private Function AutoSearch(col As Integer, Optional Ymd As String = "") As Integer
@@ -444,7 +460,6 @@ EditSave:
         End Using
     End Function
 
-    Private Property FFsaves As FFsaves
     Private Sub DataInputSpread(WrYmd As String, Optional Auto As Integer = 0)
         Dim errMsg As String
         ' These locals shadow the form's Scol. The column loop below uses Me.Scol for its bounds.

@@ -4,8 +4,6 @@ Imports pelnodexModCommon
 Partial Public Class frmCFAuth
     Inherits System.Windows.Forms.Form
 
-    Private Property _CFAuthController As CFauthController
-    Private Property _CFAuthModel As CFAuthModel
 
     Private ReadOnly Property SvRu() As FarPoint.Win.Spread.SheetView
         Get
@@ -52,6 +50,11 @@ Partial Public Class frmCFAuth
 
         tabUser.SelectedTabIndex = 0
         tabList.SelectedTabIndex = 0
+
+        ' Opened straight from the host, before CommonFormOpen has ever created the table.
+        If TableExist(myCon, "", WSREC.DBDir, "fixedformauth", False) = False Then
+            TableCreate(myCon, "", WSREC.DBDir, "fixedformauth")
+        End If
 
         ' The controller must exist and hold the user record before UseFormSet and ListLoad run.
         _CFAuthController._uUsrR = uUsrR

@@ -395,6 +395,35 @@ Partial Public Class frmDoctorSign
             cf.ffetc03 = CFRow("ff_etc3")
         Next
     End Sub
+    Private Sub btnSave_Click(sender As Object, e As EventArgs)
+        Dim Index As Integer = 0
+        If EMRSignImage Is Nothing Then
+            Msg("의사 서명이 없습니다.", MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End If
+        With fpMMSEDocSign.Sheets(0)
+            For i As Integer = 0 To .RowCount - 1
+                If .Cells(i, 0).Value = True Then
+                    Index += 1
+                    Dim Auto As Integer = .Cells(i, .Columns("auto").Index).Value
+                    Dim CFRD As New CommonformRecord
+                    CFDataInput(Auto, CFRD)
+                    CFRD.fftext5 = Doctor
+                    CFRD.ITBDoctor = GZipUtils.Compress(ImageToBytes(New Bitmap(EMRSignImage), ImageFormat.Png))
+                    DelErrDocSign(Auto)
+                    FFsaves.ffSaves(CFRD, Auto, EnumFixedFormSaves.의사, CFRD.WriteYmd, CFRD.WriteTime)
+                    FFsaves.ffSignSaves(CFRD, EnumFixedFormSaves.의사, True)
+                End If
+            Next
+        End With
+
+        If Index = 0 Then
+            Msg("서명 처리할 서식을 체크해주세요.", MessageBoxButtons.OK, 1, "")
+        Else
+            Msg("의사서명이 일괄 처리되었습니다.", MessageBoxButtons.OK, 1, "")
+        End If
+        Search()
+    End Sub
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
         Dim Auto As Integer
         Dim Index As Integer = 0

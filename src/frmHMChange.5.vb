@@ -258,13 +258,5 @@ Partial Public Class frmHMChange
 
     End Sub
 
-    ''' <summary>
-    ''' Prepares a value for a single-quoted MySQL literal. Backslashes are doubled because MySQL
-    ''' reads a backslash as an escape in string literals by default. Each quote is doubled so it
-    ''' stays inside the literal. For example, a\b'c becomes a\\b''c.
-    ''' </summary>
-    Private Function SqlText(value As String) As String
-        Return Replace(Replace(value, "\", "\\"), "'", "''")
-    End Function
 
 End Class

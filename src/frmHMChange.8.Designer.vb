@@ -449,7 +449,7 @@ Partial Class frmHMChange
         'TabItem8
         '
         Me.TabItem8.AttachedControl = Me.TabControlPanel8
-        Me.TabItem8.Name = "TabItem8"
+        Me.TabItem8.Name = "tcn8"
         Me.TabItem8.Text = "중증도 판정도구"
         '
         'TabControlPanel7

@@ -339,7 +339,6 @@ Partial Class frmHMChange
         FormTabControl.Tabs.Add(tcn6)
         FormTabControl.Tabs.Add(tcn7)
         FormTabControl.Tabs.Add(TabItem8)
-        FormTabControl.Visible = False
         ' TabControlPanel2
         TabControlPanel2.Controls.Add(PanelControl4)
         TabControlPanel2.DisabledBackColor = Color.Empty

@@ -60,14 +60,14 @@ Partial Public Class frmPrint00
         INFOSET(sheet, "진료과") = modCommonForm.doctorNameSeekByYmd(cf.Jinchal, cf.WriteYmd)
         ' WriteYmd is read as eight characters: four for the year, two for the month, two for the
         ' day. Left and Mid do not fail on short text, so an empty value prints "--".
-        INFOSET(sheet, "작성일자") = Left(cf.WriteYmd, 4) + "-" + Mid(cf.WriteYmd, 5, 2) + "-" + Mid(cf.WriteYmd, 7, 2)
+        INFOSET(sheet, "작성일자") = Strings.Left(cf.WriteYmd, 4) + "-" + Mid(cf.WriteYmd, 5, 2) + "-" + Mid(cf.WriteYmd, 7, 2)
         ' WriteTime is read as two hour digits then two minute digits. For example, "0930" prints
         ' "09시 30분 " with a trailing space, unlike the admission time.
-        INFOSET(sheet, "작성시간") = Left(cf.WriteTime, 2) + "시 " + Mid(cf.WriteTime, 3, 2) + "분 "
+        INFOSET(sheet, "작성시간") = Strings.Left(cf.WriteTime, 2) + "시 " + Mid(cf.WriteTime, 3, 2) + "분 "
         ' Admission date and time use the same layouts as the write date and time. Ibtime gets no
         ' trailing space after 분.
-        INFOSET(sheet, "입원일자") = Left(cf.Ibymd, 4) + "-" + Mid(cf.Ibymd, 5, 2) + "-" + Mid(cf.Ibymd, 7, 2)
-        INFOSET(sheet, "입원시간") = Left(cf.Ibtime, 2) + "시 " + Mid(cf.Ibtime, 3, 2) + "분"
+        INFOSET(sheet, "입원일자") = Strings.Left(cf.Ibymd, 4) + "-" + Mid(cf.Ibymd, 5, 2) + "-" + Mid(cf.Ibymd, 7, 2)
+        INFOSET(sheet, "입원시간") = Strings.Left(cf.Ibtime, 2) + "시 " + Mid(cf.Ibtime, 3, 2) + "분"
 
         ' gongPrint prints an unanswered form for the patient. The header stays, the write date
         ' and time are cleared, and the Exit skips the evaluator, signatures, total and every

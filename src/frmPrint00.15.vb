@@ -7,7 +7,7 @@ Partial Public Class frmPrint00
     Inherits OfficeForm
 
     'EMR 서명 이미지파일 선언
-    Private Default Property InfoSet(ByVal Sv As SheetView, ByVal Gubun As String) As String
+    Friend Default Property InfoSet(ByVal Sv As SheetView, ByVal Gubun As String) As String
         Set(value As String)
             ' This is the default property, so a call such as Me(Sv, "tag") = text writes the
             ' tagged cell.

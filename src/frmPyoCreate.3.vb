@@ -186,7 +186,7 @@ Partial Public Class frmPyoCreate
             ' scan stops there because C is the deepest. It is "120" if there are only B entries,
             ' and "" otherwise. These values match the label column widths set below: 3 x 80 = 2 x
             ' 120 = 240.
-            For Each str In bspr
+            For Each str As String In bspr
                 Select Case Strings.Left(str, 1)
                     Case Is = "B"
                         sIN = "120"

@@ -1,0 +1,3 @@
+Public Class frmConvProgress
+
+End Class

@@ -1,0 +1,42 @@
+' Test helper: does the host's part for the tests, as stubs/EmrHost does, from the same settings
+' file (EmrHost.exe.config): opens myCon, fills WSREC and reads the user from member. Every Msg
+' is answered (Yes/OK unless a test sets its own MsgAnswer) and its text kept in Messages.
+Imports System.Configuration
+Imports System.IO
+Imports MySql.Data.MySqlClient
+Imports pelnodexModCommon
+Imports pelnodexVarSetup.clsVarSetup
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module TestHost
+
+    Public ReadOnly Messages As New List(Of String)
+
+    Public Function Start(Optional userId As String = "admin") As userRecord
+        If modCommon.myCon Is Nothing OrElse modCommon.myCon.State <> ConnectionState.Open Then
+            Dim map As New ExeConfigurationFileMap With {.ExeConfigFilename = Path.Combine(Path.GetDirectoryName(GetType(TestHost).Assembly.Location), "EmrHost.exe.config")}
+            Dim cfg = ConfigurationManager.OpenMappedExeConfiguration(map, ConfigurationUserLevel.None).AppSettings.Settings
+            Dim db As String = cfg("database").Value
+            modCommon.myCon = New MySqlConnection(String.Format("Server={0};Port={1};Uid={2};Pwd={3};Database={4};SslMode=None;CharSet=utf8mb4",
+                                                                cfg("server").Value, cfg("port").Value, cfg("user").Value, cfg("password").Value, db))
+            modCommon.myCon.Open()
+            modCommon.WSREC.DBDir = db
+            modCommon.WSREC.JinryoDir = db
+            modCommon.WSREC.MisDir = db
+        End If
+        Messages.Clear()
+        modCommon.MsgAnswer = Function(text, buttons)
+                                  Messages.Add(text)
+                                  Return If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
+                              End Function
+        Using cmd As New MySqlCommand("SELECT user_id, user_name, user_bu, user_jinchal FROM member WHERE user_id = @id", modCommon.myCon)
+            cmd.Parameters.AddWithValue("@id", userId)
+            Using r = cmd.ExecuteReader()
+                r.Read()
+                Return New userRecord With {.ID = r("user_id") & "", .Name = r("user_name") & "", .Bu = r("user_bu") & "", .Jinchal = r("user_jinchal") & ""}
+            End Using
+        End Using
+    End Function
+
+End Module
