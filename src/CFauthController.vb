@@ -992,6 +992,7 @@ NextI:
             For i As Integer = 0 To UserList.Count - 1
                 Dim userAuthListDelete As List(Of UserAuthModel) = AuthNewRepository.GetauthNewDelete(UserList(i), "F")
                 For Each item As UserAuthModel In userAuthListDelete
+                    If Not FormList.Contains(item.ProCode) Then Continue For
                     AuthNewRepository.authTableDelete(item, "F")
                     AuthLogRepository.authLogTableInsert(item, "D", "", "F")
                 Next

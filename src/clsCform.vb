@@ -346,9 +346,9 @@ Public Class clsCform
         Dim rsC As pelnodexCalculateStructure.clsCalculateStructure.CommonformRecord = New pelnodexCalculateStructure.clsCalculateStructure.CommonformRecord
 
         ' Columns missing from the row yield Nothing, so rows from narrower SELECTs can still be
-        ' loaded.
+        ' loaded. A NULL (the signature blobs of a row saved by ffSaves) yields Nothing as well.
         Dim dataGet As Func(Of String, Object) = Function(Str As String)
-                                                     If dR.Table.Columns.Contains(Str) Then
+                                                     If dR.Table.Columns.Contains(Str) AndAlso Not IsDBNull(dR.Item(Str)) Then
                                                          Return dR.Item(Str)
                                                      Else
                                                          Return Nothing

@@ -41,6 +41,9 @@ Partial Public Class frmFixFormCreate
       If Not TableExist(myCon, "", WSREC.DBDir, "mffcombo", False) Then
          mffComboCreate(myCon)
       End If
+      If Not TableExist(myCon, "", WSREC.DBDir, "makefixform", False) Then
+         TableCreate(myCon, "", WSREC.DBDir, "makefixform")
+      End If
 
       '체크박스, 텍스트박스, 콤보박스
       CellTypeList.Add("")

@@ -94,7 +94,7 @@ Public Class frmPainConversion
             PainDt = Nothing
         End If
         ' Closes the form whether or not painlist exists.
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Function SqlText(value As String) As String
         If value Is Nothing Then Return ""

@@ -3,6 +3,7 @@
 ' is answered (Yes/OK unless a test sets its own MsgAnswer) and its text kept in Messages.
 Imports System.Configuration
 Imports System.IO
+Imports System.Reflection
 Imports MySql.Data.MySqlClient
 Imports pelnodexModCommon
 Imports pelnodexVarSetup.clsVarSetup
@@ -15,7 +16,7 @@ Public Module TestHost
 
     Public Function Start(Optional userId As String = "admin") As userRecord
         If modCommon.myCon Is Nothing OrElse modCommon.myCon.State <> ConnectionState.Open Then
-            Dim map As New ExeConfigurationFileMap With {.ExeConfigFilename = Path.Combine(Path.GetDirectoryName(GetType(TestHost).Assembly.Location), "EmrHost.exe.config")}
+            Dim map As New ExeConfigurationFileMap With {.ExeConfigFilename = Path.Combine(Path.GetDirectoryName(New Uri(GetType(TestHost).Assembly.CodeBase).LocalPath), "EmrHost.exe.config")}
             Dim cfg = ConfigurationManager.OpenMappedExeConfiguration(map, ConfigurationUserLevel.None).AppSettings.Settings
             Dim db As String = cfg("database").Value
             modCommon.myCon = New MySqlConnection(String.Format("Server={0};Port={1};Uid={2};Pwd={3};Database={4};SslMode=None;CharSet=utf8mb4",
@@ -37,6 +38,16 @@ Public Module TestHost
                 Return New userRecord With {.ID = r("user_id") & "", .Name = r("user_name") & "", .Bu = r("user_bu") & "", .Jinchal = r("user_jinchal") & ""}
             End Using
         End Using
+    End Function
+
+    ''' <summary>A click on a check box cell as the FarPoint stand-in takes it: toggle, then ButtonClicked.</summary>
+    Public Sub ClickCheck(spr As FarPoint.Win.Spread.FpSpread, row As Integer, col As Integer)
+        GetType(FarPoint.Win.Spread.FpSpread).GetMethod("ToggleCheck", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(spr, {spr.ActiveSheet, row, col})
+    End Sub
+
+    ''' <summary>The open form of type T (the last one opened).</summary>
+    Public Function OpenForm(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().LastOrDefault()
     End Function
 
 End Module

@@ -161,7 +161,7 @@ Namespace DevComponents.DotNetBar
 
         Public Sub New()
             Tabs = New TabsCollection(Me)
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
+            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.SupportsTransparentBackColor, True)
         End Sub
 
         Public ReadOnly Property Tabs As TabsCollection

@@ -98,6 +98,10 @@ Module Program
         If dt.Rows.Count = 0 Then Throw New ArgumentException("no fixedform row " & auto)
 
         Dim dr As DataRow = dt.Rows(0)
+        ' cfDataReadFromDR leaves a signature Nothing only when its column is absent.
+        For Each col In {"ff_insign", "ff_sign5"}
+            If IsDBNull(dr(col)) Then dt.Columns.Remove(col)
+        Next
         Dim rec = cf.cfDataReadFromDR(dr)
         rec.weibgu = dr("ff_weibgu") & ""
         rec.SuName = dr("wj_suname") & ""

@@ -7,6 +7,10 @@ Namespace FarPoint.Win.Spread.CellType
 
     ''' <summary>Common base of all cell types.</summary>
     Public MustInherit Class BaseCellType
+        ''' <summary>The class name, as the calviNo code compares CellType.ToString with it.</summary>
+        Public Overrides Function ToString() As String
+            Return Me.GetType().Name
+        End Function
     End Class
 
     ''' <summary>Cell types edited through a text box.</summary>

@@ -12,10 +12,15 @@ Namespace FarPoint.Win.Spread
         Private ReadOnly _row As Integer
         Private ReadOnly _col As Integer
 
-        Friend Sub New(model As GridModel, row As Integer, column As Integer)
+        Private ReadOnly _row2 As Integer
+        Private ReadOnly _col2 As Integer
+
+        Friend Sub New(model As GridModel, row As Integer, column As Integer, Optional row2 As Integer = -1, Optional column2 As Integer = -1)
             Me.Model = model
             _row = row
             _col = column
+            _row2 = If(row2 < 0, row, row2)
+            _col2 = If(column2 < 0, column, column2)
         End Sub
 
         Private Function Data() As CellData
@@ -104,7 +109,11 @@ Namespace FarPoint.Win.Spread
                 Return Model.ForeColorOf(_row, _col)
             End Get
             Set(value As Color)
-                Data().ForeColor = value
+                For r = _row To _row2
+                    For c = _col To _col2
+                        Model.Ensure(r, c).ForeColor = value
+                    Next
+                Next
                 Changed()
             End Set
         End Property
@@ -222,6 +231,13 @@ Namespace FarPoint.Win.Spread
         Default Public ReadOnly Property Item(row As Integer, column As Integer) As Cell
             Get
                 Return New Cell(Model, row, column)
+            End Get
+        End Property
+
+        ''' <summary>The range (row, column)-(row2, column2); ForeColor applies to each cell.</summary>
+        Default Public ReadOnly Property Item(row As Integer, column As Integer, row2 As Integer, column2 As Integer) As Cell
+            Get
+                Return New Cell(Model, row, column, row2, column2)
             End Get
         End Property
 

@@ -1,0 +1,90 @@
+' Issue 11: user-defined forms, defined in frmFixFormCreate (makefixform, mffcombo) and filled in
+' frmAdd through clsCform.AddFormFlow (fixedform, fixedformsign).
+Imports System.Reflection
+Imports FarPoint.Win.Spread
+Imports MySql.Data.MySqlClient
+Imports pelnodexModCommon
+Imports pelnodexModComSpread.modComSpread
+
+Public Class UserFormsTests
+
+    Private Const Chart As String = "10000002"
+    Private Const Ymd As String = "20310115"
+
+    ' Private handlers and fields of the forms, reached as the events would reach them.
+    Private Shared Sub Raise(frm As Object, handler As String, Optional e As Object = Nothing)
+        frm.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, If(e, EventArgs.Empty)})
+    End Sub
+
+    Private Shared Function Ctl(frm As Form, name As String) As Object
+        Return frm.Controls.Find(name, True)(0)
+    End Function
+
+    Private Shared Function Scalar(sql As String, ParamArray values() As Object) As Object
+        Using cmd As New MySqlCommand(sql, modCommon.myCon)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ' Defines a one-time ("O") form with a text, a check and a combo row through frmFixFormCreate
+    ' and returns its code.
+    Private Shared Function DefineForm(user As pelnodexVarSetup.clsVarSetup.userRecord, name As String) As String
+        Dim frm As New frmFixFormCreate With {.mUsrR = user}
+        frm.Show()
+        For Each item In {"명료", "기면"}
+            Ctl(frm, "txtCombox").Text = item
+            Raise(frm, "txtCombox_KeyDown", New KeyEventArgs(Keys.Enter))
+        Next
+        Raise(frm, "btnCombSave_Click")
+        Dim mcNum As String = Scalar("SELECT MAX(CAST(mc_num AS UNSIGNED)) FROM mffcombo") & ""
+
+        Dim sv As SheetView = DirectCast(Ctl(frm, "spr"), FpSpread).Sheets(0)
+        Raise(frm, "btnAdd_Click")
+        Raise(frm, "btnAdd_Click")
+        CellX(sv, 0, "대항목").Value = "체온" : CellX(sv, 0, "셀타입").Value = "텍스트박스"
+        CellX(sv, 1, "대항목").Value = "낙상주의"
+        CellX(sv, 2, "대항목").Value = "의식" : CellX(sv, 2, "셀타입").Value = "콤보박스" : CellX(sv, 2, "콤보").Value = mcNum
+        Ctl(frm, "txtSsName").Text = name
+        DirectCast(Ctl(frm, "chkTime03"), CheckBox).Checked = True
+        Raise(frm, "btnSSave_Click")
+        frm.Close()
+        Return Scalar("SELECT mff_code FROM makefixform WHERE mff_name = @p0 LIMIT 1", name) & ""
+    End Function
+
+    ' Opens frmAdd as the host does (clsCform.AddFormFlow) on the write date Ymd.
+    Private Shared Function OpenAdd(user As pelnodexVarSetup.clsVarSetup.userRecord, name As String, code As String) As frmAdd
+        Call New clsCform().AddFormFlow(user, Chart, name, code, "", Ymd)
+        Return Application.OpenForms.OfType(Of frmAdd)().Single()
+    End Function
+
+    <Fact>
+    Public Sub DefineFillSaveReload()
+        Dim user = TestHost.Start()
+        Dim name As String = "UF" & DateTime.Now.Ticks
+        Dim code As String = DefineForm(user, name)
+        Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM makefixform WHERE mff_code = @p0", code)))
+
+        Dim frm As frmAdd = OpenAdd(user, name, code)
+        Dim scol As Integer = frm.GetType().GetField("Scol", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
+        Dim sv As SheetView = DirectCast(Ctl(frm, "spr"), FpSpread).Sheets(0)
+        CellX(sv, 1, scol).Value = True
+        Raise(frm, "spr_ButtonClicked", New EditorNotifyEventArgs(Nothing, Nothing, 1, scol))
+        CellX(sv, 2, scol).Value = "36.5"
+        CellX(sv, 3, scol).Value = True
+        CellX(sv, 4, scol).Value = "기면"
+        frm.btnSave.PerformClick()
+        frm.Close()
+
+        Dim auto As Integer = Scalar("SELECT ff_auto FROM fixedform WHERE ff_gubun = @p0 AND ff_chart = @p1 AND ff_ymd = @p2 AND ff_field1 = '36.5' AND ff_field2 = '1' AND ff_field3 = '기면'", code, Chart, Ymd)
+        Assert.NotNull(Scalar("SELECT ffs_insign FROM fixedformsign WHERE ffs_ffauto = @p0", auto))
+
+        frm = OpenAdd(user, name, code)
+        sv = DirectCast(Ctl(frm, "spr"), FpSpread).Sheets(0)
+        Assert.Equal({"36.5", "True", "기면"}, {CellX(sv, 2, scol).Value & "", CellX(sv, 3, scol).Value & "", CellX(sv, 4, scol).Value & ""})
+        frm.Close()
+    End Sub
+
+End Class
