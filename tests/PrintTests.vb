@@ -10,9 +10,9 @@ Public Class PrintTests
 
     Private Const Ymd As String = "20301231"
 
-    ' Saves a record with FFsaves.ffSaves (fields "n=value;…", ff_field n) and, when given, a
-    ' GZip signature with ffSignSaves (D1/D2 also as the doctor's), then does what the host's CFormLoad entry does: reads the
-    ' row, cfDataReadFromDR, CFormLoad into a new spread.
+    ' Saves a record with FFsaves.ffSaves (fields "n=value;…", ff_field n) and its GZip signature
+    ' with ffSignSaves (D1/D2 also as the doctor's), then does what the host's CFormLoad entry
+    ' does: reads the row, cfDataReadFromDR, CFormLoad into a new spread.
     Private Function SaveAndRender(code As String, chart As String, fields As String, sign As Bitmap, ByRef auto As Integer) As SheetView
         TestHost.Start()
         If Not modCommon.TableExist(modCommon.myCon, "", modCommon.WSREC.DBDir, "fixedformsign") Then modCommon.TableCreate(modCommon.myCon, "", modCommon.WSREC.DBDir, "fixedformsign")
@@ -26,15 +26,13 @@ Public Class PrintTests
         cf.field = g
         Dim saves As New FFsaves
         saves.ffSaves(cf, auto, EnumFixedFormSaves.입력)
-        If sign IsNot Nothing Then
-            Using ms As New MemoryStream
-                sign.Save(ms, ImageFormat.Png)
-                cf.Auto = auto
-                cf.ITB = ConvenientLib.Compressions.Utils.GZipUtils.Compress(ms.ToArray())
-                cf.ITBDoctor = cf.ITB
-            End Using
-            saves.ffSignSaves(cf, EnumFixedFormSaves.입력, code.StartsWith("D"))
-        End If
+        Using ms As New MemoryStream
+            sign.Save(ms, ImageFormat.Png)
+            cf.Auto = auto
+            cf.ITB = ConvenientLib.Compressions.Utils.GZipUtils.Compress(ms.ToArray())
+            cf.ITBDoctor = cf.ITB
+        End Using
+        saves.ffSignSaves(cf, EnumFixedFormSaves.입력, code.StartsWith("D"))
 
         Dim dt As New DataTable
         Using cmd As New MySqlCommand("SELECT fixedform.*, wj_suname, wj_sex, wj_birthday FROM fixedform LEFT JOIN wj ON wj_chart = ff_chart WHERE ff_auto = @auto", modCommon.myCon)

@@ -95,7 +95,8 @@ CREATE TABLE authlog (
   KEY ix_authlog (auth_user, auth_date)
 );
 
--- label texts and switches; no bl_gubun '14' row, so the first CommonFormOpen converts painlist
+-- label texts and switches; bl_gubun '14' 'Y': painlist already converted (delete the row and
+-- CommonFormOpen runs frmPainConversion once)
 DROP TABLE IF EXISTS baselist;
 CREATE TABLE baselist (
   bl_gubun VARCHAR(20)   NOT NULL,
@@ -109,7 +110,8 @@ CREATE TABLE baselist (
 );
 INSERT INTO baselist VALUES
  ('CF', 'A1', 'A1Choice', 'admin', '1번', ''),
- ('CF', 'B1', 'B1Choice', 'admin', '1번', '욕창위험도 평가기록지');
+ ('CF', 'B1', 'B1Choice', 'admin', '1번', '욕창위험도 평가기록지'),
+ ('14', 'Y', '통증서식변환완료', '', '', '');
 
 -- patients
 DROP TABLE IF EXISTS wj;
@@ -210,7 +212,7 @@ CREATE TABLE utvnode (
   PRIMARY KEY (utv_auto)
 );
 
--- old pain records, converted once into fixedform C1 rows by frmPainConversion
+-- old pain records, converted into fixedform C1 rows by frmPainConversion
 DROP TABLE IF EXISTS painlist;
 CREATE TABLE painlist (
   pl_saup     VARCHAR(10) NOT NULL DEFAULT '',
