@@ -11,7 +11,7 @@ Partial Public Class DangerEntryControl
     ''' 14-18, 19-22, 24-27, 30-33 and 36-39 of column 3. Other rows match no Case, so clicking them
     ''' clears nothing in any group.
     ''' </summary>
-    Private Sub sprNS02_ButtonClicked(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles AnswerSpread.ButtonClicked
+    Friend Sub sprNS02_ButtonClicked(ByVal sender As System.Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles AnswerSpread.ButtonClicked
         Dim _vSheet As SheetView = AnswerSpread.Sheets(0)
         Dim max As Integer
         Dim i As Integer, o As Integer, r As Integer, s As Integer, t As Integer, x As Integer, array_1 As Integer, array_2 As Integer, total As Integer

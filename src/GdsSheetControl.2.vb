@@ -45,7 +45,7 @@ Partial Public Class GdsSheetControl
         End With
     End Sub
 
-    Private Sub SprGDS_ButtonClicked(sender As Object, e As EditorNotifyEventArgs) Handles sprGds.ButtonClicked
+    Friend Sub SprGDS_ButtonClicked(sender As Object, e As EditorNotifyEventArgs) Handles sprGds.ButtonClicked
         Dim intScore As Integer
         With sprGds.Sheets(0)
             Select Case e.Row

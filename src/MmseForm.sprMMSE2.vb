@@ -13,7 +13,7 @@ Partial Public Class MmseForm
     ''' again. A click whose row or column matches no question falls through the Case Else
     ''' branches unchanged but is still re-scored.
     ''' </summary>
-    Private Sub sprMMSE2_ButtonClicked(sender As Object, e As EditorNotifyEventArgs) Handles sprMMSE2.ButtonClicked
+    Friend Sub sprMMSE2_ButtonClicked(sender As Object, e As EditorNotifyEventArgs) Handles sprMMSE2.ButtonClicked
         Dim iRow As Integer
         ' Holds the running score. As a local it starts at 0 on each call.
         Dim i As Integer

@@ -69,6 +69,26 @@ Partial Class NsYcHighList
         Me.sprNsYc.Name = "sprNsYc"
         Me.sprNsYc.Size = New System.Drawing.Size(761, 395)
         Me.sprNsYc.TabIndex = 0
+        Me.sprNsYc_Sheet1.ColumnCount = 7
+        Me.sprNsYc_Sheet1.Columns.Get(0).Label = "병실"
+        Me.sprNsYc_Sheet1.Columns.Get(0).Tag = "병실"
+        Me.sprNsYc_Sheet1.Columns.Get(1).Label = "차트번호"
+        Me.sprNsYc_Sheet1.Columns.Get(1).Tag = "차트번호"
+        Me.sprNsYc_Sheet1.Columns.Get(1).Width = 80.0!
+        Me.sprNsYc_Sheet1.Columns.Get(2).Label = "수진자명"
+        Me.sprNsYc_Sheet1.Columns.Get(2).Tag = "수진자명"
+        Me.sprNsYc_Sheet1.Columns.Get(3).Label = "구분"
+        Me.sprNsYc_Sheet1.Columns.Get(3).Tag = "구분"
+        Me.sprNsYc_Sheet1.Columns.Get(3).Width = 90.0!
+        Me.sprNsYc_Sheet1.Columns.Get(4).Label = "점검표작성"
+        Me.sprNsYc_Sheet1.Columns.Get(4).Tag = "점검표작성"
+        Me.sprNsYc_Sheet1.Columns.Get(4).Width = 80.0!
+        Me.sprNsYc_Sheet1.Columns.Get(5).Label = "입원일자"
+        Me.sprNsYc_Sheet1.Columns.Get(5).Tag = "입원일자"
+        Me.sprNsYc_Sheet1.Columns.Get(5).Width = 80.0!
+        Me.sprNsYc_Sheet1.Columns.Get(6).Label = "퇴원일자"
+        Me.sprNsYc_Sheet1.Columns.Get(6).Tag = "퇴원일자"
+        Me.sprNsYc_Sheet1.Columns.Get(6).Width = 80.0!
         '
         'pnlTop
         '

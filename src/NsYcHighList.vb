@@ -39,26 +39,33 @@ Public Class NsYcHighList
     ''' </summary>
     Private Sub SearchList(Gubun As KindeOfNsYcEnum)
 
-        Call stationSeek(Station)
+        Dim Bscode As String = stationSeek(Station)
 
         Call clsCform.GetNSYCTable()
 
-        Call TempTableMake(Gubun) '입원중인 환자만
+        If chkPeriod2.Checked = True Then
+            Call TempTableMake(Gubun, Bscode, dtpListSymd.Value.ToString("yyyyMMdd"), dtpListEymd.Value.ToString("yyyyMMdd"))
+        Else
+            Call TempTableMake(Gubun, Bscode) '입원중인 환자만
+        End If
 
         Call nsyclist()    '그리드에 뿌려주는 함수
 
 
     End Sub
 
-    Private Sub TempTableMake(Gubun As Integer, Optional Symd As String = "", Optional Eymd As String = "")
+    Private Sub TempTableMake(Gubun As Integer, Optional stationSql As String = "", Optional Symd As String = "", Optional Eymd As String = "")
 
         Dim READSQL As String, Dt As DataTable
 
         Dim today As String = DateTime.Now.ToString("yyyyMMdd")    '오늘 날짜
+        If Symd = "" Then Symd = today
+        If Eymd = "" Then Eymd = today
 
-        ' Every placeholder is today. The subqueries take the latest bsh row on or before today
-        ' for this admission, which gives the current room. A stay counts when admitted by today
-        ' and the discharge date is blank or not before today.
+        ' The subqueries take the latest bsh row on or before today for this admission, which
+        ' gives the current room. A stay counts when admitted by Eymd and the discharge date is
+        ' blank or not before Symd (both today unless 기간 is chosen). stationSql (stationSeek's
+        ' ward list) keeps the rooms of the station's wards.
         READSQL = String.Format(" select it_auto, it_chart, it_suname, 
              it_teymd, it_ibymd, (SELECT bsh_bscode FROM bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND 
              bsh_ymd <= '{0}' ORDER BY bsh_ymd DESC LIMIT 1) bscode, (SELECT bsh_jinchal FROM bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND 
@@ -67,9 +74,10 @@ Public Class NsYcHighList
              AND it_chart = ch_chart
              AND it_ibymd <= '{2}'
              AND ( it_teymd= '' OR ( it_teymd <> '' AND it_teymd >= '{3}'))
-             And ch_jabo < '1'  
+             And ch_jabo < '1'  {4}
              GROUP BY it_auto, it_chart, it_ibymd
-             ORDER BY bscode ASC, it_chart ASC", today, today, today, today)
+             ORDER BY bscode ASC, it_chart ASC", today, today, Eymd, Symd,
+             If(stationSql <> "", String.Format(" AND LEFT((SELECT bsh_bscode FROM bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= '{0}' ORDER BY bsh_ymd DESC LIMIT 1), 3) IN ( ", today) & stationSql & " ) ", ""))
         Dt = My_SELECT(myCon, READSQL, WSREC.DBDir)
 
         If Dt.Rows.Count = 0 Then Exit Sub
@@ -165,6 +173,11 @@ Public Class NsYcHighList
 
     Private Sub NsYcHighList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SpreadSetCursor(Me)
+    End Sub
+
+    Private Sub chkPeriod2_CheckedChanged(sender As Object, e As EventArgs) Handles chkPeriod2.CheckedChanged
+        dtpListSymd.Enabled = chkPeriod2.Checked
+        dtpListEymd.Enabled = chkPeriod2.Checked
     End Sub
 
 End Class

@@ -19,7 +19,7 @@ Partial Public Class PainAssessmentControl
     ''' here and on the main screen. The clicked column number becomes the score, so column N must
     ''' hold score N.
     ''' </summary>
-    Private Sub sprVAS_ButtonClicked(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles VasSpread.ButtonClicked
+    Friend Sub sprVAS_ButtonClicked(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles VasSpread.ButtonClicked
         Dim i As Integer
         Dim sheet As SheetView = VasSpread.Sheets(0)
 
@@ -173,7 +173,7 @@ Partial Public Class PainAssessmentControl
     ''' Same single-choice rule for the faces scale: row 3 holds the tick boxes and row 2 holds the
     ''' score for each face.
     ''' </summary>
-    Private Sub sprFPS_ButtonClicked(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles sprFPS.ButtonClicked
+    Friend Sub sprFPS_ButtonClicked(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles sprFPS.ButtonClicked
         '--
         Dim i As Integer
         Dim sheet As SheetView = sprFPS.Sheets(0)
@@ -284,7 +284,7 @@ Partial Public Class PainAssessmentControl
     ''' The behavioural scale has 15 rows in five groups of three (rows 0–2, 3–5, 6–8, 9–11, 12–14).
     ''' Each group scores 0, 1 or 2, and the five scores add up to 0–10.
     ''' </summary>
-    Private Sub sprFLACC_ButtonClicked(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles sprFLACC.ButtonClicked
+    Friend Sub sprFLACC_ButtonClicked(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles sprFLACC.ButtonClicked
         Dim i, a, b, c, d, r As Integer
         Dim sheet As SheetView = sprFLACC.Sheets(0)
         ' All labels go back to regular first, so after the loop below only ticked rows are bold.

@@ -173,7 +173,7 @@ Public Class PneumoniaSeverityForm
         End With
     End Sub
 
-    Private Sub ScoreSpread_ComboCloseUp(sender As Object, e As EditorNotifyEventArgs) Handles ScoreSpread.ComboCloseUp
+    Friend Sub ScoreSpread_ComboCloseUp(sender As Object, e As EditorNotifyEventArgs) Handles ScoreSpread.ComboCloseUp
 
         Dim nSumScore As Integer = 0 '해당시트 점수만
         Dim nSumScore2 As Integer = 0 '해당시트 점수만

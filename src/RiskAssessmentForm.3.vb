@@ -13,7 +13,7 @@ Partial Public Class RiskAssessmentForm
     ''' recomputes the total and risk label. Focus runs Kidong, Youngyang, Machal, Gamgak,
     ''' Seubki, Hwaldong, then the save button.
     ''' </summary>
-    Private Sub SprYokchang_ButtonClicked(sender As Object, e As EditorNotifyEventArgs) Handles SprYokchang.ButtonClicked
+    Friend Sub SprYokchang_ButtonClicked(sender As Object, e As EditorNotifyEventArgs) Handles SprYokchang.ButtonClicked
 
         ' Starts at 0 on each click and collects the total over all categories.
         Dim i As Integer

@@ -9,7 +9,7 @@ Partial Public Class RiskScoreControl
     ''' is recomputed from zero on every click, so a cleared tick can never leave a stale score
     ''' behind.
     ''' </summary>
-    Private Sub SprYokchang2_ButtonClicked(sender As Object, e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles SprYokchang2.ButtonClicked
+    Friend Sub SprYokchang2_ButtonClicked(sender As Object, e As FarPoint.Win.Spread.EditorNotifyEventArgs) Handles SprYokchang2.ButtonClicked
         Dim Score As Integer
         With SprYokchang2.Sheets(0)
             ' Only the clicked row is matched; the column is ignored. Each option must sit on

@@ -616,7 +616,7 @@ Public Class clsCform
     ny_ibymd varchar(8) Not NULL, 
     ny_teymd varchar(8) Not NULL, 
     ny_bscode VARCHAR(10) NOT NULL,
-    PRIMARY KEY( ny_chart ));"
+    PRIMARY KEY( ny_chart, ny_gubun ));"
 
         My_EXECUTE(myCon, SQL2, "test")
 

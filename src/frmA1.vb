@@ -77,7 +77,7 @@ Public Class frmA1
     ''' answer is always chosen. For items with three answers, only a click that checks a box clears
     ''' the others. Unchecking a box can leave none chosen.
     ''' </summary>
-    Private Sub sprMFS_ButtonClicked(sender As Object, e As EditorNotifyEventArgs) Handles sprMFS.ButtonClicked
+    Friend Sub sprMFS_ButtonClicked(sender As Object, e As EditorNotifyEventArgs) Handles sprMFS.ButtonClicked
         Dim s1 As Integer, s2 As Integer, s3 As Integer, s4 As Integer, s5 As Integer, s6 As Integer, s7 As Integer
         With Me.sprMFS.Sheets(0)
             ' Only rows 0 to 17 are reset here. Row 18 is reset in the loop below.

@@ -50,6 +50,7 @@ Partial Class frmCommonForm
         Me.txtSelectForm = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.btnAddForm = New DevComponents.DotNetBar.ButtonX()
         Me.btnSave = New DevComponents.DotNetBar.ButtonX()
+        Me.btnDelete = New DevComponents.DotNetBar.ButtonX()
         Me.btnWriteList = New DevComponents.DotNetBar.ButtonX()
         Me.btnHMChange = New DevComponents.DotNetBar.ButtonX()
         Me.btnYewe = New DevComponents.DotNetBar.ButtonX()
@@ -140,6 +141,7 @@ Partial Class frmCommonForm
         Me.pnlTop.Controls.Add(Me.txtSelectForm)
         Me.pnlTop.Controls.Add(Me.btnAddForm)
         Me.pnlTop.Controls.Add(Me.btnSave)
+        Me.pnlTop.Controls.Add(Me.btnDelete)
         Me.pnlTop.Controls.Add(Me.btnWriteList)
         Me.pnlTop.Controls.Add(Me.btnHMChange)
         Me.pnlTop.Controls.Add(Me.btnYewe)
@@ -435,6 +437,21 @@ Partial Class frmCommonForm
         Me.btnSave.TabStop = False
         Me.btnSave.Text = "저장"
         Me.btnSave.TextColor = System.Drawing.Color.White
+        '
+        'btnDelete
+        '
+        Me.btnDelete.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnDelete.BackColor = System.Drawing.Color.IndianRed
+        Me.btnDelete.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnDelete.Font = New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnDelete.Location = New System.Drawing.Point(938, 8)
+        Me.btnDelete.Name = "btnDelete"
+        Me.btnDelete.Size = New System.Drawing.Size(60, 56)
+        Me.btnDelete.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnDelete.TabIndex = 18
+        Me.btnDelete.TabStop = False
+        Me.btnDelete.Text = "삭제"
+        Me.btnDelete.TextColor = System.Drawing.Color.White
         '
         'btnWriteList
         '
@@ -1039,6 +1056,7 @@ Partial Class frmCommonForm
     Friend WithEvents txtSelectForm As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents btnAddForm As DevComponents.DotNetBar.ButtonX
     Public WithEvents btnSave As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnDelete As DevComponents.DotNetBar.ButtonX
     Friend WithEvents btnWriteList As DevComponents.DotNetBar.ButtonX
     Friend WithEvents btnHMChange As DevComponents.DotNetBar.ButtonX
     Friend WithEvents btnYewe As DevComponents.DotNetBar.ButtonX

@@ -331,9 +331,9 @@ GROUP BY it_auto "
     End Sub
 
     ''' <summary>
-    ''' Brings up the form of history row Row: its tab, with the write date of the row. When the
-    ''' history has no such row and the chosen kind is a user form, that form is opened for the
-    ''' patient instead (user forms keep their history in frmAdd).
+    ''' Brings up the form of history row Row: its tab, with the write date of the row, showing
+    ''' the saved record. When the history has no such row and the chosen kind is a user form,
+    ''' that form is opened for the patient instead (user forms keep their history in frmAdd).
     ''' </summary>
     Friend Sub SprHistoryChoiceForm(Row As Integer, Col As Integer, Gubun As Integer)
         Dim sv As SheetView = sprHistory.Sheets(0)
@@ -350,6 +350,7 @@ GROUP BY it_auto "
         If ymd <> "" Then dtpWrYmd.Value = YmdToDate(ymd)
         Dim tabName As String = TabNameOf(code)
         If tabName <> "" AndAlso TabForm.Tabs(tabName).Visible Then TabForm.SelectedTab = TabForm.Tabs(tabName)
+        RecordLoad(CInt(Val(CellX(sv, Row, "auto").Value & "")))
     End Sub
 
 #End Region
@@ -430,9 +431,6 @@ GROUP BY it_auto "
 #End Region
 
 #Region "버튼"
-
-    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-    End Sub
 
     Private Sub btnWriteList_Click(sender As Object, e As EventArgs) Handles btnWriteList.Click
         Dim frm As New frmWriteList

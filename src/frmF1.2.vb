@@ -91,7 +91,7 @@ Partial Public Class frmF1
     ''' Toggles one level per domain row, stores that row's score in column 8, and updates the
     ''' overall rating shown on the main window.
     ''' </summary>
-    Private Sub SprCDR_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles SprCDR.CellClick
+    Friend Sub SprCDR_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles SprCDR.CellClick
         Dim bl As Boolean
         Dim DblMayInsuGoSum As Double
         Dim DblMayInsuGoSum1 As Double

@@ -369,6 +369,37 @@ Partial Class frmWriteList
         Me.sprList.Name = "sprList"
         Me.sprList.Size = New System.Drawing.Size(928, 343)
         Me.sprList.TabIndex = 0
+        Me.sprList_Sheet1.ColumnCount = 12
+        Me.sprList_Sheet1.Columns.Get(0).Label = "서식종류"
+        Me.sprList_Sheet1.Columns.Get(0).Tag = "서식종류"
+        Me.sprList_Sheet1.Columns.Get(0).Width = 150.0!
+        Me.sprList_Sheet1.Columns.Get(1).Label = "작성일자"
+        Me.sprList_Sheet1.Columns.Get(1).Tag = "작성일자"
+        Me.sprList_Sheet1.Columns.Get(1).Width = 90.0!
+        Me.sprList_Sheet1.Columns.Get(2).Label = "작성시간"
+        Me.sprList_Sheet1.Columns.Get(2).Tag = "작성시간"
+        Me.sprList_Sheet1.Columns.Get(2).Width = 80.0!
+        Me.sprList_Sheet1.Columns.Get(3).Label = "차트번호"
+        Me.sprList_Sheet1.Columns.Get(3).Tag = "차트번호"
+        Me.sprList_Sheet1.Columns.Get(3).Width = 80.0!
+        Me.sprList_Sheet1.Columns.Get(4).Label = "수진자명"
+        Me.sprList_Sheet1.Columns.Get(4).Tag = "수진자명"
+        Me.sprList_Sheet1.Columns.Get(5).Label = "성별"
+        Me.sprList_Sheet1.Columns.Get(5).Tag = "성별"
+        Me.sprList_Sheet1.Columns.Get(6).Label = "나이"
+        Me.sprList_Sheet1.Columns.Get(6).Tag = "나이"
+        Me.sprList_Sheet1.Columns.Get(7).Label = "병실"
+        Me.sprList_Sheet1.Columns.Get(7).Tag = "병실"
+        Me.sprList_Sheet1.Columns.Get(8).Label = "입원일자"
+        Me.sprList_Sheet1.Columns.Get(8).Tag = "입원일자"
+        Me.sprList_Sheet1.Columns.Get(8).Width = 90.0!
+        Me.sprList_Sheet1.Columns.Get(9).Label = "유형"
+        Me.sprList_Sheet1.Columns.Get(9).Tag = "유형"
+        Me.sprList_Sheet1.Columns.Get(10).Label = "진료실"
+        Me.sprList_Sheet1.Columns.Get(10).Tag = "진료실"
+        Me.sprList_Sheet1.Columns.Get(10).Width = 90.0!
+        Me.sprList_Sheet1.Columns.Get(11).Label = "code"
+        Me.sprList_Sheet1.Columns.Get(11).Tag = "code"
         '
         'pBar
         '

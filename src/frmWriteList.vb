@@ -987,7 +987,13 @@ ORDER BY ff_ymd DESC, ff_time DESC "
                         End If
                     Next
                 Else
-                    cmbCF.SelectedItem = LB30
+                    ' The items read "<name> / <code>", so the row's form name starts its item.
+                    For Each item In cmbCF.Items
+                        If item.ToString.StartsWith(LB30 & " / ") Then
+                            cmbCF.SelectedItem = item
+                            Exit For
+                        End If
+                    Next
                 End If
                 index = cmbCF.SelectedIndex
                 .cmbPformkind.SelectedIndex = index

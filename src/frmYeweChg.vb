@@ -27,10 +27,12 @@ Public Class frmYeweChg
     Private Sub frmYeweChg_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call SpreadSetCursor(Me)
 
+        ' Today is set first, so the code and the list are those of the date shown (the designer's
+        ' date was read before).
+        dti_ymd.DateTime = Date.Now
         Dim dti_ymd_yyyyMMdd As String = dti_ymd.DateTime.ToString("yyyyMMdd")
 
         txtCode.Text = CodeSeek(dti_ymd_yyyyMMdd)
-        dti_ymd.DateTime = Date.Now
 
         ListLoad(dti_ymd_yyyyMMdd)
 
@@ -187,7 +189,9 @@ Public Class frmYeweChg
     End Sub
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        ' Close ends the opener's ShowDialog (a Dispose inside it left the opener disabled under
+        ' mono); the opener disposes the form.
+        Me.Close()
     End Sub
 
     Private Sub 항목삭제ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 항목삭제ToolStripMenuItem.Click

@@ -15,6 +15,11 @@ Public Module TestHost
     Public ReadOnly Messages As New List(Of String)
 
     Public Function Start(Optional userId As String = "admin") As userRecord
+        Messages.Clear()
+        modCommon.MsgAnswer = Function(text, buttons)
+                                  Messages.Add(text)
+                                  Return If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
+                              End Function
         If modCommon.myCon Is Nothing OrElse modCommon.myCon.State <> ConnectionState.Open Then
             Dim map As New ExeConfigurationFileMap With {.ExeConfigFilename = Path.Combine(Path.GetDirectoryName(New Uri(GetType(TestHost).Assembly.CodeBase).LocalPath), "EmrHost.exe.config")}
             Dim cfg = ConfigurationManager.OpenMappedExeConfiguration(map, ConfigurationUserLevel.None).AppSettings.Settings
@@ -25,12 +30,9 @@ Public Module TestHost
             modCommon.WSREC.DBDir = db
             modCommon.WSREC.JinryoDir = db
             modCommon.WSREC.MisDir = db
+            ' As the host does: the signature conversion creates fixedformsign on a new database.
+            If Not TableExist(modCommon.myCon, "", db, "fixedformsign", False) Then calviNo.clsCform.Conv()
         End If
-        Messages.Clear()
-        modCommon.MsgAnswer = Function(text, buttons)
-                                  Messages.Add(text)
-                                  Return If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
-                              End Function
         Using cmd As New MySqlCommand("SELECT user_id, user_name, user_bu, user_jinchal FROM member WHERE user_id = @id", modCommon.myCon)
             cmd.Parameters.AddWithValue("@id", userId)
             Using r = cmd.ExecuteReader()

@@ -60,31 +60,62 @@ Public Class UserFormsTests
         Return Application.OpenForms.OfType(Of frmAdd)().Single()
     End Function
 
-    <Fact>
-    Public Sub DefineFillSaveReload()
-        Dim user = TestHost.Start()
-        Dim name As String = "UF" & DateTime.Now.Ticks
-        Dim code As String = DefineForm(user, name)
-        Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM makefixform WHERE mff_code = @p0", code)))
-
-        Dim frm As frmAdd = OpenAdd(user, name, code)
-        Dim scol As Integer = frm.GetType().GetField("Scol", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
-        Dim sv As SheetView = DirectCast(Ctl(frm, "spr"), FpSpread).Sheets(0)
+    ' Ticks the column to save (row 1 of column Scol, as a click does) and fills the three rows.
+    Private Shared Sub Fill(frm As frmAdd, sv As SheetView, scol As Integer)
         CellX(sv, 1, scol).Value = True
         Raise(frm, "spr_ButtonClicked", New EditorNotifyEventArgs(Nothing, Nothing, 1, scol))
         CellX(sv, 2, scol).Value = "36.5"
         CellX(sv, 3, scol).Value = True
         CellX(sv, 4, scol).Value = "기면"
-        frm.btnSave.PerformClick()
-        frm.Close()
+    End Sub
 
-        Dim auto As Integer = Scalar("SELECT ff_auto FROM fixedform WHERE ff_gubun = @p0 AND ff_chart = @p1 AND ff_ymd = @p2 AND ff_field1 = '36.5' AND ff_field2 = '1' AND ff_field3 = '기면'", code, Chart, Ymd)
-        Assert.NotNull(Scalar("SELECT ffs_insign FROM fixedformsign WHERE ffs_ffauto = @p0", auto))
+    Private Shared Sub Drop(code As String)
+        Scalar("DELETE FROM fixedformsign WHERE ffs_ffauto IN (SELECT ff_auto FROM fixedform WHERE ff_gubun = @p0);
+                DELETE FROM fixedform WHERE ff_gubun = @p0; DELETE FROM makefixform WHERE mff_code = @p0", code)
+    End Sub
 
-        frm = OpenAdd(user, name, code)
-        sv = DirectCast(Ctl(frm, "spr"), FpSpread).Sheets(0)
-        Assert.Equal({"36.5", "True", "기면"}, {CellX(sv, 2, scol).Value & "", CellX(sv, 3, scol).Value & "", CellX(sv, 4, scol).Value & ""})
-        frm.Close()
+    <Fact>
+    Public Sub DefineFillSaveReload()
+        Dim user = TestHost.Start()
+        Dim name As String = "UF" & DateTime.Now.Ticks
+        Dim code As String = DefineForm(user, name)
+        Try
+            Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM makefixform WHERE mff_code = @p0", code)))
+            Dim frm As frmAdd = OpenAdd(user, name, code)
+            Dim scol As Integer = frm.GetType().GetField("Scol", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
+            Fill(frm, DirectCast(Ctl(frm, "spr"), FpSpread).Sheets(0), scol)
+            frm.btnSave.PerformClick()
+            frm.Close()
+
+            Dim auto As Integer = Scalar("SELECT ff_auto FROM fixedform WHERE ff_gubun = @p0 AND ff_chart = @p1 AND ff_ymd = @p2 AND ff_field1 = '36.5' AND ff_field2 = '1' AND ff_field3 = '기면'", code, Chart, Ymd)
+            Assert.NotNull(Scalar("SELECT ffs_insign FROM fixedformsign WHERE ffs_ffauto = @p0", auto))
+
+            frm = OpenAdd(user, name, code)
+            Dim sv As SheetView = DirectCast(Ctl(frm, "spr"), FpSpread).Sheets(0)
+            Assert.Equal({"36.5", "True", "기면"}, {CellX(sv, 2, scol).Value & "", CellX(sv, 3, scol).Value & "", CellX(sv, 4, scol).Value & ""})
+            frm.Close()
+        Finally
+            Drop(code)
+        End Try
+    End Sub
+
+    ' nurse1 has no signature in member.user_sign, so frmAdd gets no SignImg.
+    <Fact>
+    Public Sub SaveWithoutSignatureIsRefused()
+        Dim user = TestHost.Start("nurse1")
+        Dim name As String = "UF" & DateTime.Now.Ticks
+        Dim code As String = DefineForm(user, name)
+        Try
+            Dim frm As frmAdd = OpenAdd(user, name, code)
+            Dim scol As Integer = frm.GetType().GetField("Scol", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
+            Fill(frm, DirectCast(Ctl(frm, "spr"), FpSpread).Sheets(0), scol)
+            frm.btnSave.PerformClick()
+            frm.Close()
+            Assert.Contains("사인이 입력되지 않았습니다!!", TestHost.Messages)
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM fixedform WHERE ff_gubun = @p0", code)))
+        Finally
+            Drop(code)
+        End Try
     End Sub
 
 End Class

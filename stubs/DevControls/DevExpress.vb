@@ -365,6 +365,16 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Public ReadOnly Property Properties As Repository.RepositoryItemComboBox
+
+        ''' <summary>An index outside the list selects nothing instead of throwing.</summary>
+        Public Overrides Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(value As Integer)
+                MyBase.SelectedIndex = If(value >= 0 AndAlso value < Items.Count, value, -1)
+            End Set
+        End Property
     End Class
 
     Public Class SimpleButtonImageOptions

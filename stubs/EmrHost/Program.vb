@@ -38,6 +38,10 @@ Module Program
         modCommon.WSREC.JinryoDir = db
         modCommon.WSREC.MisDir = db
 
+        ' The host runs the signature conversion once on a database that has no fixedformsign yet:
+        ' it creates that table, which saving and printing use.
+        If entry <> "Conv" AndAlso Not modCommon.TableExist(modCommon.myCon, "", db, "fixedformsign", False) Then clsCform.Conv()
+
         Dim cf As New clsCform
         Select Case entry
             Case "CommonFormOpen"

@@ -485,7 +485,17 @@ Namespace FarPoint.Win.Spread
                     If span IsNot Nothing Then
                         If drawn.Contains(span) Then Continue For
                         drawn.Add(span)
-                        DrawCell(g, sv, sv.Data, span.Row, span.Column, lay.SpanRect(span), False, gridH, gridV)
+                        Dim sr = lay.SpanRect(span)
+                        DrawCell(g, sv, sv.Data, span.Row, span.Column, sr, False, gridH, gridV)
+                        ' the right and bottom sides come from the cells on the span's right and bottom edges
+                        For k = span.Row To span.Row + span.RowCount - 1
+                            Dim b = TryCast(sv.Data.BorderOf(k, span.Column + span.ColumnCount - 1), FarPoint.Win.ComplexBorder)
+                            If b IsNot Nothing Then DrawSide(g, b.Right, sr.Right - 1, lay.RowY(k), sr.Right - 1, lay.RowY(k + 1) - 1)
+                        Next
+                        For k = span.Column To span.Column + span.ColumnCount - 1
+                            Dim b = TryCast(sv.Data.BorderOf(span.Row + span.RowCount - 1, k), FarPoint.Win.ComplexBorder)
+                            If b IsNot Nothing Then DrawSide(g, b.Bottom, lay.ColX(k), sr.Bottom - 1, lay.ColX(k + 1) - 1, sr.Bottom - 1)
+                        Next
                     Else
                         DrawCell(g, sv, sv.Data, r(0), c(0), New Rectangle(c(1), r(1), c(2), r(2)), False, gridH, gridV)
                     End If
@@ -574,7 +584,7 @@ Namespace FarPoint.Win.Spread
             Using b As New SolidBrush(back)
                 g.FillRectangle(b, rect)
             End Using
-            Dim type = model.CellTypeOf(r, c)
+            Dim type = If(isHeader, Nothing, model.CellTypeOf(r, c))   ' a header cell draws its own text, not its column's type
             Dim d = model.Peek(r, c)
             Dim value = If(d Is Nothing, Nothing, d.Value)
             Dim font = If(model.FontOf(r, c), Me.Font)
