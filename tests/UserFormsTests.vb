@@ -71,7 +71,8 @@ Public Class UserFormsTests
 
     Private Shared Sub Drop(code As String)
         Scalar("DELETE FROM fixedformsign WHERE ffs_ffauto IN (SELECT ff_auto FROM fixedform WHERE ff_gubun = @p0);
-                DELETE FROM fixedform WHERE ff_gubun = @p0; DELETE FROM makefixform WHERE mff_code = @p0", code)
+                DELETE FROM fixedform WHERE ff_gubun = @p0; DELETE FROM mffcombo WHERE mc_num IN (SELECT mff_combolist FROM makefixform WHERE mff_code = @p0);
+                DELETE FROM makefixform WHERE mff_code = @p0", code)
     End Sub
 
     <Fact>
