@@ -33,6 +33,7 @@ Public Module TestHost
             ' As the host does: the signature conversion creates fixedformsign on a new database.
             If Not TableExist(modCommon.myCon, "", db, "fixedformsign", False) Then calviNo.clsCform.Conv()
         End If
+        modCommon.myCon.ChangeDatabase(WSREC.DBDir)
         Using cmd As New MySqlCommand("SELECT user_id, user_name, user_bu, user_jinchal FROM member WHERE user_id = @id", modCommon.myCon)
             cmd.Parameters.AddWithValue("@id", userId)
             Using r = cmd.ExecuteReader()
