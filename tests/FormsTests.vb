@@ -3,9 +3,7 @@ Public Class FormsTests
     ''' <summary>Every form and user control of the module is built from its designer and resources.</summary>
     <Fact>
     Public Sub EveryFormAndControlIsCreated()
-        ' The tables the forms read at creation are made by the main screen's entry.
-        Assert.True(New calviNo.clsCform().CommonFormOpen(TestHost.Start()))
-        TestHost.OpenForm(Of calviNo.frmCommonForm)().Close()
+        TestHost.Start()
         Dim types = GetType(calviNo.clsCform).Assembly.GetTypes().
             Where(Function(t) GetType(ContainerControl).IsAssignableFrom(t) AndAlso t.GetConstructor(Type.EmptyTypes) IsNot Nothing).ToList()
         Assert.True(types.Count >= 25, types.Count.ToString())

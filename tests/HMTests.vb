@@ -72,9 +72,6 @@ Public Class HMTests
     <Fact>
     Public Sub YeweChg_ItemSavedForTodayListsAfterReopen_ReplacesAndDeletes()
         Dim user = TestHost.Start()
-        ' The main screen, which opens this form, creates naksangyewelist on its way up.
-        Assert.True(New clsCform().CommonFormOpen(user))
-        TestHost.OpenForm(Of frmCommonForm)().Close()
         Dim today As String = DateTime.Today.ToString("yyyyMMdd")
         Dim word As String = "HM 예외 " & DateTime.Now.Ticks
         Dim frm As New frmYeweChg With {.UserRecord = user}

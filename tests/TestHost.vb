@@ -20,7 +20,8 @@ Public Module TestHost
                                   Messages.Add(text)
                                   Return If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
                               End Function
-        If modCommon.myCon Is Nothing OrElse modCommon.myCon.State <> ConnectionState.Open Then
+        Dim isNew As Boolean = modCommon.myCon Is Nothing OrElse modCommon.myCon.State <> ConnectionState.Open
+        If isNew Then
             Dim map As New ExeConfigurationFileMap With {.ExeConfigFilename = Path.Combine(Path.GetDirectoryName(New Uri(GetType(TestHost).Assembly.CodeBase).LocalPath), "EmrHost.exe.config")}
             Dim cfg = ConfigurationManager.OpenMappedExeConfiguration(map, ConfigurationUserLevel.None).AppSettings.Settings
             Dim db As String = cfg("database").Value
@@ -30,17 +31,27 @@ Public Module TestHost
             modCommon.WSREC.DBDir = db
             modCommon.WSREC.JinryoDir = db
             modCommon.WSREC.MisDir = db
-            ' As the host does: the signature conversion creates fixedformsign on a new database.
-            If Not TableExist(modCommon.myCon, "", db, "fixedformsign", False) Then calviNo.clsCform.Conv()
         End If
         modCommon.myCon.ChangeDatabase(WSREC.DBDir)
+        Dim user As userRecord
         Using cmd As New MySqlCommand("SELECT user_id, user_name, user_bu, user_jinchal FROM member WHERE user_id = @id", modCommon.myCon)
             cmd.Parameters.AddWithValue("@id", userId)
             Using r = cmd.ExecuteReader()
                 r.Read()
-                Return New userRecord With {.ID = r("user_id") & "", .Name = r("user_name") & "", .Bu = r("user_bu") & "", .Jinchal = r("user_jinchal") & ""}
+                user = New userRecord With {.ID = r("user_id") & "", .Name = r("user_name") & "", .Bu = r("user_bu") & "", .Jinchal = r("user_jinchal") & ""}
             End Using
         End Using
+        If isNew Then
+            ' On a new database the main screen's entry makes the module's tables, and the host's
+            ' signature conversion makes fixedformsign, as in a session of the host.
+            If Not TableExist(modCommon.myCon, "", WSREC.DBDir, "fixedform", False) Then
+                Dim cf As New calviNo.clsCform()
+                cf.CommonFormOpen(user)
+                OpenForm(Of calviNo.frmCommonForm)().Close()
+            End If
+            If Not TableExist(modCommon.myCon, "", WSREC.DBDir, "fixedformsign", False) Then calviNo.clsCform.Conv()
+        End If
+        Return user
     End Function
 
     ''' <summary>A click on a check box cell as the FarPoint stand-in takes it: toggle, then ButtonClicked.</summary>
