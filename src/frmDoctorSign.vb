@@ -412,7 +412,7 @@ Partial Public Class frmDoctorSign
                     CFRD.UserID = mUsrR.ID
                     CFRD.ITBDoctor = GZipUtils.Compress(ImageToBytes(New Bitmap(EMRSignImage), ImageFormat.Png))
                     ' 의사 only updates a fixedformsign row; a record saved without one gets it inserted.
-                    Dim SignRow As Boolean = My_SELECT(myCon, $" SELECT ffs_auto FROM fixedformsign WHERE ffs_ffauto = {Auto} ", WSREC.DBDir).Rows.Count > 0
+                    Dim SignRow As Boolean = pelnodexModCommon.modCommon.DpQueryFirst(Of Integer)(myCon, " SELECT COUNT(*) FROM fixedformsign WHERE ffs_ffauto = @Auto ", New With {Auto}, WSREC.DBDir) > 0
                     DelErrDocSign(Auto)
                     FFsaves.ffSaves(CFRD, Auto, EnumFixedFormSaves.의사, CFRD.WriteYmd, CFRD.WriteTime)
                     FFsaves.ffSignSaves(CFRD, If(SignRow, EnumFixedFormSaves.의사, EnumFixedFormSaves.입력), True)
