@@ -31,6 +31,21 @@ Public Class HMTests
         End Using
     End Function
 
+    ''' <summary>Choosing the A1 variant (1번/2번) marks its panel and enables only its grid.</summary>
+    <Fact>
+    Public Sub HMChange_A1VariantChoiceEnablesItsGrid()
+        Using f As New frmHMChange()
+            Ctl(Of DevComponents.DotNetBar.Controls.CheckBoxX)(f, "chkA1_1").Checked = True
+            Assert.Equal(Color.Yellow, Ctl(Of DevComponents.DotNetBar.PanelEx)(f, "pnlA_chk1").Style.BackColor1.Color)
+            Assert.True(Ctl(Of Control)(f, "sprNS01").Enabled)
+
+            Ctl(Of DevComponents.DotNetBar.Controls.CheckBoxX)(f, "chkA1_2").Checked = True
+            Assert.Equal(Color.LightSteelBlue, Ctl(Of DevComponents.DotNetBar.PanelEx)(f, "pnlA_chk1").Style.BackColor1.Color)
+            Assert.False(Ctl(Of Control)(f, "sprNS01").Enabled)
+            Assert.True(Ctl(Of Control)(f, "sprNS02").Enabled)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub HMChange_A1WordingSave_ShowsOnTheA1Tab()
         Dim user = TestHost.Start()
