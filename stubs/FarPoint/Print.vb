@@ -1,8 +1,7 @@
 ' Stand-in for FarPoint Spread (commercial, not available here): print settings and PrintSheet.
 ' A printer is a device that is not here: PrintSheet draws the sheet (headers, cells, spans,
 ' borders, the print header and footer text) to a PNG image file in the temp folder instead
-' (Path.GetTempPath(), named calviNo-print-<sheet>-<time>.png), and keeps its path in
-' LastPrintFile.
+' (Path.GetTempPath(), named calviNo-print-<sheet>-<time>.png).
 Imports System.Drawing
 Imports System.Drawing.Imaging
 Imports System.IO
@@ -99,9 +98,6 @@ Namespace FarPoint.Win.Spread
 
     Partial Public Class FpSpread
 
-        ''' <summary>Path of the image the last PrintSheet wrote.</summary>
-        Public ReadOnly Property LastPrintFile As String
-
         ''' <summary>Draws the sheet to a PNG file in the temp folder (no printer here).</summary>
         Public Sub PrintSheet(sheet As Integer)
             Dim sv = If(sheet < 0, ActiveSheet, Sheets(sheet))
@@ -138,7 +134,6 @@ Namespace FarPoint.Win.Spread
                 Dim name = Regex.Replace(If(info.JobName, If(sv.SheetName, "sheet")), "[^\w\-]", "_")
                 Dim file = Path.Combine(Path.GetTempPath(), "calviNo-print-" & name & "-" & DateTime.Now.ToString("yyyyMMddHHmmssfff") & ".png")
                 bmp.Save(file, ImageFormat.Png)
-                _LastPrintFile = file
             End Using
         End Sub
 
