@@ -125,6 +125,7 @@ Partial Public Class frmCommonForm
 
         TabControls(tabName).Dispose()
         TabControls.Remove(tabName)
+        lblScoreVas.Text = "" : lblScoreFPS.Text = "" : lblScoreFLACC.Text = ""
         ScoreLabelSet()
         TabControlLoad()
         btnPForm_Click(btnPForm, Nothing)

@@ -154,6 +154,7 @@ Partial Public Class frmCommonForm
             kv.Value.Text = cf.field(kv.Key)
         Next
 
+        c.BogojaTextBox.Text = cf.InUser
         c.C1auto.Text = CStr(cf.Auto)
         c.C1YMD.Text = cf.WriteYmd
     End Sub

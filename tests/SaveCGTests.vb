@@ -122,6 +122,7 @@ Public Class SaveCGTests
             Assert.Equal(score, again("ff_score") & "")
 
             main.Controls.Find("btnDelete", True).Cast(Of Button)().Single().PerformClick()
+            Assert.Equal("", main.Controls.Find(label, True).Single().Text)
             main.Close()
             Assert.Equal(0, Rows(chart, code).Rows.Count)
             Assert.Equal("1", Rows(chart, code, False).Rows(0)("ff_dc") & "")
