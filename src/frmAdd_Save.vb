@@ -248,7 +248,7 @@ EditSave:
     End Function
 #End Region
 
-    Friend Function ImageComp(ByVal SignImg As Image) As Byte()
+    Friend Shared Function ImageComp(ByVal SignImg As Image) As Byte()
         Dim SignImg2 As Image
         ' The image is shrunk only when a side exceeds 100 px. The bytes are GZip-compressed, and
         ' DataInputSpread decompresses signatures read back through ffSetSign.

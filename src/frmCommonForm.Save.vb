@@ -58,7 +58,7 @@ Partial Public Class frmCommonForm
 
         ' D1/D2 carry the doctor's signature as well when their Fill set it.
         Dim doctor As Boolean = cf.ITBDoctor IsNot Nothing
-        cf.ITB = ImageComp(EMRSignImage)
+        cf.ITB = frmAdd.ImageComp(EMRSignImage)
         Dim kind As pelnodexModCommon.SaveLogKind
         If auto = 0 Then
             cf.Auto = 0
@@ -115,7 +115,7 @@ Partial Public Class frmCommonForm
         Dim cf As CommonformRecord = PatientRecord(code)
         cf.Auto = auto
         cf.DcUser = mUsrR.Name
-        cf.ITB = ImageComp(EMRSignImage)
+        cf.ITB = frmAdd.ImageComp(EMRSignImage)
         FFsaves.ffSaves(cf, auto, EnumFixedFormSaves.삭제, "", "")
         FFsaves.ffSignSaves(cf, EnumFixedFormSaves.삭제, False)
         Msg("삭제되었습니다.", MessageBoxButtons.OK, 1, "")
@@ -181,19 +181,6 @@ Partial Public Class frmCommonForm
         cf.UserID = mUsrR.ID
         ReDim cf.field(99)
         Return cf
-    End Function
-
-    ''' <summary>The signature as it is stored: at most 100 px a side, PNG, GZip-compressed (as frmAdd.ImageComp).</summary>
-    Private Function ImageComp(SignImg As Image) As Byte()
-        Dim SignImg2 As Image
-        If SignImg.Width > 100 Or SignImg.Height > 100 Then
-            SignImg2 = ImageUtils.Resize(SignImg, 100, 100, True, False)
-        Else
-            SignImg2 = New Bitmap(SignImg)
-        End If
-        Dim rtnImgByte() As Byte = SignImg2.ToBytes(Nothing)
-        SignImg2.Dispose()
-        Return GZipUtils.Compress(rtnImgByte)
     End Function
 
     ''' <summary>Copies vals(1..) into the named members field1, field2, … that FFsaves writes for the A..F codes.</summary>

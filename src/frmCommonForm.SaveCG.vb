@@ -173,7 +173,7 @@ Partial Public Class frmCommonForm
         Dim doctor As String = doctorNameSeeks(mUsrR.Jinchal)
         If doctor <> "" AndAlso EMRSignImage IsNot Nothing Then
             cf.fftext5 = doctor
-            cf.ITBDoctor = GZipUtils.Compress(EMRSignImage.ToBytes(Nothing))
+            cf.ITBDoctor = frmAdd.ImageComp(EMRSignImage)
         End If
     End Sub
 
