@@ -63,6 +63,9 @@ Partial Class frmCommonForm
         Me.btnIbwonSearch = New DevComponents.DotNetBar.ButtonX()
         Me.sprIbwon = New FarPoint.Win.Spread.FpSpread()
         Me.sprIbwon_Sheet1 = New FarPoint.Win.Spread.SheetView()
+        Me.btnWeraeSearch = New DevComponents.DotNetBar.ButtonX()
+        Me.sprWerae = New FarPoint.Win.Spread.FpSpread()
+        Me.sprWerae_Sheet1 = New FarPoint.Win.Spread.SheetView()
         Me.pnlHistory = New DevExpress.XtraEditors.PanelControl()
         Me.cmbPformkind = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me.dtpPformSymd = New DevComponents.Editors.DateTimeAdv.DateTimeInput()
@@ -97,6 +100,8 @@ Partial Class frmCommonForm
         CType(Me.dtpPformEymd, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.sprIbwon, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.sprIbwon_Sheet1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.sprWerae, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.sprWerae_Sheet1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.sprHistory, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.sprHistory_Sheet1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.TabForm, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -560,10 +565,12 @@ Partial Class frmCommonForm
         Me.pnlIbwon.Controls.Add(Me.cmbListSearch)
         Me.pnlIbwon.Controls.Add(Me.btnIbwonSearch)
         Me.pnlIbwon.Controls.Add(Me.sprIbwon)
+        Me.pnlIbwon.Controls.Add(Me.btnWeraeSearch)
+        Me.pnlIbwon.Controls.Add(Me.sprWerae)
         Me.pnlIbwon.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnlIbwon.Location = New System.Drawing.Point(0, 0)
         Me.pnlIbwon.Name = "pnlIbwon"
-        Me.pnlIbwon.Size = New System.Drawing.Size(300, 360)
+        Me.pnlIbwon.Size = New System.Drawing.Size(300, 472)
         Me.pnlIbwon.TabIndex = 0
         '
         'cmbListSearch
@@ -598,7 +605,7 @@ Partial Class frmCommonForm
         Me.sprIbwon.Location = New System.Drawing.Point(5, 34)
         Me.sprIbwon.Name = "sprIbwon"
         Me.sprIbwon.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprIbwon_Sheet1})
-        Me.sprIbwon.Size = New System.Drawing.Size(290, 320)
+        Me.sprIbwon.Size = New System.Drawing.Size(290, 200)
         Me.sprIbwon.TabIndex = 0
         '
         'sprIbwon_Sheet1
@@ -642,6 +649,72 @@ Partial Class frmCommonForm
         Me.sprIbwon_Sheet1.Rows.Default.Height = 22.0!
         Me.sprIbwon_Sheet1.SelectionUnit = FarPoint.Win.Spread.Model.SelectionUnit.Row
         '
+        'btnWeraeSearch
+        '
+        Me.btnWeraeSearch.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnWeraeSearch.BackColor = System.Drawing.Color.LightSeaGreen
+        Me.btnWeraeSearch.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnWeraeSearch.Font = New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.btnWeraeSearch.Location = New System.Drawing.Point(194, 238)
+        Me.btnWeraeSearch.Name = "btnWeraeSearch"
+        Me.btnWeraeSearch.Size = New System.Drawing.Size(100, 25)
+        Me.btnWeraeSearch.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnWeraeSearch.TabIndex = 2
+        Me.btnWeraeSearch.TabStop = False
+        Me.btnWeraeSearch.Text = "외래조회"
+        Me.btnWeraeSearch.TextColor = System.Drawing.Color.White
+        '
+        'sprWerae
+        '
+        Me.sprWerae.AccessibleDescription = "sprWerae, Sheet1"
+        Me.sprWerae.Font = New System.Drawing.Font("맑은 고딕", 9.0!)
+        Me.sprWerae.Location = New System.Drawing.Point(5, 268)
+        Me.sprWerae.Name = "sprWerae"
+        Me.sprWerae.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprWerae_Sheet1})
+        Me.sprWerae.Size = New System.Drawing.Size(290, 200)
+        Me.sprWerae.TabIndex = 3
+        '
+        'sprWerae_Sheet1
+        '
+        Me.sprWerae_Sheet1.Reset()
+        Me.sprWerae_Sheet1.SheetName = "Sheet1"
+        Me.sprWerae_Sheet1.ColumnCount = 6
+        Me.sprWerae_Sheet1.RowCount = 0
+        Me.sprWerae_Sheet1.RowHeader.ColumnCount = 0
+        Me.sprWerae_Sheet1.Columns.Get(0).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        Me.sprWerae_Sheet1.Columns.Get(0).Label = "차트번호"
+        Me.sprWerae_Sheet1.Columns.Get(0).Locked = True
+        Me.sprWerae_Sheet1.Columns.Get(0).Tag = "차트번호"
+        Me.sprWerae_Sheet1.Columns.Get(0).Width = 70.0!
+        Me.sprWerae_Sheet1.Columns.Get(1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        Me.sprWerae_Sheet1.Columns.Get(1).Label = "수진자"
+        Me.sprWerae_Sheet1.Columns.Get(1).Locked = True
+        Me.sprWerae_Sheet1.Columns.Get(1).Tag = "수진자"
+        Me.sprWerae_Sheet1.Columns.Get(1).Width = 64.0!
+        Me.sprWerae_Sheet1.Columns.Get(2).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        Me.sprWerae_Sheet1.Columns.Get(2).Label = "성"
+        Me.sprWerae_Sheet1.Columns.Get(2).Locked = True
+        Me.sprWerae_Sheet1.Columns.Get(2).Tag = "성"
+        Me.sprWerae_Sheet1.Columns.Get(2).Width = 30.0!
+        Me.sprWerae_Sheet1.Columns.Get(3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        Me.sprWerae_Sheet1.Columns.Get(3).Label = "나이"
+        Me.sprWerae_Sheet1.Columns.Get(3).Locked = True
+        Me.sprWerae_Sheet1.Columns.Get(3).Tag = "나이"
+        Me.sprWerae_Sheet1.Columns.Get(3).Width = 34.0!
+        Me.sprWerae_Sheet1.Columns.Get(4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        Me.sprWerae_Sheet1.Columns.Get(4).Label = "유형"
+        Me.sprWerae_Sheet1.Columns.Get(4).Locked = True
+        Me.sprWerae_Sheet1.Columns.Get(4).Tag = "유형"
+        Me.sprWerae_Sheet1.Columns.Get(4).Width = 40.0!
+        Me.sprWerae_Sheet1.Columns.Get(5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
+        Me.sprWerae_Sheet1.Columns.Get(5).Label = "진료실"
+        Me.sprWerae_Sheet1.Columns.Get(5).Locked = True
+        Me.sprWerae_Sheet1.Columns.Get(5).Tag = "진료실"
+        Me.sprWerae_Sheet1.Columns.Get(5).Width = 50.0!
+        Me.sprWerae_Sheet1.OperationMode = FarPoint.Win.Spread.OperationMode.SingleSelect
+        Me.sprWerae_Sheet1.Rows.Default.Height = 22.0!
+        Me.sprWerae_Sheet1.SelectionUnit = FarPoint.Win.Spread.Model.SelectionUnit.Row
+        '
         'pnlHistory
         '
         Me.pnlHistory.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
@@ -652,9 +725,9 @@ Partial Class frmCommonForm
         Me.pnlHistory.Controls.Add(Me.btnPForm)
         Me.pnlHistory.Controls.Add(Me.sprHistory)
         Me.pnlHistory.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.pnlHistory.Location = New System.Drawing.Point(0, 360)
+        Me.pnlHistory.Location = New System.Drawing.Point(0, 472)
         Me.pnlHistory.Name = "pnlHistory"
-        Me.pnlHistory.Size = New System.Drawing.Size(300, 468)
+        Me.pnlHistory.Size = New System.Drawing.Size(300, 356)
         Me.pnlHistory.TabIndex = 0
         '
         'cmbPformkind
@@ -732,7 +805,7 @@ Partial Class frmCommonForm
         Me.sprHistory.Location = New System.Drawing.Point(5, 90)
         Me.sprHistory.Name = "sprHistory"
         Me.sprHistory.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprHistory_Sheet1})
-        Me.sprHistory.Size = New System.Drawing.Size(290, 370)
+        Me.sprHistory.Size = New System.Drawing.Size(290, 260)
         Me.sprHistory.TabIndex = 0
         '
         'sprHistory_Sheet1
@@ -1007,6 +1080,8 @@ Partial Class frmCommonForm
         CType(Me.dtpPformEymd, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.sprIbwon, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.sprIbwon_Sheet1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sprWerae, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sprWerae_Sheet1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.sprHistory, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.sprHistory_Sheet1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.TabForm, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1069,6 +1144,9 @@ Partial Class frmCommonForm
     Friend WithEvents btnIbwonSearch As DevComponents.DotNetBar.ButtonX
     Friend WithEvents sprIbwon As FarPoint.Win.Spread.FpSpread
     Friend WithEvents sprIbwon_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnWeraeSearch As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents sprWerae As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprWerae_Sheet1 As FarPoint.Win.Spread.SheetView
     Friend WithEvents pnlHistory As DevExpress.XtraEditors.PanelControl
     Friend WithEvents cmbPformkind As DevComponents.DotNetBar.Controls.ComboBoxEx
     Friend WithEvents dtpPformSymd As DevComponents.Editors.DateTimeAdv.DateTimeInput

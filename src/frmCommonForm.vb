@@ -68,6 +68,8 @@ Public Class frmCommonForm
         dtpPformSymd.Value = DateTime.Today.AddDays(-30)
 
         btnIbwonSearch_Click(btnIbwonSearch, Nothing)
+        SetWeraeColumns()
+        btnWeraeSearch_Click(btnWeraeSearch, Nothing)
 
         If Chart <> "" Then
             If Search(Chart, Searchdate, weibgu, Jinchal, Ibymd) = False Then Return False
@@ -270,6 +272,44 @@ GROUP BY it_auto "
         Dim sv As SheetView = sprIbwon.Sheets(0)
         If e.Row < 0 OrElse e.Row >= sv.RowCount Then Return
         Search(CellX(sv, e.Row, "차트번호").Value & "", "", "1", "", Replace(CellX(sv, e.Row, "입원일자").Value & "", "-", ""))
+    End Sub
+
+    ''' <summary>
+    ''' One status column per form code in use (the kinds of cmbPformkind), named by the code:
+    ''' SetFixedFormDataToWe writes each form's latest record into the column of its code.
+    ''' </summary>
+    Private Sub SetWeraeColumns()
+        Dim sv As SheetView = sprWerae.Sheets(0)
+        sv.ColumnCount = 6 + cmbPformkind.Items.Count - 1
+        For ix As Integer = 1 To cmbPformkind.Items.Count - 1
+            Dim code As String = KindCode(cmbPformkind.Items(ix) & "")
+            sv.Columns(5 + ix).Label = code
+            sv.Columns(5 + ix).Tag = code
+            sv.Columns(5 + ix).Width = 44
+            sv.Columns(5 + ix).Locked = True
+            sv.Columns(5 + ix).HorizontalAlignment = CellHorizontalAlignment.Center
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Lists the outpatients received on the write date: of the user's own consulting room when
+    ''' the user is a doctor (the user's jinchal is a doctor code), else of all rooms.
+    ''' </summary>
+    Friend Sub btnWeraeSearch_Click(sender As Object, e As EventArgs) Handles btnWeraeSearch.Click
+        WeListLoad(sprWerae.Sheets(0), mUsrR.ID, dtpWrYmd.Value.ToString("yyyyMMdd"), If(doctorNameSeeks(mUsrR.Jinchal) <> "", mUsrR.Jinchal, ""))
+    End Sub
+
+    ''' <summary>Rows scrolled into view get their form status (rows already filled are skipped).</summary>
+    Private Sub sprWerae_TopChange(sender As Object, e As EventArgs) Handles sprWerae.TopChange
+        SetFixedFormDataToWe(sprWerae.Sheets(0), dtpWrYmd.Value.ToString("yyyyMMdd"))
+    End Sub
+
+    Private Sub sprWerae_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprWerae.CellDoubleClick
+        If e.ColumnHeader Then Return
+        Dim sv As SheetView = sprWerae.Sheets(0)
+        If e.Row < 0 OrElse e.Row >= sv.RowCount Then Return
+        Dim we As WeChartStruct = sv.Cells(e.Row, 0).Tag
+        Search(we.Chart, dtpWrYmd.Value.ToString("yyyyMMdd"), "2", we.jinchal, "")
     End Sub
 
 #End Region

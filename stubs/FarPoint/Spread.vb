@@ -178,6 +178,8 @@ Namespace FarPoint.Win.Spread
         Public Event CellClick As CellClickEventHandler
         Public Event CellDoubleClick As CellClickEventHandler
         Public Event ActiveSheetChanged As EventHandler
+        ''' <summary>The top row in view changed (vertical scroll).</summary>
+        Public Event TopChange As EventHandler
 
         Private ReadOnly _sheets As SheetViewCollection
         Private ReadOnly _view As SpreadView
@@ -216,6 +218,7 @@ Namespace FarPoint.Win.Spread
                                                CommitEdit()
                                                _topRow = _vbar.Value
                                                Invalidate()
+                                               RaiseEvent TopChange(Me, EventArgs.Empty)
                                            End Sub
             AddHandler _hbar.ValueChanged, Sub()
                                                If _updatingBars Then Return
