@@ -428,6 +428,8 @@ Partial Public Class frmCommonForm
         ctl.B1auto.Text = CStr(cf.Auto)
         ctl.YmdTextBox.Text = cf.WriteYmd
         ctl.SprYokchang_ButtonClicked(ctl.SprYokchang, New EditorNotifyEventArgs(Nothing, Nothing, -1, -1))
+        SignShow(cf, ctl.SprYokchang.Sheets(0))
+        PastShow(cf, ctl.SprYokchang.Sheets(0), Sub(k, p) FieldsToLevels(ctl.SprYokchang.Sheets(0), B1Order, p, k))
     End Sub
 
     Private Function FillB2(ByRef cf As CommonformRecord) As Boolean
@@ -443,6 +445,8 @@ Partial Public Class frmCommonForm
         ctl.B2auto.Text = CStr(cf.Auto)
         ctl.B2YMD.Text = cf.WriteYmd
         ctl.SprYokchang2_ButtonClicked(ctl.SprYokchang2, New EditorNotifyEventArgs(Nothing, Nothing, -1, -1))
+        SignShow(cf, ctl.SprYokchang2.Sheets(0))
+        PastShow(cf, ctl.SprYokchang2.Sheets(0), Sub(k, p) FieldsToLevels(ctl.SprYokchang2.Sheets(0), B2Order, p, k))
     End Sub
 
     ''' <summary>Field n is the checked level ("1".."4") of category order(n - 1), "" when none; Score is the 총점 cell.</summary>
@@ -459,11 +463,15 @@ Partial Public Class frmCommonForm
         cf.Score = sv.GetCellFromTag(Nothing, "총점").Value & ""
     End Sub
 
-    Private Shared Sub FieldsToLevels(sv As SheetView, order As String(), cf As CommonformRecord)
+    ''' <summary>
+    ''' Checks the levels of cf in the current column; with past k (1..3) puts each category's
+    ''' level (its score) into the 과거력 column k, one cell spanning the category's rows ("기동력과거력1-k").
+    ''' </summary>
+    Private Shared Sub FieldsToLevels(sv As SheetView, order As String(), cf As CommonformRecord, Optional past As Integer = 0)
         For n As Integer = 1 To order.Length
             For level As Integer = 1 To 4
-                Dim c As Cell = sv.GetCellFromTag(Nothing, order(n - 1) & level)
-                If c IsNot Nothing Then c.Value = (cf.field(n) = CStr(level))
+                Dim c As Cell = sv.GetCellFromTag(Nothing, order(n - 1) & If(past = 0, CStr(level), "과거력" & level & "-" & past))
+                If c IsNot Nothing Then c.Value = If(past = 0, CObj(cf.field(n) = CStr(level)), cf.field(n))
             Next
         Next
     End Sub

@@ -179,10 +179,46 @@ Partial Public Class frmCommonForm
 
     ''' <summary>Evaluator, doctor and the two signatures of a loaded MMSE record.</summary>
     Private Sub MmseSignShow(cf As CommonformRecord, sv As SheetView)
-        sv.GetCellFromTag(Nothing, "평가자").Value = cf.InUser
+        SignShow(cf, sv)
         sv.GetCellFromTag(Nothing, "의사").Value = cf.fftext5
-        SignCellSet(sv.GetCellFromTag(Nothing, "서명"), FFsaves.ffSetSign(cf.Auto, EnumFixedFormSaves.입력))
         SignCellSet(sv.GetCellFromTag(Nothing, "의사서명"), FFsaves.ffSetSign(cf.Auto, EnumFixedFormSaves.의사))
+    End Sub
+
+    ''' <summary>The evaluator (평가자) and the signature (서명) a loaded record was written with.</summary>
+    Private Sub SignShow(cf As CommonformRecord, sv As SheetView)
+        sv.GetCellFromTag(Nothing, "평가자").Value = cf.InUser
+        SignCellSet(sv.GetCellFromTag(Nothing, "서명"), FFsaves.ffSetSign(cf.Auto, EnumFixedFormSaves.입력))
+    End Sub
+
+    ''' <summary>
+    ''' The 과거력 columns k = 1..3 of a loaded record: the latest three live records of its code
+    ''' for the patient written before its date, newest first; a column without one is cleared.
+    ''' Date 과거력k, total 총점{past}k, evaluator 평가자{past}k, signature {sign}{past}k and, on
+    ''' the MMSE sheets, doctor 의사{past}k and 의사서명{past}k where the sheet has the cell;
+    ''' items(k, record) puts the record's marks into column k.
+    ''' </summary>
+    Private Sub PastShow(cf As CommonformRecord, sv As SheetView, items As Action(Of Integer, CommonformRecord), Optional past As String = "과거력", Optional sign As String = "서명")
+        Dim dt As DataTable = ParamSelect(" SELECT * FROM fixedform WHERE ff_chart = @chart AND ff_gubun = @gubun AND ff_ymd < @ymd AND ff_dc <> '1' ORDER BY ff_ymd DESC, ff_time DESC LIMIT 3 ",
+                                          "@chart", cf.Chart, "@gubun", cf.gubun, "@ymd", cf.WriteYmd)
+        Dim put = Sub(tag As String, value As Object)
+                      Dim c As Cell = sv.GetCellFromTag(Nothing, tag)
+                      If c IsNot Nothing Then c.Value = value
+                  End Sub
+        For k As Integer = 1 To 3
+            Dim p As New CommonformRecord
+            ReDim p.field(100)
+            If k <= dt.Rows.Count Then p = New clsCform().cfDataReadFromDR(dt.Rows(k - 1))
+            put("과거력" & k, p.WriteYmd)
+            put("총점" & past & k, p.Score)
+            put("평가자" & past & k, p.InUser)
+            put("의사" & past & k, p.fftext5)
+            Dim signs As New Dictionary(Of String, EnumFixedFormSaves) From {{sign & past & k, EnumFixedFormSaves.입력}, {"의사서명" & past & k, EnumFixedFormSaves.의사}}
+            For Each s In signs
+                Dim c As Cell = sv.GetCellFromTag(Nothing, s.Key)
+                If c IsNot Nothing Then SignCellSet(c, If(p.Auto = 0, Nothing, FFsaves.ffSetSign(p.Auto, s.Value)))
+            Next
+            If items IsNot Nothing Then items(k, p)
+        Next
     End Sub
 
     Private Shared Sub SignCellSet(cell As Cell, sign As Byte())
@@ -229,6 +265,7 @@ Partial Public Class frmCommonForm
         c.MuhakChk = (Val(cf.Score) > count)
         c.AllScoreCalc()
         MmseSignShow(cf, sv)
+        PastShow(cf, sv, Nothing)
         c.D1auto.Text = CStr(cf.Auto)
         c.D1YMD.Text = cf.WriteYmd
     End Sub
@@ -272,6 +309,7 @@ Partial Public Class frmCommonForm
         c.txtJob.Text = cf.field(30)
         c.sprMMSE2_ButtonClicked(c.sprMMSE2, New EditorNotifyEventArgs(Nothing, Nothing, -1, -1))
         MmseSignShow(cf, sv)
+        PastShow(cf, sv, Nothing, "과거", "평가자서명")
         c.D2auto.Text = CStr(cf.Auto)
         c.D2YMD.Text = cf.WriteYmd
     End Sub
@@ -304,6 +342,13 @@ Partial Public Class frmCommonForm
             If cf.field(1) = CStr(stage) Then row = box.Row.Index
         Next
         c.SprGDS_ButtonClicked(c.sprGds, New EditorNotifyEventArgs(Nothing, Nothing, row, 0))
+        SignShow(cf, sv)
+        ' Past k marks the stage of its record (a "V" in the text cell 과거력{stage}-k).
+        PastShow(cf, sv, Sub(k, p)
+                             For stage As Integer = 1 To 7
+                                 sv.GetCellFromTag(Nothing, "과거력" & stage & "-" & k).Value = If(p.field(1) = CStr(stage), "V", Nothing)
+                             Next
+                         End Sub)
         c.E1auto.Text = CStr(cf.Auto)
         c.ymdTextBox.Text = cf.WriteYmd
     End Sub
@@ -342,6 +387,7 @@ Partial Public Class frmCommonForm
             Dim col As Integer = Array.IndexOf(CdrLevels, cf.field(row) & "") + 1
             If col > 0 Then c.SprCDR_CellClick(c.SprCDR, New CellClickEventArgs(Nothing, row, col, 0, 0, MouseButtons.Left, False, False))
         Next
+        SignShow(cf, sv)
         c.F1auto.Text = CStr(cf.Auto)
         c.F1YMD.Text = cf.WriteYmd
     End Sub
