@@ -271,6 +271,21 @@ Partial Public Class frmCommonForm
         ctl.A1_2Auto.Text = CStr(cf.Auto)
         ctl.ymdTextBox.Text = cf.WriteYmd
         ctl.sprNS02_ButtonClicked(ctl.AnswerSpread, New EditorNotifyEventArgs(Nothing, Nothing, -1, 3))
+        Dim sv As SheetView = ctl.AnswerSpread.Sheets(0)
+        SignShow(cf, sv, "A1_2_작성자", "A1_2_서명")
+        ' Past k: its date in the header of column 3 + k and, in each category's cell
+        ' A1_2_{category}과거k (spanning the category's rows), the score of the row it checked.
+        PastShow(cf, sv, Sub(k, p)
+                             sv.ColumnHeader.Cells(0, 3 + k).Value = p.WriteYmd
+                             For Each category In {"나이", "낙상과거력", "활동수준", "지남력", "의사소통", "위험요인", "관련질환", "약물"}
+                                 Dim c As Cell = sv.GetCellFromTag(Nothing, "A1_2_" & category & "과거" & k)
+                                 c.Value = Nothing
+                                 For n As Integer = 1 To A1_2Rows.Length
+                                     Dim row As Integer = A1_2Rows(n - 1)
+                                     If p.field(n) = "1" AndAlso row >= c.Row.Index AndAlso row < c.Row.Index + c.RowSpan Then c.Value = sv.Cells(row, 2).Value
+                                 Next
+                             Next
+                         End Sub, "과거", "A1_2_서명", "A1_2_작성자", "A1_2_합계")
     End Sub
 
     ''' <summary>Field n is "1" when the box in column 3 of rows(n - 1) is checked, else "0".</summary>

@@ -185,19 +185,20 @@ Partial Public Class frmCommonForm
     End Sub
 
     ''' <summary>The evaluator (평가자) and the signature (서명) a loaded record was written with.</summary>
-    Private Sub SignShow(cf As CommonformRecord, sv As SheetView)
-        sv.GetCellFromTag(Nothing, "평가자").Value = cf.InUser
-        SignCellSet(sv.GetCellFromTag(Nothing, "서명"), FFsaves.ffSetSign(cf.Auto, EnumFixedFormSaves.입력))
+    Private Sub SignShow(cf As CommonformRecord, sv As SheetView, Optional evaluator As String = "평가자", Optional sign As String = "서명")
+        sv.GetCellFromTag(Nothing, evaluator).Value = cf.InUser
+        SignCellSet(sv.GetCellFromTag(Nothing, sign), FFsaves.ffSetSign(cf.Auto, EnumFixedFormSaves.입력))
     End Sub
 
     ''' <summary>
     ''' The 과거력 columns k = 1..3 of a loaded record: the latest three live records of its code
     ''' for the patient written before its date, newest first; a column without one is cleared.
-    ''' Date 과거력k, total 총점{past}k, evaluator 평가자{past}k, signature {sign}{past}k and, on
+    ''' Date 과거력k, total {total}{past}k, evaluator {evaluator}{past}k, signature {sign}{past}k and, on
     ''' the MMSE sheets, doctor 의사{past}k and 의사서명{past}k where the sheet has the cell;
     ''' items(k, record) puts the record's marks into column k.
     ''' </summary>
-    Private Sub PastShow(cf As CommonformRecord, sv As SheetView, items As Action(Of Integer, CommonformRecord), Optional past As String = "과거력", Optional sign As String = "서명")
+    Private Sub PastShow(cf As CommonformRecord, sv As SheetView, items As Action(Of Integer, CommonformRecord), Optional past As String = "과거력", Optional sign As String = "서명",
+                         Optional evaluator As String = "평가자", Optional total As String = "총점")
         Dim dt As DataTable = ParamSelect(" SELECT * FROM fixedform WHERE ff_chart = @chart AND ff_gubun = @gubun AND ff_ymd < @ymd AND ff_dc <> '1' ORDER BY ff_ymd DESC, ff_time DESC LIMIT 3 ",
                                           "@chart", cf.Chart, "@gubun", cf.gubun, "@ymd", cf.WriteYmd)
         Dim put = Sub(tag As String, value As Object)
@@ -209,8 +210,8 @@ Partial Public Class frmCommonForm
             ReDim p.field(100)
             If k <= dt.Rows.Count Then p = New clsCform().cfDataReadFromDR(dt.Rows(k - 1))
             put("과거력" & k, p.WriteYmd)
-            put("총점" & past & k, p.Score)
-            put("평가자" & past & k, p.InUser)
+            put(total & past & k, p.Score)
+            put(evaluator & past & k, p.InUser)
             put("의사" & past & k, p.fftext5)
             Dim signs As New Dictionary(Of String, EnumFixedFormSaves) From {{sign & past & k, EnumFixedFormSaves.입력}, {"의사서명" & past & k, EnumFixedFormSaves.의사}}
             For Each s In signs
@@ -224,6 +225,8 @@ Partial Public Class frmCommonForm
     Private Shared Sub SignCellSet(cell As Cell, sign As Byte())
         cell.Value = Nothing
         If sign Is Nothing OrElse sign.Length = 0 Then Return
+        ' The A1_2 sheet's signature cells are text cells: they take the image type the printout gives them.
+        If Not TypeOf cell.CellType Is ImageCellType Then cell.CellType = New ImageCellType With {.Style = FarPoint.Win.RenderStyle.StretchAndScale}
         Try
             cell.Value = ImgLoad(GZipUtils.Decompress(sign))
         Catch ex As Exception
@@ -388,6 +391,7 @@ Partial Public Class frmCommonForm
             If col > 0 Then c.SprCDR_CellClick(c.SprCDR, New CellClickEventArgs(Nothing, row, col, 0, 0, MouseButtons.Left, False, False))
         Next
         SignShow(cf, sv)
+        PastShow(cf, sv, Nothing)
         c.F1auto.Text = CStr(cf.Auto)
         c.F1YMD.Text = cf.WriteYmd
     End Sub
