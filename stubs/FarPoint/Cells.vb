@@ -246,12 +246,15 @@ Namespace FarPoint.Win.Spread
         End Function
     End Class
 
-    ''' <summary>One row, a range of rows (setters apply to each), or the default row.</summary>
-    Public Class Row
+    ''' <summary>
+    ''' What a row and a column have alike: one line, a range of lines (setters apply to each), or
+    ''' the default line.
+    ''' </summary>
+    Public MustInherit Class RowOrColumn
         Friend ReadOnly Store As LineStore
-        Private ReadOnly _first As Integer
-        Private ReadOnly _last As Integer
-        Private ReadOnly _isDefault As Boolean
+        Protected ReadOnly _first As Integer
+        Protected ReadOnly _last As Integer
+        Protected ReadOnly _isDefault As Boolean
 
         Friend Sub New(store As LineStore, first As Integer, last As Integer, Optional isDefault As Boolean = False)
             Me.Store = store
@@ -266,12 +269,12 @@ Namespace FarPoint.Win.Spread
             End Get
         End Property
 
-        Private Function Peek() As LineData
+        Friend Function Peek() As LineData
             If _isDefault Then Return Store.DefaultLine
             Return Store.Peek(_first)
         End Function
 
-        Private Sub Apply(setter As Action(Of LineData))
+        Friend Sub Apply(setter As Action(Of LineData))
             If _isDefault Then
                 setter(Store.DefaultLine)
             Else
@@ -281,18 +284,6 @@ Namespace FarPoint.Win.Spread
             End If
             Store.Sheet.Changed()
         End Sub
-
-        Public Property Height As Single
-            Get
-                If _isDefault Then Return Store.DefaultLine.Size.GetValueOrDefault(20)
-                Dim d = Peek()
-                If d IsNot Nothing AndAlso d.Size.HasValue Then Return d.Size.Value
-                Return Store.DefaultLine.Size.GetValueOrDefault(20)
-            End Get
-            Set(value As Single)
-                Apply(Sub(d) d.Size = value)
-            End Set
-        End Property
 
         Public Property Visible As Boolean
             Get
@@ -425,40 +416,33 @@ Namespace FarPoint.Win.Spread
         End Property
     End Class
 
-    ''' <summary>One column, a range of columns (setters apply to each), or the default column.</summary>
-    Public Class Column
-        Friend ReadOnly Store As LineStore
-        Private ReadOnly _first As Integer
-        Private ReadOnly _last As Integer
-        Private ReadOnly _isDefault As Boolean
+    ''' <summary>One row, a range of rows (setters apply to each), or the default row.</summary>
+    Public Class Row
+        Inherits RowOrColumn
 
         Friend Sub New(store As LineStore, first As Integer, last As Integer, Optional isDefault As Boolean = False)
-            Me.Store = store
-            _first = first
-            _last = last
-            _isDefault = isDefault
+            MyBase.New(store, first, last, isDefault)
         End Sub
 
-        Public ReadOnly Property Index As Integer
+        Public Property Height As Single
             Get
-                Return _first
+                If _isDefault Then Return Store.DefaultLine.Size.GetValueOrDefault(20)
+                Dim d = Peek()
+                If d IsNot Nothing AndAlso d.Size.HasValue Then Return d.Size.Value
+                Return Store.DefaultLine.Size.GetValueOrDefault(20)
             End Get
+            Set(value As Single)
+                Apply(Sub(d) d.Size = value)
+            End Set
         End Property
+    End Class
 
-        Private Function Peek() As LineData
-            If _isDefault Then Return Store.DefaultLine
-            Return Store.Peek(_first)
-        End Function
+    ''' <summary>One column, a range of columns (setters apply to each), or the default column.</summary>
+    Public Class Column
+        Inherits RowOrColumn
 
-        Private Sub Apply(setter As Action(Of LineData))
-            If _isDefault Then
-                setter(Store.DefaultLine)
-            Else
-                For i = _first To _last
-                    setter(Store.Ensure(i))
-                Next
-            End If
-            Store.Sheet.Changed()
+        Friend Sub New(store As LineStore, first As Integer, last As Integer, Optional isDefault As Boolean = False)
+            MyBase.New(store, first, last, isDefault)
         End Sub
 
         Public Property Width As Single
@@ -478,116 +462,6 @@ Namespace FarPoint.Win.Spread
             Return Store.Sheet.PreferredColumnWidth(_first)
         End Function
 
-        Public Property Visible As Boolean
-            Get
-                Dim d = Peek()
-                Return d Is Nothing OrElse d.Visible
-            End Get
-            Set(value As Boolean)
-                Apply(Sub(d) d.Visible = value)
-            End Set
-        End Property
-
-        Public Property Tag As Object
-            Get
-                Dim d = Peek()
-                Return If(d Is Nothing, Nothing, d.Tag)
-            End Get
-            Set(value As Object)
-                Apply(Sub(d) d.Tag = value)
-            End Set
-        End Property
-
-        Public Property Label As String
-            Get
-                Dim d = Peek()
-                Return If(d Is Nothing, Nothing, d.Label)
-            End Get
-            Set(value As String)
-                Apply(Sub(d) d.Label = value)
-            End Set
-        End Property
-
-        Public Property CellType As BaseCellType
-            Get
-                Dim d = Peek()
-                Return If(d Is Nothing, Nothing, d.CellType)
-            End Get
-            Set(value As BaseCellType)
-                Apply(Sub(d) d.CellType = value)
-            End Set
-        End Property
-
-        Public Property Locked As Boolean
-            Get
-                Dim d = Peek()
-                Return d IsNot Nothing AndAlso d.Locked.GetValueOrDefault
-            End Get
-            Set(value As Boolean)
-                Apply(Sub(d) d.Locked = value)
-            End Set
-        End Property
-
-        Public Property Font As Font
-            Get
-                Dim d = Peek()
-                Return If(d Is Nothing, Nothing, d.Font)
-            End Get
-            Set(value As Font)
-                Apply(Sub(d) d.Font = value)
-            End Set
-        End Property
-
-        Public Property ForeColor As Color
-            Get
-                Dim d = Peek()
-                Return If(d Is Nothing, Color.Empty, d.ForeColor.GetValueOrDefault)
-            End Get
-            Set(value As Color)
-                Apply(Sub(d) d.ForeColor = value)
-            End Set
-        End Property
-
-        Public Property BackColor As Color
-            Get
-                Dim d = Peek()
-                Return If(d Is Nothing, Color.Empty, d.BackColor.GetValueOrDefault)
-            End Get
-            Set(value As Color)
-                Apply(Sub(d) d.BackColor = value)
-            End Set
-        End Property
-
-        Public Property HorizontalAlignment As CellHorizontalAlignment
-            Get
-                Dim d = Peek()
-                Return If(d Is Nothing, CellHorizontalAlignment.General, d.HAlign.GetValueOrDefault)
-            End Get
-            Set(value As CellHorizontalAlignment)
-                Apply(Sub(d) d.HAlign = value)
-            End Set
-        End Property
-
-        Public Property VerticalAlignment As CellVerticalAlignment
-            Get
-                Dim d = Peek()
-                Return If(d Is Nothing, CellVerticalAlignment.General, d.VAlign.GetValueOrDefault)
-            End Get
-            Set(value As CellVerticalAlignment)
-                Apply(Sub(d) d.VAlign = value)
-            End Set
-        End Property
-
-        Public Property Border As FarPoint.Win.ComplexBorder
-            Get
-                Dim d = Peek()
-                Return If(d Is Nothing, Nothing, TryCast(d.Border, FarPoint.Win.ComplexBorder))
-            End Get
-            Set(value As FarPoint.Win.ComplexBorder)
-                Apply(Sub(d) d.Border = value)
-            End Set
-        End Property
-
         Public Property PageBreak As Boolean
             Get
                 Dim d = Peek()
@@ -595,26 +469,6 @@ Namespace FarPoint.Win.Spread
             End Get
             Set(value As Boolean)
                 Apply(Sub(d) d.PageBreak = value)
-            End Set
-        End Property
-
-        Public Property Resizable As Boolean
-            Get
-                Dim d = Peek()
-                Return d Is Nothing OrElse d.Resizable
-            End Get
-            Set(value As Boolean)
-                Apply(Sub(d) d.Resizable = value)
-            End Set
-        End Property
-
-        Public Property VisualStyles As FarPoint.Win.VisualStyles
-            Get
-                Dim d = Peek()
-                Return If(d Is Nothing, FarPoint.Win.VisualStyles.Auto, d.VisualStyles)
-            End Get
-            Set(value As FarPoint.Win.VisualStyles)
-                Apply(Sub(d) d.VisualStyles = value)
             End Set
         End Property
     End Class
