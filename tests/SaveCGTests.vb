@@ -9,19 +9,8 @@ Public Class SaveCGTests
     Private Const Ymd As String = "20320315"
 
     Private Shared Function Open(user As pelnodexVarSetup.clsVarSetup.userRecord, tab As String, chart As String) As frmCommonForm
-        Assert.True(New clsCform().CommonFormOpen(user, tab, chart, "", Ymd))
-        Dim main = TestHost.OpenForm(Of frmCommonForm)()
-        main.Controls.Find("chkPformAll", True).Cast(Of CheckBox)().Single().Checked = True
-        main.GetType().GetMethod("btnPForm_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {Nothing, EventArgs.Empty})
-        Return main
+        Return OpenMain(user, tab, chart, Ymd)
     End Function
-
-    ' Picks the history row of record auto, as a double-click does.
-    Private Shared Sub PickHistory(main As frmCommonForm, auto As Integer)
-        Dim sv = main.Controls.Find("sprHistory", True).Cast(Of FpSpread)().Single().Sheets(0)
-        Dim row = Enumerable.Range(0, sv.RowCount).Single(Function(r) CInt(sv.Cells(r, sv.Columns("auto").Index).Value) = auto)
-        main.GetType().GetMethod("SprHistoryChoiceForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {row, 1, 0})
-    End Sub
 
     Private Shared Function Rows(chart As String, code As String, Optional live As Boolean = True) As DataTable
         Return My_SELECT(myCon, String.Format("SELECT * FROM fixedform LEFT JOIN fixedformsign ON ffs_ffauto = ff_auto WHERE ff_chart = '{0}' AND ff_ymd = '{1}' AND ff_gubun = '{2}'{3}",

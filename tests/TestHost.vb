@@ -64,4 +64,20 @@ Public Module TestHost
         Return Application.OpenForms.OfType(Of T)().LastOrDefault()
     End Function
 
+    ''' <summary>The main screen opened as the host does on tab, chart and date, with the whole history listed.</summary>
+    Public Function OpenMain(user As userRecord, tab As String, chart As String, ymd As String) As calviNo.frmCommonForm
+        Assert.True(New calviNo.clsCform().CommonFormOpen(user, tab, chart, "", ymd))
+        Dim main = OpenForm(Of calviNo.frmCommonForm)()
+        main.Controls.Find("chkPformAll", True).Cast(Of CheckBox)().Single().Checked = True
+        main.GetType().GetMethod("btnPForm_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {Nothing, EventArgs.Empty})
+        Return main
+    End Function
+
+    ''' <summary>Picks the history row of record auto, as a double-click does.</summary>
+    Public Sub PickHistory(main As calviNo.frmCommonForm, auto As Integer)
+        Dim sv = main.Controls.Find("sprHistory", True).Cast(Of FarPoint.Win.Spread.FpSpread)().Single().Sheets(0)
+        Dim row = Enumerable.Range(0, sv.RowCount).Single(Function(r) CInt(sv.Cells(r, sv.Columns("auto").Index).Value) = auto)
+        main.GetType().GetMethod("SprHistoryChoiceForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {row, 1, 0})
+    End Sub
+
 End Module
