@@ -365,6 +365,7 @@ Partial Public Class frmAdd
                 ' ITB and Auto must be set on CommonForm before the saves, because both calls read
                 ' them from it.
                 CommonForm.ITB = ImageComp(SignImg)
+                CommonForm.DcUser = UserRecord.Name
                 CommonForm.Auto = ITBAutoNum
                 ' The Integer auto number is stored as text because deleteList is a List(Of
                 ' String).
@@ -499,6 +500,7 @@ Partial Public Class frmAdd
             ' A Tag of 0 means the column has no stored record, so there is nothing to delete.
             If itbAuto = 0 Then Exit Sub
             CommonForm.ITB = ImageComp(SignImg)
+            CommonForm.DcUser = UserRecord.Name
             CommonForm.Auto = itbAuto
             deleteList.Add(CommonForm.Auto)
             FFsaves.ffSaves(CommonForm, itbAuto, EnumFixedFormSaves.삭제, "", "")
@@ -543,6 +545,7 @@ Partial Public Class frmAdd
                 If itbAuto = 0 Then Exit Sub
                 deleteList.Add(itbAuto)
                 CommonForm.ITB = ImageComp(SignImg)
+                CommonForm.DcUser = UserRecord.Name
                 CommonForm.Auto = itbAuto
 
                 FFsaves.ffSaves(CommonForm, itbAuto, EnumFixedFormSaves.삭제, "", "")

@@ -231,6 +231,11 @@ EditSave:
     End Function
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        Dim auth As String = _CfAuthController.CFAuthChk(UserRecord.ID, FormCode)
+        If auth <> "1" AndAlso auth <> "4" Then
+            Msg("저장 권한이 없습니다.", MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End If
         If SaveForm(SavedAuto) = 0 Then Exit Sub
         Msg("저장되었습니다.", MessageBoxButtons.OK, 1, "")
         btnReset_Click(sender, e)

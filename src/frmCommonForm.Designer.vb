@@ -156,7 +156,7 @@ Partial Class frmCommonForm
         Me.pnlTop.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnlTop.Location = New System.Drawing.Point(0, 0)
         Me.pnlTop.Name = "pnlTop"
-        Me.pnlTop.Size = New System.Drawing.Size(1440, 72)
+        Me.pnlTop.Size = New System.Drawing.Size(1440, 90)
         Me.pnlTop.TabIndex = 0
         '
         'LabelX1
@@ -346,7 +346,7 @@ Partial Class frmCommonForm
         Me.lblScoreAll.ForeColor = System.Drawing.Color.Red
         Me.lblScoreAll.Location = New System.Drawing.Point(8, 38)
         Me.lblScoreAll.Name = "lblScoreAll"
-        Me.lblScoreAll.Size = New System.Drawing.Size(420, 28)
+        Me.lblScoreAll.Size = New System.Drawing.Size(420, 48)
         Me.lblScoreAll.TabIndex = 0
         '
         'pnlPainScore
@@ -554,9 +554,9 @@ Partial Class frmCommonForm
         Me.pnlLeft.Controls.Add(Me.pnlHistory)
         Me.pnlLeft.Controls.Add(Me.pnlIbwon)
         Me.pnlLeft.Dock = System.Windows.Forms.DockStyle.Left
-        Me.pnlLeft.Location = New System.Drawing.Point(0, 72)
+        Me.pnlLeft.Location = New System.Drawing.Point(0, 90)
         Me.pnlLeft.Name = "pnlLeft"
-        Me.pnlLeft.Size = New System.Drawing.Size(300, 828)
+        Me.pnlLeft.Size = New System.Drawing.Size(300, 810)
         Me.pnlLeft.TabIndex = 0
         '
         'pnlIbwon
@@ -727,7 +727,7 @@ Partial Class frmCommonForm
         Me.pnlHistory.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlHistory.Location = New System.Drawing.Point(0, 472)
         Me.pnlHistory.Name = "pnlHistory"
-        Me.pnlHistory.Size = New System.Drawing.Size(300, 356)
+        Me.pnlHistory.Size = New System.Drawing.Size(300, 338)
         Me.pnlHistory.TabIndex = 0
         '
         'cmbPformkind
@@ -805,7 +805,7 @@ Partial Class frmCommonForm
         Me.sprHistory.Location = New System.Drawing.Point(5, 90)
         Me.sprHistory.Name = "sprHistory"
         Me.sprHistory.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprHistory_Sheet1})
-        Me.sprHistory.Size = New System.Drawing.Size(290, 260)
+        Me.sprHistory.Size = New System.Drawing.Size(290, 242)
         Me.sprHistory.TabIndex = 0
         '
         'sprHistory_Sheet1
@@ -884,11 +884,11 @@ Partial Class frmCommonForm
         Me.TabForm.Controls.Add(Me.tcp7)
         Me.TabForm.Controls.Add(Me.tcp8)
         Me.TabForm.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.TabForm.Location = New System.Drawing.Point(300, 72)
+        Me.TabForm.Location = New System.Drawing.Point(300, 90)
         Me.TabForm.Name = "TabForm"
         Me.TabForm.SelectedTabFont = New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Bold)
         Me.TabForm.SelectedTabIndex = 0
-        Me.TabForm.Size = New System.Drawing.Size(1140, 828)
+        Me.TabForm.Size = New System.Drawing.Size(1140, 810)
         Me.TabForm.TabIndex = 2
         Me.TabForm.TabLayoutType = DevComponents.DotNetBar.eTabLayoutType.FixedWithNavigationBox
         Me.TabForm.Tabs.Add(Me.tci1)
@@ -908,7 +908,7 @@ Partial Class frmCommonForm
         Me.tcp1.Location = New System.Drawing.Point(0, 26)
         Me.tcp1.Name = "tcp1"
         Me.tcp1.Padding = New System.Windows.Forms.Padding(1)
-        Me.tcp1.Size = New System.Drawing.Size(1140, 802)
+        Me.tcp1.Size = New System.Drawing.Size(1140, 784)
         Me.tcp1.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
         Me.tcp1.Style.GradientAngle = 90
         Me.tcp1.TabIndex = 1
@@ -928,7 +928,7 @@ Partial Class frmCommonForm
         Me.tcp2.Location = New System.Drawing.Point(0, 26)
         Me.tcp2.Name = "tcp2"
         Me.tcp2.Padding = New System.Windows.Forms.Padding(1)
-        Me.tcp2.Size = New System.Drawing.Size(1140, 802)
+        Me.tcp2.Size = New System.Drawing.Size(1140, 784)
         Me.tcp2.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
         Me.tcp2.Style.GradientAngle = 90
         Me.tcp2.TabIndex = 2
@@ -948,7 +948,7 @@ Partial Class frmCommonForm
         Me.tcp3.Location = New System.Drawing.Point(0, 26)
         Me.tcp3.Name = "tcp3"
         Me.tcp3.Padding = New System.Windows.Forms.Padding(1)
-        Me.tcp3.Size = New System.Drawing.Size(1140, 802)
+        Me.tcp3.Size = New System.Drawing.Size(1140, 784)
         Me.tcp3.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
         Me.tcp3.Style.GradientAngle = 90
         Me.tcp3.TabIndex = 3
@@ -968,7 +968,7 @@ Partial Class frmCommonForm
         Me.tcp4.Location = New System.Drawing.Point(0, 26)
         Me.tcp4.Name = "tcp4"
         Me.tcp4.Padding = New System.Windows.Forms.Padding(1)
-        Me.tcp4.Size = New System.Drawing.Size(1140, 802)
+        Me.tcp4.Size = New System.Drawing.Size(1140, 784)
         Me.tcp4.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
         Me.tcp4.Style.GradientAngle = 90
         Me.tcp4.TabIndex = 4
@@ -988,7 +988,7 @@ Partial Class frmCommonForm
         Me.tcp5.Location = New System.Drawing.Point(0, 26)
         Me.tcp5.Name = "tcp5"
         Me.tcp5.Padding = New System.Windows.Forms.Padding(1)
-        Me.tcp5.Size = New System.Drawing.Size(1140, 802)
+        Me.tcp5.Size = New System.Drawing.Size(1140, 784)
         Me.tcp5.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
         Me.tcp5.Style.GradientAngle = 90
         Me.tcp5.TabIndex = 5
@@ -1008,7 +1008,7 @@ Partial Class frmCommonForm
         Me.tcp6.Location = New System.Drawing.Point(0, 26)
         Me.tcp6.Name = "tcp6"
         Me.tcp6.Padding = New System.Windows.Forms.Padding(1)
-        Me.tcp6.Size = New System.Drawing.Size(1140, 802)
+        Me.tcp6.Size = New System.Drawing.Size(1140, 784)
         Me.tcp6.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
         Me.tcp6.Style.GradientAngle = 90
         Me.tcp6.TabIndex = 6
@@ -1028,7 +1028,7 @@ Partial Class frmCommonForm
         Me.tcp7.Location = New System.Drawing.Point(0, 26)
         Me.tcp7.Name = "tcp7"
         Me.tcp7.Padding = New System.Windows.Forms.Padding(1)
-        Me.tcp7.Size = New System.Drawing.Size(1140, 802)
+        Me.tcp7.Size = New System.Drawing.Size(1140, 784)
         Me.tcp7.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
         Me.tcp7.Style.GradientAngle = 90
         Me.tcp7.TabIndex = 7
@@ -1048,7 +1048,7 @@ Partial Class frmCommonForm
         Me.tcp8.Location = New System.Drawing.Point(0, 26)
         Me.tcp8.Name = "tcp8"
         Me.tcp8.Padding = New System.Windows.Forms.Padding(1)
-        Me.tcp8.Size = New System.Drawing.Size(1140, 802)
+        Me.tcp8.Size = New System.Drawing.Size(1140, 784)
         Me.tcp8.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
         Me.tcp8.Style.GradientAngle = 90
         Me.tcp8.TabIndex = 8

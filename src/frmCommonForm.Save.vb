@@ -237,6 +237,8 @@ Partial Public Class frmCommonForm
 
     ''' <summary>sprMFS column 3 rows of the 14 MFS answers 1A,1B,2A,2B,3A,3B,3C,4A,4B,5A,5B,5C,6A,6B (fields 1–14).</summary>
     Private Shared ReadOnly A1Rows As Integer() = {0, 1, 3, 4, 6, 7, 8, 10, 11, 13, 14, 15, 17, 18}
+    ''' <summary>sprMFS first rows of the six items (1 과거 낙상 경험 .. 6 의식 / 정신상태).</summary>
+    Private Shared ReadOnly A1Items As Integer() = {0, 3, 6, 10, 13, 17}
     ''' <summary>sprNS02 column 3 rows of the 33 boxes A1–A4, B1–B4, C1–C4, D1–D5, E1–E4, F1–F4, G1–G4, H1–H4 (fields 1–33).</summary>
     Private Shared ReadOnly A1_2Rows As Integer() = {0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 11, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22,
                                                      24, 25, 26, 27, 30, 31, 32, 33, 36, 37, 38, 39}
@@ -255,6 +257,25 @@ Partial Public Class frmCommonForm
         ctl.A1Auto.Text = CStr(cf.Auto)
         ctl.A1YMD.Text = cf.WriteYmd
         ctl.sprMFS_ButtonClicked(ctl.sprMFS, New EditorNotifyEventArgs(Nothing, Nothing, -1, 3))
+        ' The sheet's cells have no tags: rows 20 평가자, 21 서 명, 22 총 점; past k in column 3 + k,
+        ' one cell per item spanning its rows from A1Items.
+        Dim sv As SheetView = ctl.sprMFS.Sheets(0)
+        sv.Cells(20, 3).Value = cf.InUser
+        SignCellSet(sv.Cells(21, 3), FFsaves.ffSetSign(cf.Auto, EnumFixedFormSaves.입력))
+        PastShow(cf, sv, Sub(k, p)
+                             sv.ColumnHeader.Cells(0, 3 + k).Value = p.WriteYmd
+                             sv.Cells(20, 3 + k).Value = p.InUser
+                             SignCellSet(sv.Cells(21, 3 + k), If(p.Auto = 0, Nothing, FFsaves.ffSetSign(p.Auto, EnumFixedFormSaves.입력)))
+                             sv.Cells(22, 3 + k).Value = p.Score
+                             For Each item In A1Items
+                                 Dim c As Cell = sv.Cells(item, 3 + k)
+                                 c.Value = Nothing
+                                 For n As Integer = 1 To A1Rows.Length
+                                     Dim row As Integer = A1Rows(n - 1)
+                                     If p.field(n) = "1" AndAlso row >= item AndAlso row < item + c.RowSpan Then c.Value = sv.Cells(row, 2).Value
+                                 Next
+                             Next
+                         End Sub)
     End Sub
 
     Private Function FillA1_2(ByRef cf As CommonformRecord) As Boolean

@@ -165,8 +165,8 @@ Public Class frmCommonForm
     ''' <summary>
     ''' Loads the patient header for Chart. For an inpatient (weibgu "1") the admission on Ibymd,
     ''' or the latest one, gives admission date and time, room, clinic and type. A non-empty
-    ''' Jinchal overrides the clinic and Searchdate (yyyyMMdd) sets the write date. Then the history
-    ''' is refreshed. Returns False when wj has no such chart.
+    ''' Jinchal overrides the clinic and Searchdate (yyyyMMdd) sets the write date. Then the tabs
+    ''' start over and the history is refreshed. Returns False when wj has no such chart.
     ''' </summary>
     Public Function Search(Chart As String, Searchdate As String, weibgu As String, Jinchal As String, Ibymd As String) As Boolean
         Dim suname As String = "", sex As String = "", age As String = ""
@@ -225,8 +225,10 @@ ORDER BY it_ibymd DESC LIMIT 1 "
         txtIbymd.Text = If(cf.Ibymd <> "", Strings.Left(cf.Ibymd, 4) & "-" & Mid(cf.Ibymd, 5, 2) & "-" & Mid(cf.Ibymd, 7, 2), "")
         If Searchdate <> "" Then dtpWrYmd.Value = YmdToDate(Searchdate)
 
-        ' The G1 control picks its child or adult sheet by txtAge.
-        If TabControls.ContainsKey("tci8") Then CType(TabControls("tci8"), PneumoniaSeverityForm).SpreadSet()
+        ' A new patient starts every tab over, with no record or score of the one before; the G1
+        ' control then picks its child or adult sheet by txtAge when it loads.
+        lblScoreVas.Text = "" : lblScoreFPS.Text = "" : lblScoreFLACC.Text = ""
+        TabControlsReload()
 
         btnPForm_Click(btnPForm, Nothing)
         Return True

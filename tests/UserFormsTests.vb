@@ -54,8 +54,10 @@ Public Class UserFormsTests
         Return Scalar("SELECT mff_code FROM makefixform WHERE mff_name = @p0 LIMIT 1", name) & ""
     End Function
 
-    ' Opens frmAdd as the host does (clsCform.AddFormFlow) on the write date Ymd.
-    Private Shared Function OpenAdd(user As pelnodexVarSetup.clsVarSetup.userRecord, name As String, code As String) As frmAdd
+    ' Opens frmAdd as the host does (clsCform.AddFormFlow) on the write date Ymd, the user holding
+    ' all rights on the form unless granted is False.
+    Private Shared Function OpenAdd(user As pelnodexVarSetup.clsVarSetup.userRecord, name As String, code As String, Optional granted As Boolean = True) As frmAdd
+        If granted Then Scalar("REPLACE INTO fixedformauth (ffa_id, ffa_formcode, ffa_auth) VALUES (@p0, @p1, '1')", user.ID, code)
         Call New clsCform().AddFormFlow(user, Chart, name, code, "", Ymd)
         Return Application.OpenForms.OfType(Of frmAdd)().Single()
     End Function
@@ -72,7 +74,7 @@ Public Class UserFormsTests
     Private Shared Sub Drop(code As String)
         Scalar("DELETE FROM fixedformsign WHERE ffs_ffauto IN (SELECT ff_auto FROM fixedform WHERE ff_gubun = @p0);
                 DELETE FROM fixedform WHERE ff_gubun = @p0; DELETE FROM mffcombo WHERE mc_num IN (SELECT mff_combolist FROM makefixform WHERE mff_code = @p0);
-                DELETE FROM makefixform WHERE mff_code = @p0", code)
+                DELETE FROM makefixform WHERE mff_code = @p0; DELETE FROM fixedformauth WHERE ffa_formcode = @p0", code)
     End Sub
 
     <Fact>
@@ -95,24 +97,36 @@ Public Class UserFormsTests
             Dim sv As SheetView = DirectCast(Ctl(frm, "spr"), FpSpread).Sheets(0)
             Assert.Equal({"36.5", "True", "기면"}, {CellX(sv, 2, scol).Value & "", CellX(sv, 3, scol).Value & "", CellX(sv, 4, scol).Value & ""})
             frm.Close()
+
+            ' The next day a one-time form lists the record in a column tagged with its ff_auto (right-click → 삭제).
+            Call New clsCform().AddFormFlow(user, Chart, name, code, "", "20310116")
+            frm = Application.OpenForms.OfType(Of frmAdd)().Single()
+            sv = DirectCast(Ctl(frm, "spr"), FpSpread).Sheets(0)
+            sv.SetActiveCell(1, Enumerable.Range(0, sv.ColumnCount).Single(Function(c) CellX(sv, 1, c).Tag?.ToString() = auto.ToString()))
+            Raise(frm, "삭제ToolStripMenuItem2_Click")
+            frm.Close()
+            Assert.Equal(user.Name, Scalar("SELECT ff_dcuser FROM fixedform WHERE ff_auto = @p0 AND ff_dc = '1'", auto))
         Finally
             Drop(code)
         End Try
     End Sub
 
-    ' nurse1 has no signature in member.user_sign, so frmAdd gets no SignImg.
-    <Fact>
-    Public Sub SaveWithoutSignatureIsRefused()
-        Dim user = TestHost.Start("nurse1")
+    ' Saving needs the insert right on the form, as on the main screen, and a signature: nurse1
+    ' has none in member.user_sign, so frmAdd gets no SignImg.
+    <Theory>
+    <InlineData("admin", False, "저장 권한이 없습니다.")>
+    <InlineData("nurse1", True, "사인이 입력되지 않았습니다!!")>
+    Public Sub SaveIsRefused(userId As String, granted As Boolean, refusal As String)
+        Dim user = TestHost.Start(userId)
         Dim name As String = "UF" & DateTime.Now.Ticks
         Dim code As String = DefineForm(user, name)
         Try
-            Dim frm As frmAdd = OpenAdd(user, name, code)
+            Dim frm As frmAdd = OpenAdd(user, name, code, granted)
             Dim scol As Integer = frm.GetType().GetField("Scol", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
             Fill(frm, DirectCast(Ctl(frm, "spr"), FpSpread).Sheets(0), scol)
             frm.btnSave.PerformClick()
             frm.Close()
-            Assert.Contains("사인이 입력되지 않았습니다!!", TestHost.Messages)
+            Assert.Contains(refusal, TestHost.Messages)
             Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM fixedform WHERE ff_gubun = @p0", code)))
         Finally
             Drop(code)

@@ -38,9 +38,15 @@ Module Program
         modCommon.WSREC.JinryoDir = db
         modCommon.WSREC.MisDir = db
 
-        ' The host runs the signature conversion once on a database that has no fixedformsign yet:
-        ' it creates that table, which saving and printing use.
-        If entry <> "Conv" AndAlso Not modCommon.TableExist(modCommon.myCon, "", db, "fixedformsign", False) Then clsCform.Conv()
+        ' A host with the module installed has the user-form table (frmFixFormCreate makes it), which
+        ' the write list and the permissions read.
+        If Not modCommon.TableExist(modCommon.myCon, "", db, "makefixform", False) Then modCommon.TableCreate(modCommon.myCon, "", db, "makefixform")
+        ' The host runs the signature conversion once where it can: fixedform there, fixedformsign
+        ' (which saving and printing use) not yet. It checks again after the entry, which may have
+        ' made the module's tables on a new database.
+        Dim convNeeded = Function() entry <> "Conv" AndAlso modCommon.TableExist(modCommon.myCon, "", db, "fixedform", False) AndAlso
+                                    Not modCommon.TableExist(modCommon.myCon, "", db, "fixedformsign", False)
+        If convNeeded() Then clsCform.Conv()
 
         Dim cf As New clsCform
         Select Case entry
@@ -57,13 +63,17 @@ Module Program
             Case "FixedFormAuthOpen"
                 cf.FixedFormAuthOpen(ReadUser(arg(1)))
             Case "CFormLoad"
-                ShowRecord(cf, CInt(Val(arg(1))))
+                If Not ShowRecord(cf, CInt(Val(arg(1)))) Then
+                    Console.Error.WriteLine("CFormLoad: no fixedform row " & arg(1))
+                    Return 1
+                End If
             Case "Conv"
                 Console.WriteLine("Conv: " & clsCform.Conv())
             Case Else
                 Console.Error.WriteLine(Usage)
                 Return 2
         End Select
+        If convNeeded() Then clsCform.Conv()
 
         If Application.OpenForms.Count > 0 Then Application.Run(New UntilFormsClose())
         modCommon.myCon.Close()
@@ -90,8 +100,8 @@ Module Program
         End Using
     End Function
 
-    ''' <summary>Renders the saved record ff_auto through CFormLoad and shows the spread in a window.</summary>
-    Private Sub ShowRecord(cf As clsCform, auto As Integer)
+    ''' <summary>Renders the saved record ff_auto through CFormLoad and shows the spread in a window; False when there is no such record.</summary>
+    Private Function ShowRecord(cf As clsCform, auto As Integer) As Boolean
         Dim dt As New DataTable
         Using cmd As New MySqlCommand("SELECT fixedform.*, wj_suname, wj_sex, wj_birthday FROM fixedform LEFT JOIN wj ON wj_chart = ff_chart WHERE ff_auto = @auto", modCommon.myCon)
             cmd.Parameters.AddWithValue("@auto", auto)
@@ -99,7 +109,7 @@ Module Program
                 da.Fill(dt)
             End Using
         End Using
-        If dt.Rows.Count = 0 Then Throw New ArgumentException("no fixedform row " & auto)
+        If dt.Rows.Count = 0 Then Return False
 
         Dim dr As DataRow = dt.Rows(0)
         ' cfDataReadFromDR leaves a signature Nothing only when its column is absent.
@@ -119,7 +129,8 @@ Module Program
         Dim frm As New Form With {.Text = String.Format("{0} {1} {2} ({3})", rec.gubun, rec.Chart, rec.SuName, rec.WriteYmd), .Width = 900, .Height = 1000}
         frm.Controls.Add(spr)
         frm.Show()
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>Message loop that ends when no form of the application is open any more.</summary>
     Private Class UntilFormsClose
