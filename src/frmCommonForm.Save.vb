@@ -268,12 +268,7 @@ Partial Public Class frmCommonForm
                              SignCellSet(sv.Cells(21, 3 + k), If(p.Auto = 0, Nothing, FFsaves.ffSetSign(p.Auto, EnumFixedFormSaves.입력)))
                              sv.Cells(22, 3 + k).Value = p.Score
                              For Each item In A1Items
-                                 Dim c As Cell = sv.Cells(item, 3 + k)
-                                 c.Value = Nothing
-                                 For n As Integer = 1 To A1Rows.Length
-                                     Dim row As Integer = A1Rows(n - 1)
-                                     If p.field(n) = "1" AndAlso row >= item AndAlso row < item + c.RowSpan Then c.Value = sv.Cells(row, 2).Value
-                                 Next
+                                 PastScoreSet(sv, sv.Cells(item, 3 + k), A1Rows, p)
                              Next
                          End Sub)
     End Sub
@@ -299,14 +294,18 @@ Partial Public Class frmCommonForm
         PastShow(cf, sv, Sub(k, p)
                              sv.ColumnHeader.Cells(0, 3 + k).Value = p.WriteYmd
                              For Each category In {"나이", "낙상과거력", "활동수준", "지남력", "의사소통", "위험요인", "관련질환", "약물"}
-                                 Dim c As Cell = sv.GetCellFromTag(Nothing, "A1_2_" & category & "과거" & k)
-                                 c.Value = Nothing
-                                 For n As Integer = 1 To A1_2Rows.Length
-                                     Dim row As Integer = A1_2Rows(n - 1)
-                                     If p.field(n) = "1" AndAlso row >= c.Row.Index AndAlso row < c.Row.Index + c.RowSpan Then c.Value = sv.Cells(row, 2).Value
-                                 Next
+                                 PastScoreSet(sv, sv.GetCellFromTag(Nothing, "A1_2_" & category & "과거" & k), A1_2Rows, p)
                              Next
                          End Sub, "과거", "A1_2_서명", "A1_2_작성자", "A1_2_합계")
+    End Sub
+
+    ''' <summary>Past cell c, spanning one item's rows, gets the score (column 2) of the row that past record p checked there.</summary>
+    Private Shared Sub PastScoreSet(sv As SheetView, c As Cell, rows As Integer(), p As CommonformRecord)
+        c.Value = Nothing
+        For n As Integer = 1 To rows.Length
+            Dim row As Integer = rows(n - 1)
+            If p.field(n) = "1" AndAlso row >= c.Row.Index AndAlso row < c.Row.Index + c.RowSpan Then c.Value = sv.Cells(row, 2).Value
+        Next
     End Sub
 
     ''' <summary>Field n is "1" when the box in column 3 of rows(n - 1) is checked, else "0".</summary>
