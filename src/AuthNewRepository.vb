@@ -57,7 +57,7 @@ Public Class AuthNewRepository
     Public Shared Function GetauthNewDelete(uid As String, Optional gubun As String = "")
         Dim SQL As String
         SQL = $"
-        SELECT * From authNew
+        SELECT * From authnew
         WHERE auth_index = '1' 
         AND auth_user = '{SqlText(uid)}'
         AND auth_gubun = '{SqlText(gubun)}'"
