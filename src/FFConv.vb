@@ -10,6 +10,7 @@ Public Class FFConv
     ''' If anything throws, it shows the message and returns False.
     ''' </summary>
     Public Function FFSignConv() As Boolean Implements IFFConv.FFSignConv
+        Dim progressForm As frmConvProgress = Nothing
         Try
             ' The log table is created only together with fixedformsign. If fixedformsign already
             ' exists, the log table is not checked.
@@ -18,7 +19,7 @@ Public Class FFConv
                 TableCreate(myCon, "", "cs2002log", "fixedformsignlog")
             End If
 
-            Dim progressForm As New frmConvProgress()
+            progressForm = New frmConvProgress()
             progressForm.Show()
             progressForm.lblCaption.Refresh()
 
@@ -52,6 +53,7 @@ Public Class FFConv
             progressForm = Nothing
             Return True
         Catch ex As Exception
+            If progressForm IsNot Nothing Then progressForm.Dispose()
             Msg(ex.Message, MessageBoxButtons.OK, 1, "")
             Return False
         End Try
@@ -139,8 +141,9 @@ Public Class FFConv
                     ' and re-encoded as PNG. Smaller images keep their original bytes before
                     ' compression.
                     If (img.Width > 100 OrElse img.Height > 100) Then
-                        Dim resized As Bitmap = CType(ImageUtils.Resize(img, 100, 100, True, True), Bitmap)
-                        Return ConvenientLib.Compressions.Utils.GZipUtils.Compress(BitmapToBytes(resized))
+                        Using resized As Bitmap = CType(ImageUtils.Resize(img, 100, 100, True, True), Bitmap)
+                            Return ConvenientLib.Compressions.Utils.GZipUtils.Compress(BitmapToBytes(resized))
+                        End Using
                     Else
                         If (img IsNot Nothing) Then
                             Return ConvenientLib.Compressions.Utils.GZipUtils.Compress(sign)
