@@ -99,9 +99,16 @@ Public Class FFsaves : Implements IFFSaves
             SqlTxt = String.Format(" UPDATE fixedform SET
              ff_ymd = '{0}', ff_time = '{1}', ff_sebugubun = '{2}', ff_score = '{3}',", Esc(wrYmd), Esc(wrTime), Esc(CF.Sebugubun), Esc(CF.Score))
 
-            For i = 1 To 98
-                SqlTxt &= String.Format(" ff_field{0} = '{1}', ", i, IpField(i))
-            Next
+            'RoleUti의 값 가져오기
+            If Left(CF.gubun, 1) = "G" Or Left(CF.gubun, 1) = "P" Then
+                For i = 1 To 98
+                    SqlTxt &= String.Format(" ff_field{0} = '{1}', ", i, Esc(CF.field(i - 1)))
+                Next
+            Else '라이브러리의 기존값.
+                For i = 1 To 98
+                    SqlTxt &= String.Format(" ff_field{0} = '{1}', ", i, IpField(i))
+                Next
+            End If
 
             SqlTxt &= String.Format(" ff_field100 = '1', ff_text5 = '{0}', ff_update = DATE_FORMAT(now(),'%Y%m%d%H%i%s'), ff_end = '{1}', 
                 ff_etc1 = '{2}', ff_etc2 = '{3}', ff_etc3 = '{4}'
