@@ -31,9 +31,9 @@ Partial Public Class MmseForm
 
         DTList = modCommon.My_SELECT(modCommon.myCon, strSql, modCommon.WSREC.DBDir)
 
-        ' A nonzero row count counts as True. The loop still needs at least 43 rows, because any
-        ' fewer makes Rows(i) throw partway through filling the array.
-        If DTList.Rows.Count Then
+        ' The loop needs at least 43 rows, because any fewer would make Rows(i) throw partway
+        ' through filling the array, so a shorter table leaves the cells untouched.
+        If DTList.Rows.Count >= 43 Then
             ' Only the first 43 rows in numeric order are read, and any further rows are ignored.
             For i As Integer = 0 To 42
                 D2_Res(i) = DTList.Rows(i).Item("bl_etc1")
