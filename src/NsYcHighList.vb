@@ -93,7 +93,7 @@ Public Class NsYcHighList
             nm = r("it_suname")
             ibymd = r("it_ibymd")
             teymd = r("it_teymd")
-            bscode = r("bscode")
+            bscode = If(IsDBNull(r("bscode")), "", CStr(r("bscode")))
 
             ' With 0 (all), a patient at both risks gets two rows, one for falls and one for
             ' sores.
