@@ -357,8 +357,8 @@ Partial Class PainAssessmentControl
         Me.sprFLACC_Sheet1.ColumnFooterSheetCornerStyle.Parent = "CornerFooterDefaultEnhanced"
         Me.sprFLACC_Sheet1.ColumnFooterSheetCornerStyle.VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.General
         Me.sprFLACC_Sheet1.ColumnHeader.Cells.Get(0, 0).Value = "항  목"
-        Me.sprFLACC_Sheet1.ColumnHeader.Cells.Get(0, 1).Value = "점  수"
-        Me.sprFLACC_Sheet1.ColumnHeader.Cells.Get(0, 2).Value = "내  용"
+        Me.sprFLACC_Sheet1.ColumnHeader.Cells.Get(0, 1).Value = "내  용"
+        Me.sprFLACC_Sheet1.ColumnHeader.Cells.Get(0, 2).Value = "점  수"
         Me.sprFLACC_Sheet1.ColumnHeader.Cells.Get(0, 3).Value = "선  택"
         Me.sprFLACC_Sheet1.ColumnHeader.DefaultStyle.BackColor = System.Drawing.Color.Empty
         Me.sprFLACC_Sheet1.ColumnHeader.DefaultStyle.ForeColor = System.Drawing.Color.Empty
@@ -366,10 +366,10 @@ Partial Class PainAssessmentControl
         Me.sprFLACC_Sheet1.Columns.Get(0).Label = "항  목"
         Me.sprFLACC_Sheet1.Columns.Get(0).Locked = True
         Me.sprFLACC_Sheet1.Columns.Get(0).Width = 106.0!
-        Me.sprFLACC_Sheet1.Columns.Get(1).Label = "점  수"
+        Me.sprFLACC_Sheet1.Columns.Get(1).Label = "내  용"
         Me.sprFLACC_Sheet1.Columns.Get(1).Locked = True
         Me.sprFLACC_Sheet1.Columns.Get(1).Width = 713.0!
-        Me.sprFLACC_Sheet1.Columns.Get(2).Label = "내  용"
+        Me.sprFLACC_Sheet1.Columns.Get(2).Label = "점  수"
         Me.sprFLACC_Sheet1.Columns.Get(2).Locked = True
         Me.sprFLACC_Sheet1.Columns.Get(2).Width = 52.0!
         Me.sprFLACC_Sheet1.Columns.Get(3).CellType = CheckBoxCellType16
