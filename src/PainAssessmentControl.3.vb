@@ -365,7 +365,10 @@ Partial Public Class PainAssessmentControl
         End Select
 
         ' Recounts the total from every ticked row. With no row ticked, the total cell and the
-        ' labels keep their earlier values.
+        ' labels show 0.
+        sheet.Cells(15, 3).Value = i
+        lblFLACCscore.Text = i
+        public_Main.lblScoreFLACC.text = "FLACC 경도 (" & i & ") "
         For s = 0 To 14
             If sheet.Cells(s, 3).Value = True Then
                 sheet.Cells(s, 2).Font = New Font("gulim", 9, FontStyle.Bold)
