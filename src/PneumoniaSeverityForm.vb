@@ -71,9 +71,9 @@ Public Class PneumoniaSeverityForm
               "order by substring_index(bl_code, 'G1_', -1) + 0 "
 
         RecordSet = My_SELECT(myCon, strSQL, WSREC.DBDir)
-        If RecordSet.Rows.Count <> 0 Then
+        If RecordSet.Rows.Count > 28 Then
             ' Rows 0 to 28 are read. Rows 0 to 23 go to the 소아 sheet and rows 24 to 28 go to the
-            ' 성인 sheet. With no rows, the sheets keep their designed text.
+            ' 성인 sheet. With fewer than 29 rows, the sheets keep their designed text.
             ReDim Preserve Asfc(28)
             '추가선언된 배열에 상용구 값 넣기
             For i As Integer = 0 To 28
