@@ -41,7 +41,7 @@ Partial Public Class RiskAssessmentForm
 
             ' The sort key is the text after the last underscore, plus 0. "T1".."T6" convert to 0,
             ' so the six T rows come ahead of the numbered rows 1..47.
-            strQuery = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B1_1' order by substring_index(bl_code, '_', -1) + 0"
+            strQuery = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B1_1' order by substring_index(bl_code, '_', -1) + 0, bl_code"
             dtTmp = modCommon.My_SELECT(modCommon.myCon, strQuery, modCommon.WSREC.DBDir)
 
             ' When no rows come back, nothing is inserted and the sheet is left unchanged.
@@ -61,7 +61,7 @@ Partial Public Class RiskAssessmentForm
                     Next
 
                     ' Re-read so the new T rows appear in the table in sort order.
-                    strQuery = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B1_1' order by substring_index(bl_code, '_', -1) + 0 "
+                    strQuery = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B1_1' order by substring_index(bl_code, '_', -1) + 0, bl_code "
                     dtTmp = modCommon.My_SELECT(modCommon.myCon, strQuery, modCommon.WSREC.DBDir)
                 End If
 
@@ -74,7 +74,7 @@ Partial Public Class RiskAssessmentForm
 
                     modCommon.My_EXECUTE(modCommon.myCon, strQuery, modCommon.WSREC.DBDir)
 
-                    strQuery = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B1_1' order by substring_index(bl_code, '_', -1) + 0 "
+                    strQuery = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B1_1' order by substring_index(bl_code, '_', -1) + 0, bl_code "
                     dtTmp = modCommon.My_SELECT(modCommon.myCon, strQuery, modCommon.WSREC.DBDir)
                 End If
 
