@@ -289,7 +289,7 @@ Partial Class RiskAssessmentForm
         Me.SprYokchang_Sheet1.Cells.Get(3, 5).Border = ComplexBorder4
         Me.SprYokchang_Sheet1.Cells.Get(3, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.SprYokchang_Sheet1.Cells.Get(3, 5).Locked = True
-        Me.SprYokchang_Sheet1.Cells.Get(3, 5).Tag = "기동력과거력3-3"
+        Me.SprYokchang_Sheet1.Cells.Get(3, 5).Tag = "기동력과거력3-1"
         Me.SprYokchang_Sheet1.Cells.Get(3, 5).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Me.SprYokchang_Sheet1.Cells.Get(3, 6).Border = ComplexBorder4
         Me.SprYokchang_Sheet1.Cells.Get(3, 6).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
