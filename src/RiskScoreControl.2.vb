@@ -37,7 +37,7 @@ Partial Public Class RiskScoreControl
 
         ' The +0 sorts by the numeric value of the text after the last underscore, so B2_1_10
         ' comes after B2_1_9 rather than after B2_1_1.
-        sRecSql = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B2_1' order by substring_index(bl_code, '_', -1) + 0 "
+        sRecSql = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B2_1' order by substring_index(bl_code, '_', -1) + 0, bl_code "
         RecTb = My_SELECT(myCon, sRecSql, WSREC.DBDir)
 
         ' With an empty table, every sheet cell keeps the text it had.
@@ -61,7 +61,7 @@ Partial Public Class RiskScoreControl
 
                 ' Read again so the row count and order include the new rows before the next
                 ' check.
-                sRecSql = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B2_1' order by substring_index(bl_code, '_', -1) + 0 "
+                sRecSql = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B2_1' order by substring_index(bl_code, '_', -1) + 0, bl_code "
                 RecTb = My_SELECT(myCon, sRecSql, WSREC.DBDir)
             End If
 
@@ -76,7 +76,7 @@ Partial Public Class RiskScoreControl
 
 
                 ' Read again so the fill loop sees the added row in its sorted place.
-                sRecSql = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B2_1' order by substring_index(bl_code, '_', -1) + 0 "
+                sRecSql = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'B2_1' order by substring_index(bl_code, '_', -1) + 0, bl_code "
                 RecTb = My_SELECT(myCon, sRecSql, WSREC.DBDir)
 
 
