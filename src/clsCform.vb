@@ -62,6 +62,7 @@ Public Class clsCform
         Dim tDataTable As DataTable
         Dim arg2 As String = tblname
         strWHERE = " select column_type from information_schema.columns WHERE table_name = '" & SqlText(arg2) & "' "
+        strWHERE &= " AND table_schema = '" & SqlText(dbName) & "' "
         strWHERE &= " AND column_name = '" & SqlText(fieldName) & "' "
 
         tDataTable = My_SELECT(myCon, strWHERE, WSREC.DBDir)
