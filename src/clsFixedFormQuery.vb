@@ -76,7 +76,8 @@ AND ff_dc <> '1' ", EscapeSql(Gubun), EscapeSql(ymd))
                 SELECT {FieldsQuery} FROM fixedform
                 WHERE ff_chart = '{EscapeSql(chart)}' 
                 AND ff_ymd = '{EscapeSql(eYmd)}' 
-                AND ff_gubun = '{EscapeSql(FormCode)}'"
+                AND ff_gubun = '{EscapeSql(FormCode)}'
+                AND ff_dc <> '1'"
 
         If eTime <> "" Then query += $" AND ff_etc1 = '{EscapeSql(eTime)}' "
 
@@ -189,8 +190,9 @@ LIMIT {LimitCount}"
         '서명
         If SignImg IsNot Nothing Then
             ' ImageToBytes takes a Bitmap, so the Image is wrapped in a new one.
-            Dim bmpImage As Bitmap = New Bitmap(SignImg)
-            strSignImageToBytes = Blob_To_Str(ImageToBytes(bmpImage, Imaging.ImageFormat.Png))
+            Using bmpImage As Bitmap = New Bitmap(SignImg)
+                strSignImageToBytes = Blob_To_Str(ImageToBytes(bmpImage, Imaging.ImageFormat.Png))
+            End Using
         Else
             ' {1} is placed unquoted, so this value, like Blob_To_Str's result, must be a complete
             ' SQL literal.
@@ -223,8 +225,9 @@ LIMIT {LimitCount}"
 
         '서명
         If SignImg IsNot Nothing Then
-            Dim bmpImage As Bitmap = New Bitmap(SignImg)
-            strSignImageToBytes = Blob_To_Str(ImageToBytes(bmpImage, Imaging.ImageFormat.Png))
+            Using bmpImage As Bitmap = New Bitmap(SignImg)
+                strSignImageToBytes = Blob_To_Str(ImageToBytes(bmpImage, Imaging.ImageFormat.Png))
+            End Using
         Else
             strSignImageToBytes = "''"
         End If
