@@ -183,8 +183,8 @@ Partial Public Class frmAdd
                     .ChkExcept = MRow!mff_chkexcept
 
                     ' Each non-empty name lands in its own column (top 0, middle 1, lower 2),
-                    ' whatever the levels above it hold. The blanks left behind are what the
-                    ' merges below join.
+                    ' whatever the levels above it hold; a lower name beside a top name needs the
+                    ' third label column. The blanks left behind are what the merges below join.
                     If .BigName <> "" Then
                         CellX(Spread.Sheets(0), I1, 0).Value = .BigName
 
@@ -194,6 +194,8 @@ Partial Public Class frmAdd
                             If .SmlName <> "" Then
                                 CellX(Spread.Sheets(0), I1, 2).Value = .SmlName
                             End If
+                        ElseIf .SmlName <> "" And .CellSu = "3" Then
+                            CellX(Spread.Sheets(0), I1, 2).Value = .SmlName
                         End If
                     Else
                         If .MidName <> "" Then
@@ -389,7 +391,8 @@ Partial Public Class frmAdd
 
     ''' <summary>
     ''' Only item rows are visited. For Gubun 1, a blank column 1 joins columns 0 and 1. For Gubun
-    ''' 2, a blank column 1 joins columns 0 to 2, and a blank column 2 joins columns 1 and 2.
+    ''' 2, a blank column 1 joins columns 0 to 2 (0 and 1 when column 2 holds a name), and a blank
+    ''' column 2 joins columns 1 and 2.
     ''' </summary>
     Private Sub AddSpanCellCol(Gubun As Integer, iiChk As Integer)
         With Spread.Sheets(0)
@@ -400,7 +403,7 @@ Partial Public Class frmAdd
                             If j = 2 Then
                                 Spread.Sheets(0).AddSpanCell(i, j - 1, 1, 2)
                             Else
-                                Spread.Sheets(0).AddSpanCell(i, j - 1, 1, 3)
+                                Spread.Sheets(0).AddSpanCell(i, j - 1, 1, If(CStr(CellX(Spread.Sheets(0), i, 2).Value) = "", 3, 2))
                             End If
                         Else
                             If Gubun = 1 Then
