@@ -220,9 +220,9 @@ Partial Public Class frmAdd
 
             ' Scol is passed ByVal, so stepping it here changes neither the caller's value nor the
             ' field of the same name.
-            For Each col In .Columns
-                .AddSpanCell(0, Scol, 1, 3)
+            For p As Integer = 1 To Period
                 Scol = Scol + 4
+                .AddSpanCell(0, Scol, 1, 3)
             Next
 
         End With
