@@ -264,39 +264,39 @@ LastChk:
                         If ChkColumn = 3 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 22), 1, 24)
                     Next
                 End If
-                objspr.AddSpanCell(0, ChkColumn, 1, objspr.ColumnCount - 1)
+                If SearchPeriod = "" Then objspr.AddSpanCell(0, ChkColumn, 1, objspr.ColumnCount - ChkColumn)
             Case "2"
-                ' The default uses the interval's own value as the day count. SearchPeriod + 1
-                ' converts the string to a number.
-                If SearchPeriod = "" Then SearchPeriod = 2
+                ' The default is the number of extra days the fixed column counts above hold.
+                ' SearchPeriod + 1 converts the string to a number.
+                If SearchPeriod = "" Then SearchPeriod = 1
                 For z = 1 To (SearchPeriod + 1)
                     If ChkColumn = 1 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 12), 1, 12)
                     If ChkColumn = 2 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 11), 1, 12)
                     If ChkColumn = 3 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 10), 1, 12)
                 Next
             Case "3"
-                If SearchPeriod = "" Then SearchPeriod = 3
+                If SearchPeriod = "" Then SearchPeriod = 2
                 For z = 1 To (SearchPeriod + 1)
                     If ChkColumn = 1 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 8), 1, 8)
                     If ChkColumn = 2 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 7), 1, 8)
                     If ChkColumn = 3 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 6), 1, 8)
                 Next
             Case "4"
-                If SearchPeriod = "" Then SearchPeriod = 4
+                If SearchPeriod = "" Then SearchPeriod = 3
                 For z = 1 To (SearchPeriod + 1)
                     If ChkColumn = 1 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 6), 1, 6)
                     If ChkColumn = 2 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 5), 1, 6)
                     If ChkColumn = 3 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 4), 1, 6)
                 Next
             Case "6"
-                If SearchPeriod = "" Then SearchPeriod = 6
+                If SearchPeriod = "" Then SearchPeriod = 5
                 For z = 1 To (SearchPeriod + 1)
                     If ChkColumn = 1 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 4), 1, 4)
                     If ChkColumn = 2 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 3), 1, 4)
                     If ChkColumn = 3 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 2), 1, 4)
                 Next
             Case "8"
-                If SearchPeriod = "" Then SearchPeriod = 8
+                If SearchPeriod = "" Then SearchPeriod = 7
                 For z = 1 To (SearchPeriod + 1)
                     If ChkColumn = 1 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 3), 1, 3)
                     If ChkColumn = 2 Then objspr.AddSpanCell(0, ChkColumn * z + ((z - 1) * 2), 1, 3)
@@ -460,10 +460,10 @@ LastChk:
 
         ' ChkColumn is reused as the running span start and moves 4 columns per pass. After this
         ' loop it no longer holds the leading-column count.
-        For Each objCol In objspr.Columns
+        Do While ChkColumn < objspr.ColumnCount
             objspr.AddSpanCell(0, ChkColumn, 1, 3)
             ChkColumn = ChkColumn + 4
-        Next
+        Loop
         objspr = Nothing
 
 
