@@ -308,13 +308,13 @@ Partial Public Class frmAdd
                     ' later column of this block is filled either.
                     If DataInputCol + cnt >= .ColumnCount Then Exit Sub
 
-                    ' chkCol is reset per column, not per record, so two records that both match
-                    ' one column would continue the field numbering instead of starting again at
-                    ' ff_field1.
+                    ' chkCol is reset per record as well as per column, so each record that
+                    ' matches a column starts its field numbering again at ff_field1.
                     chkCol = 0
 
                     For cnt2 As Integer = 0 To LastCol
                         If dT.Rows.Count > cnt2 Then
+                            chkCol = 0
                             ' The block's header date is turned back from yyyy-MM-dd to yyyyMMdd
                             ' before the lookup. It is always read from the block's first column,
                             ' so every column in the block uses the same date.
