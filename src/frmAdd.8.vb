@@ -357,7 +357,10 @@ Partial Public Class frmAdd
         With Spread.Sheets(0)
             ' Row 1's Tag holds the record's auto number, and rows 0 and 2 hold the entry's date
             ' and time shown in the prompt and log.
+            If Not IsNumeric(CellX(Spread.Sheets(0), 1, .ActiveColumnIndex).Tag) Then Exit Sub
             ITBAutoNum = CellX(Spread.Sheets(0), 1, .ActiveColumnIndex).Tag
+            ' A Tag of 0 means the column has no stored record, so there is nothing to delete.
+            If ITBAutoNum = 0 Then Exit Sub
             ChartDate = CellX(Spread.Sheets(0), 0, .ActiveColumnIndex).Value
             ChartTime = CellX(Spread.Sheets(0), 2, .ActiveColumnIndex).Value
 
