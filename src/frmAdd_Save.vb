@@ -448,12 +448,13 @@ EditSave:
                  AND ff_gubun = '{0}' 
                  AND ff_sebugubun = '{1}'
                  AND ff_ymd = '{2}' 
-                 AND ff_chart = '{3}' ",
+                 AND ff_chart = '{3}' 
+                 AND ff_dc <> '1' ",
                 MySqlHelper.EscapeString(If(FormCode, "")), MySqlHelper.EscapeString(If(sebuCode, "")), MySqlHelper.EscapeString(If(ymd, "")), MySqlHelper.EscapeString(If(chart, "")))
         Using dr = MyReader(myCon, sql, WSREC.DBDir)
             Dim Auto As Long = 0
-            ' The largest ff_auto among the matches wins, and 0 means no record exists. Unlike
-            ' DataInputSpread, rows with ff_dc = '1' are not excluded here.
+            ' The largest ff_auto among the matches wins, and 0 means no record exists. As in
+            ' DataInputSpread, rows with ff_dc = '1' are excluded here.
             Do While dr.Read
                 Dim NewAuto As Long = dr.Item("ff_auto")
                 If Auto < NewAuto Then
@@ -509,6 +510,7 @@ EditSave:
 
             For Each dr As DataRow In dt.Rows
                 Scol1 = 0
+                Scol = 0
                 For FFCol = Me.Scol To Lcol
                     If (dr.Item("ff_sebugubun") = "O" Or dr.Item("ff_sebugubun") = "M") Then
 
@@ -525,8 +527,8 @@ EditSave:
 
 
                     ' Other records match the header row Srow - 1 either on their subtype or on
-                    ' the same formatted date. When nothing matches, Scol keeps its previous
-                    ' value.
+                    ' the same formatted date. When nothing matches, Scol stays 0 and the
+                    ' record is skipped.
                     If CellX(Spread.Sheets(0), Srow - 1, FFCol).Value = dr.Item("ff_sebugubun") Then
                         Scol = FFCol
                         Exit For
@@ -535,6 +537,7 @@ EditSave:
                         Exit For
                     End If
                 Next
+                If Scol = 0 Then Continue For
                 '정보눌렀을때 저장된것에 체크를 표시
 
                 CellX(Spread.Sheets(0), 1, Scol).CellType = CheckBoxSavedCheck
