@@ -36,7 +36,8 @@ Partial Public Class frmCFAuth
 
             If TypeOf modComSpread.CellX(SvSu, e.Row, 0).Tag Is CFAuthModel Then
                 _CFAuthModel = CType(modComSpread.CellX(SvSu, e.Row, 0).Tag, CFAuthModel)
-
+            Else
+                Exit Sub
             End If
 
             If _CFAuthModel.ID = "" Then Exit Sub
@@ -155,6 +156,12 @@ Partial Public Class frmCFAuth
                                 For c As Integer = 3 To 6
                                     modComSpread.CellX(SvList, r, c).Value = True
                                 Next
+                            Else
+                                Dim boolAll As Boolean = True
+                                For c As Integer = 3 To 6
+                                    If modComSpread.CellX(SvList, r, c).Value = False Then boolAll = False
+                                Next
+                                If boolAll Then modComSpread.CellX(SvList, r, 2).Value = True
                             End If
                         End If
                     Next
@@ -278,6 +285,7 @@ Partial Public Class frmCFAuth
     End Sub
 
     Private Sub sprForms_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprForms.CellDoubleClick
+        If e.ColumnHeader Then Exit Sub
         Dim iRow As Integer = SvForm.ActiveRowIndex
         _CFAuthController.FormAdd(SvForm, SvList, iRow)
 
