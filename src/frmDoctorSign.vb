@@ -82,6 +82,7 @@ Partial Public Class frmDoctorSign
                 Exit Sub
             End If
         Next
+        cmbJinryo.SelectedIndex = 0
     End Sub
 
     Private Sub SearchErrSign(Symd As String, Eymd As String, Jinryo As String)
