@@ -207,7 +207,7 @@ Partial Public Class frmF1
                     ElseIf O7 >= 3 And (O1 = 2 Or O2 = 2 Or O3 = 2 Or O4 = 2 Or O5 = 2) Then
                         CDRScore = MemoryScore
                     ElseIf O1 >= 3 And (O7 >= 1 And O7 < 2) Then
-                        CDRScore = 1
+                        CDRScore = 0
                     ElseIf O2 >= 3 And (O7 >= 1 And O7 < 2) Then
                         CDRScore = 0.5
                     ElseIf O3 >= 3 And (O7 >= 1 And O7 < 2) Then
@@ -229,8 +229,8 @@ Partial Public Class frmF1
                 ' entirely.
                 If CDRScore = 0 Then
                     ' Here the opposite side must be empty (count 0), or every count stays below
-                    ' 3. Then the highest-scoring nonempty column decides the result, using the
-                    ' column-to-score mapping above.
+                    ' 3. Then the nonempty column nearest the memory column decides the result,
+                    ' using the column-to-score mapping above.
                     If MemoryScore = 1 Then
                         If O1 >= 3 And O4 = 0 And O5 = 0 And O6 = 0 And O7 = 0 Then
                             CDRScore = 0
@@ -251,6 +251,8 @@ Partial Public Class frmF1
                                 CDRScore = 2
                             ElseIf O5 <> 0 Then
                                 CDRScore = 3
+                            ElseIf O6 <> 0 Then
+                                CDRScore = 4
                             End If
                         End If
 
@@ -280,6 +282,8 @@ Partial Public Class frmF1
                         ElseIf O1 = 0 And O2 = 0 And O3 = 0 And (O5 >= 1 And O5 < 3 Or O6 >= 1 And O6 < 3 Or O7 >= 1 And O7 < 3) Then
                             If O5 <> 0 Then
                                 CDRScore = 3
+                            ElseIf O6 <> 0 Then
+                                CDRScore = 4
                             End If
                         End If
 
