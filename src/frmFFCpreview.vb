@@ -24,11 +24,12 @@ Public Class frmFFCpreview
     End Sub
 
     Private Sub Preview()
-        ' The header fields come from row 0, so an empty table throws IndexOutOfRangeException
+        ' The header fields come from row 0, so an empty table leaves the sheet empty
         ' here. Every row repeats the form header alongside its item data.
         Dim dT As DataTable = clsFixFormController.Query.GetElementData(FormCode, "")
         Dim MM As New modCommonForm.MffModel
         spr.Sheets(0).RowCount = 0
+        If dT.Rows.Count = 0 Then Exit Sub
         With MM
             .Code = dT.Rows(0)("mff_code")
             .FormName = dT.Rows(0)("mff_name")
@@ -192,6 +193,7 @@ Public Class frmFFCpreview
                 MM.ComboList = row("mff_combolist")
 
                 '------------------저장열  or  수정 가능한 텍스트 설정(콤보박스 또는 시간으로 들어온 셀)
+                If Srow > 2 Then
                 If dT.Rows(0)("mff_etc1") <> "" Then
 
                     CellX(spr.Sheets(0), 2, Scol).CellType = cmb
@@ -211,6 +213,7 @@ Public Class frmFFCpreview
                     Else    '---B. 텍스트
                         CellX(spr.Sheets(0), 2, Scol).CellType = TxtCellType
                     End If
+                End If
                 End If
 
                 '=========================옵션에 따른 값세팅==================
@@ -603,8 +606,8 @@ Public Class frmFFCpreview
                     Else
                         CellX(spr.Sheets(0), 1, j).CellType = ChkSavedCellType2 '저장되어있는 열
                     End If
-                    If chkTinput = True Then
-                        ' With time input, row 2 of every column gets the "##:##" mask.
+                    If chkTinput = True AndAlso j <> Scol Then
+                        ' With time input, row 2 of every column after the first gets the "##:##" mask.
                         mst.Mask = "##:##"
                         CellX(spr.Sheets(0), 2, j).CellType = mst
                     End If
@@ -808,17 +811,18 @@ Public Class frmFFCpreview
                 MM.ChkExcept = row("mff_chkexcept") '//옵션 스프레드 체크 해제된 셀
 
                 ' Names always land in fixed columns 0, 1 and 2 for big, middle and small,
-                ' whichever levels are blank.
+                ' whichever levels are blank; a small name beside a big name needs the third
+                ' label column.
                 If MM.BigName <> "" Then
 
                     CellX(spr.Sheets(0), iC, 0).Value = MM.BigName
                     If MM.MidName <> "" Then
 
                         .Cells(iC, 1).Value = MM.MidName
-                        If MM.SmlName <> "" Then
-                            CellX(spr.Sheets(0), iC, 2).Value = MM.SmlName
+                    End If
+                    If MM.SmlName <> "" And MM.CellSu = "3" Then
+                        CellX(spr.Sheets(0), iC, 2).Value = MM.SmlName
 
-                        End If
                     End If
                 Else
                     If MM.MidName <> "" Then
@@ -994,8 +998,8 @@ Public Class frmFFCpreview
         With spr.Sheets(0)
             For i As Integer = iiChk To .RowCount - 3
                 ' Item rows only. With two label columns, a blank column 1 widens column 0 over
-                ' both. With three, a blank column 1 widens column 0 over three and a blank column
-                ' 2 widens column 1 over two.
+                ' both. With three, a blank column 1 widens column 0 over three (two when column 2
+                ' holds a name) and a blank column 2 widens column 1 over two.
                 For j As Integer = 1 To Gubun
                     If CellX(spr.Sheets(0), i, j).Value = "" Then
                         If Gubun = 2 Then
@@ -1003,7 +1007,7 @@ Public Class frmFFCpreview
 
                                 .AddSpanCell(i, j - 1, 1, 2)
                             Else
-                                .AddSpanCell(i, j - 1, 1, 3)
+                                .AddSpanCell(i, j - 1, 1, If(CStr(CellX(spr.Sheets(0), i, 2).Value) = "", 3, 2))
                             End If
 
                         ElseIf Gubun = 1 Then
@@ -1090,7 +1094,7 @@ Public Class frmFFCpreview
                 ' Tag "N" is set only on check cells of the first group, so later-group checkboxes
                 ' and rows whose ChkExcept is "Y" are never toggled. The rows run from the Srow
                 ' field to the last item row, leaving the writer rows alone.
-                If CellX(spr.Sheets(0), i, ecol).CellType.ToString() = "CheckBoxCellType" And CellX(spr.Sheets(0), i, ecol).Tag = "N" Then '//옵션에 따른 tag 값 설정
+                If CellX(spr.Sheets(0), i, ecol).CellType?.ToString() = "CheckBoxCellType" And CellX(spr.Sheets(0), i, ecol).Tag = "N" Then '//옵션에 따른 tag 값 설정
                     CellX(spr.Sheets(0), i, ecol).Value = chkBool
 
                 End If
