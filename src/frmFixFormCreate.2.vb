@@ -254,7 +254,7 @@ Partial Public Class frmFixFormCreate
                   If i = 0 Then
                      rowIndex = 0
                   ElseIf i > 0 And rowspanCnt = 1 Then
-                     rowIndex = rowIndex + 1
+                     rowIndex = i
                   End If
 
                   If rowspanCnt > 1 Then
@@ -272,6 +272,8 @@ Partial Public Class frmFixFormCreate
                If modComSpread.CellX(sv, i, 2).Value = "" Then
                   If modComSpread.CellX(sv, i, 3).Value = "" Then
                      sv.AddSpanCell(i - rowspanCnt, Gubun, rowspanCnt + 1, 1)
+                  ElseIf rowspanCnt > 1 Then
+                     sv.AddSpanCell(rowIndex, Gubun, rowspanCnt, 1)
                   End If
                Else
                   sv.AddSpanCell(rowIndex, Gubun, rowspanCnt, 1)
@@ -283,7 +285,7 @@ Partial Public Class frmFixFormCreate
                ' runs past a row that starts a new column-2 group.
                If modComSpread.CellX(sv, i, 2).Value = "" Then
                   If modComSpread.CellX(sv, i, Gubun).Value = "" Then
-                     If rowIndex = 0 Then
+                     If rowspanCnt = 1 Then
                         rowIndex = i - 1
                      End If
 
@@ -422,7 +424,7 @@ Partial Public Class frmFixFormCreate
             If modComSpread.CellX(sv, sv.ActiveRowIndex, "중항목").Value = "" Then
                ColStart = selRange(0).Column
                FirstRow = 4
-               RowCount = If(selRange.Length = 1, 1, selRange(0).RowCount)
+               RowCount = If(selRange.Length = 0, 1, selRange(0).RowCount)
             Else
                ColStart = selRange(0).Column
                FirstRow = 3
@@ -447,7 +449,7 @@ Partial Public Class frmFixFormCreate
          Dim ActRow2 As Integer = ActRow + RowCount
 
          If Down = True Then
-            If ActRow <> sv.RowCount - 1 And ActRow >= 0 Then
+            If ActRow2 <= sv.RowCount - 1 And ActRow >= 0 Then
                CellMove(ActRow, ActRow2, RowCount, ActRow + 1, ColStart, FirstRow)
             End If
          Else
