@@ -613,9 +613,9 @@ Partial Public Class frmFixFormCreate
                     Case "3"
                         result = "2"
                     Case "4"
-                        result = "5"
-                    Case "6"
                         result = "3"
+                    Case "6"
+                        result = "5"
                     Case "8"
                         result = "7"
                 End Select
