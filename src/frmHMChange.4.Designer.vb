@@ -157,7 +157,7 @@ Partial Public Class frmHMChange
             Me.SprYokchang2_Sheet1.Cells.Get(7, 2).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
             Me.SprYokchang2_Sheet1.Cells.Get(7, 2).Locked = False
             Me.SprYokchang2_Sheet1.Cells.Get(7, 2).Tag = "B2_1_33"
-            Me.SprYokchang2_Sheet1.Cells.Get(7, 2).Value = "것은 아님. 또는 6~2 사지에 통증이나 불편감을 느끼지 못함."
+            Me.SprYokchang2_Sheet1.Cells.Get(7, 2).Value = "것은 아님. 또는 1~2 사지에 통증이나 불편감을 느끼지 못함."
             Me.SprYokchang2_Sheet1.Cells.Get(7, 2).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
             Me.SprYokchang2_Sheet1.Cells.Get(8, 0).BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
             Me.SprYokchang2_Sheet1.Cells.Get(8, 0).Border = ComplexBorder1
@@ -214,7 +214,7 @@ Partial Public Class frmHMChange
             Me.SprYokchang2_Sheet1.Cells.Get(10, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
             Me.SprYokchang2_Sheet1.Cells.Get(10, 1).Locked = False
             Me.SprYokchang2_Sheet1.Cells.Get(10, 1).Tag = "B2_1_7"
-            Me.SprYokchang2_Sheet1.Cells.Get(10, 1).Value = "2. 가끔 젖어있음"
+            Me.SprYokchang2_Sheet1.Cells.Get(10, 1).Value = "2. 자주 젖어있음"
             Me.SprYokchang2_Sheet1.Cells.Get(10, 1).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
             Me.SprYokchang2_Sheet1.Cells.Get(10, 2).CellType = TextCellType20
             Me.SprYokchang2_Sheet1.Cells.Get(10, 2).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
