@@ -19,11 +19,11 @@ Partial Public Class frmHMChange
         SQL = " SELECT * FROM baselist where bl_gubun = 'CF' AND bl_code = 'C1_2' "
         Dim DDTT As DataTable = My_SELECT(myCon, SQL, WSREC.DBDir)
         If DDTT.Rows.Count <> 0 Then
-            If DDTT.Rows(0)("bl_etc1") = "1" Then
+            If (DDTT.Rows(0)("bl_etc1") & "") = "1" Then
                 OccR통증정도평가도구 = "통증정도평가도구"
-            ElseIf DDTT.Rows(0)("bl_etc1") = "2" Then
+            ElseIf (DDTT.Rows(0)("bl_etc1") & "") = "2" Then
                 OccR통증정도평가도구 = "통증정도평가기록지"
-            ElseIf DDTT.Rows(0)("bl_etc1") = "3" Then
+            ElseIf (DDTT.Rows(0)("bl_etc1") & "") = "3" Then
                 OccR통증정도평가도구 = DDTT.Rows(0)("bl_myung")
             End If
         End If
