@@ -13,8 +13,8 @@ Partial Public Class frmHMChange
 
     ''' <summary>
     ''' Saves the item texts of the cognitive form variant whose box is checked. The steps run in a
-    ''' fixed order: delete the old D1 and D2 rows, prepare the cell map, read the grid, check for
-    ''' blanks, write one REPLACE per item, then close.
+    ''' fixed order: prepare the cell map, read the grid, check for blanks, delete the old D1 and
+    ''' D2 rows, write one REPLACE per item, then close.
     ''' </summary>
     Private Sub btnD1save_Click(sender As Object, e As EventArgs) Handles btnD1save.Click
         Dim strText() As String
@@ -26,14 +26,6 @@ Partial Public Class frmHMChange
         ' 43 rows are written.
         ReDim Preserve strTextB(42) 'MMSE 2(blue) 에 필요한 변수
         Dim sql As String
-
-        ' This delete runs before any check below. A blank-cell exit, or having no box checked,
-        ' still leaves the D1 and D2 rows removed. It has no bl_user condition, so it clears these
-        ' rows for every user. It clears both D1 and D2 whichever variant is saved next, which
-        ' leaves only one variant stored.
-        sql = "  delete from baselist WHERE bl_gubun = 'CF' and (bl_myung = 'D1' or bl_myung = 'D2') "
-        My_EXECUTE(myCon, sql, WSREC.DBDir)
-        sql = Nothing
 
         ' The branches are exclusive and tested in this order. If none of the four boxes is
         ' checked, no rows are written, but the form still closes and reports success.
@@ -115,6 +107,13 @@ Partial Public Class frmHMChange
                 Next
             End With
 
+            ' The old rows are deleted only once the check has passed. The delete has no bl_user
+            ' condition, so it clears these rows for every user. It clears both D1 and D2
+            ' whichever variant is saved, which leaves only one variant stored.
+            sql = "  delete from baselist WHERE bl_gubun = 'CF' and (bl_myung = 'D1' or bl_myung = 'D2') "
+            My_EXECUTE(myCon, sql, WSREC.DBDir)
+            sql = Nothing
+
             ' The loop runs to 43, one past the grid items, so the box label in slot 43 is stored
             ' as D1_43. For example, cell D1_5 is written with bl_code 'D1_5', bl_myung 'D1' and
             ' bl_user set to mUsrR.ID.
@@ -183,6 +182,10 @@ Partial Public Class frmHMChange
                 End If
             Next
 
+            sql = "  delete from baselist WHERE bl_gubun = 'CF' and (bl_myung = 'D1' or bl_myung = 'D2') "
+            My_EXECUTE(myCon, sql, WSREC.DBDir)
+            sql = Nothing
+
             ' Index 42 is the box label, stored as D2_42.
             For i As Integer = 0 To 42 Step 1
                 sql = String.Format(" REPLACE INTO baselist(bl_gubun, bl_code, bl_myung, bl_user, bl_etc1) 
@@ -240,6 +243,10 @@ Partial Public Class frmHMChange
                     Exit Sub
                 End If
             Next
+
+            sql = "  delete from baselist WHERE bl_gubun = 'CF' and (bl_myung = 'D1' or bl_myung = 'D2') "
+            My_EXECUTE(myCon, sql, WSREC.DBDir)
+            sql = Nothing
 
             For i As Integer = 0 To 42 Step 1
                 sql = String.Format(" REPLACE INTO baselist(bl_gubun, bl_code, bl_myung, bl_user, bl_etc1) 
@@ -327,9 +334,9 @@ Partial Public Class frmHMChange
             strText(53) = .Cells(GDScellChg.E1_54.Row.Index, GDScellChg.E1_54.Column.Index).Text
             Dim i As Integer
             For i = 0 To 53 Step 1
-                ' There is no Trim here, so a cell holding only spaces passes this check, unlike
-                ' the MMSE checks. All 54 items are required, with no exemption.
-                If strText(i) = "" Then
+                ' Trim makes a cell holding only spaces count as empty, as in the MMSE checks.
+                ' All 54 items are required, with no exemption.
+                If Trim(strText(i)) = "" Then
                     Call Msg("입력이 안된 부분이 있습니다. 텍스트 입력을 완료하고 저장해주세요!!", MessageBoxButtons.OK, 1, "")
                     Exit Sub
                 End If
