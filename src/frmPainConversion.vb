@@ -71,9 +71,9 @@ Public Class frmPainConversion
                     ' This can mark more than one row as converted: any unconverted row with the
                     ' same fields, matching on either chart or name. The insert above still runs
                     ' for every row loaded before the loop.
-                    j_Sql = " UPDATE painlist SET pl_convert = 'Y' WHERE pl_saup = '" & SqlText(Me.cf.Saup) & "' AND (pl_chart = '" & SqlText(Me.cf.Chart) & "' Or pl_suname = '" & SqlText(Me.cf.SuName) & "') AND pl_ymd = '" & SqlText(Me.cf.WriteYmd) & "' AND "
-                    j_Sql += " pl_ibymd = '" & SqlText(Me.cf.Ibymd) & "' AND pl_bscode = '" & SqlText(Me.cf.bsCode) & "' AND pl_pain = '" & SqlText(Me.cf.Score) & "' AND "
-                    j_Sql += " pl_username = '" & SqlText(Me.cf.InUser) & "' AND pl_convert = 'N' "
+                    j_Sql = " UPDATE painlist SET pl_convert = 'Y' WHERE pl_saup = '" & SqlText(Me.cf.Saup) & "' AND (IFNULL(pl_chart, '') = '" & SqlText(Me.cf.Chart) & "' Or IFNULL(pl_suname, '') = '" & SqlText(Me.cf.SuName) & "') AND IFNULL(pl_ymd, '') = '" & SqlText(Me.cf.WriteYmd) & "' AND "
+                    j_Sql += " IFNULL(pl_ibymd, '') = '" & SqlText(Me.cf.Ibymd) & "' AND IFNULL(pl_bscode, '') = '" & SqlText(Me.cf.bsCode) & "' AND IFNULL(pl_pain, '') = '" & SqlText(Me.cf.Score) & "' AND "
+                    j_Sql += " IFNULL(pl_username, '') = '" & SqlText(Me.cf.InUser) & "' AND pl_convert = 'N' "
                     My_EXECUTE(myCon, j_Sql, WSREC.DBDir)
                     ' Progress in percent. For example, 1 of 3 rows gives 33.33, stored as 33; the
                     ' last row always gives 100.
