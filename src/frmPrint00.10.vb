@@ -42,7 +42,7 @@ Partial Public Class frmPrint00
                                "FROM baselist " & _
                                "WHERE bl_gubun = 'CF' " & _
                                "AND bl_myung = 'E1' " & _
-                               "ORDER BY SUBSTRING_INDEX(bl_code, 'E1_', -3) + 0 "
+                               "ORDER BY SUBSTRING_INDEX(bl_code, 'E1_', -1) + 0 "
         ' The ORDER BY fixes which row lands in which Co slot, so reordering the stored codes
         ' changes which text appears where on the form.
         Dim DtSelect As DataTable = modCommon.My_SELECT(modCommon.myCon, strSQL, WSREC.DBDir)
@@ -289,7 +289,7 @@ Partial Public Class frmPrint00
 
 
             ' These border rows sit on the last row before each band starts (7, 9, 11, 16, 23, 33,
-            ' 40, 51), plus rows 54 and 59. Changing a band's height means moving its border row
+            ' 40, 51), plus rows 56 and 59. Changing a band's height means moving its border row
             ' here too.
             BorderSet(grSheetView, 8, 1, 59, 1, Nothing, True, False, False, False)
             BorderSet(grSheetView, 7, 1, 7, 34, Nothing, False, False, False, True)
@@ -300,7 +300,7 @@ Partial Public Class frmPrint00
             BorderSet(grSheetView, 33, 1, 33, 34, Nothing, False, False, False, True)
             BorderSet(grSheetView, 40, 1, 40, 34, Nothing, False, False, False, True)
             BorderSet(grSheetView, 51, 1, 51, 34, Nothing, False, False, False, True)
-            BorderSet(grSheetView, 54, 1, 54, 34, Nothing, False, False, False, True)
+            BorderSet(grSheetView, 56, 1, 56, 34, Nothing, False, False, False, True)
             BorderSet(grSheetView, 59, 1, 59, 34, Nothing, False, False, False, True)
             ' The vertical lines at columns 1, 31 and 34 separate the item, text and choice
             ' columns. Only the outer lines at 1 and 34 run down into the footer rows.
