@@ -145,7 +145,7 @@ Partial Public Class frmPrint00
             .AddSpanCell(10, 31, 2, 5)
 
             CellSet(.Cells(12, 1), "C. 중증도 판정도구", 1, 2, New Font("맑은 고딕", 9, FontStyle.Bold))
-            .AddSpanCell(12, 1, 1, 36)
+            .AddSpanCell(12, 1, 1, 35)
             CellSet(.Cells(13, 1), "조 건", 2, 2, New Font("맑은 고딕", 9, FontStyle.Bold))
             .AddSpanCell(13, 1, 1, 25)
             CellSet(.Cells(13, 26), "입원시환자상태", 2, 2, New Font("맑은 고딕", 9, FontStyle.Bold))
@@ -357,7 +357,7 @@ Partial Public Class frmPrint00
             modComSpread.BorderSet(sheet, 32, 18, 32, 34, Nothing, False, True, False, False)
             modComSpread.BorderSet(sheet, 34, 18, 34, 34, Nothing, False, True, False, False)
             modComSpread.BorderSet(sheet, 36, 18, 36, 34, Nothing, False, True, False, False)
-            modComSpread.BorderSet(sheet, 39, 18, 38, 34, Nothing, False, True, False, False)
+            modComSpread.BorderSet(sheet, 39, 18, 39, 34, Nothing, False, True, False, False)
             modComSpread.BorderSet(sheet, 41, 18, 41, 34, Nothing, False, True, False, False)
 
             ' These vertical rules stop at row 40 and fall on the band boundaries at columns 18,
