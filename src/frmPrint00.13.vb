@@ -138,7 +138,7 @@ Partial Public Class frmPrint00
             .AddSpanCell(10, 31, 2, 5)
 
             CellSet(.Cells(12, 1), "C. 중증도 판정도구", 1, 2, New Font("맑은 고딕", 9, FontStyle.Bold))
-            .AddSpanCell(12, 1, 1, 36)
+            .AddSpanCell(12, 1, 1, 35)
             '--------------------------------------
             CellSet(.Cells(13, 1), "평가지표", 2, 2, New Font("맑은 고딕", 9, FontStyle.Bold))
             .AddSpanCell(13, 1, 1, 13)
