@@ -162,7 +162,7 @@ Partial Public Class frmPrint00
     Private Sub CellSet(Cell As Cell, Text As String, Optional H_align As Integer = 2, Optional V_align As Integer = 2, Optional tFont As Font = Nothing)
         Cell.Text = Text
         Cell.HorizontalAlignment = H_align
-        Cell.VerticalAlignment = 2
+        Cell.VerticalAlignment = V_align
         If tFont IsNot Nothing Then
             Cell.Font = tFont
         End If
@@ -171,7 +171,7 @@ Partial Public Class frmPrint00
     Private Sub CellSetTxt(Cell As Cell, Text As String, Optional H_align As Integer = 2, Optional V_align As Integer = 2, Optional tFont As Font = Nothing, Optional MultiLine As Boolean = False)
         Cell.Text = Text
         Cell.HorizontalAlignment = H_align
-        Cell.VerticalAlignment = 2
+        Cell.VerticalAlignment = V_align
         If tFont IsNot Nothing Then
             Cell.Font = tFont '폰트 지정
         End If
