@@ -11,7 +11,7 @@ Partial Public Class frmPrint00
 	Inherits DevComponents.DotNetBar.OfficeForm
     ''' <summary>
     ''' Lays out the one-page Morse Fall Scale form on sheet nSheet, fills it through DataLoad, and
-    ''' prints it only when Print is True. Item texts come from baselist rows when any exist;
+    ''' prints it only when Print is True. Item texts come from baselist rows when all 21 exist;
     ''' otherwise built-in defaults are used. Scores and select cells are the same in both cases.
     ''' </summary>
     Public Sub A1PrintLoad(Spread As FpSpread, nSheet As Integer, gubun As String, cf As pelnodexCalculateStructure.clsCalculateStructure.CommonformRecord, Optional Print As Boolean = False, Optional gongPrint As Boolean = False)
@@ -124,9 +124,9 @@ Partial Public Class frmPrint00
             ' 7-20 are the option texts in item order, and 21 is the footer note.
             ReDim Preserve contentsData(21)
 
-            ' Any nonzero row count is taken to mean the full set. Fewer than 21 rows makes
-            ' Rows(Cnt - 1) throw before anything else is laid out.
-            If DtTemp.Rows.Count <> 0 Then
+            ' Only a full set of at least 21 rows is read. With fewer rows the built-in
+            ' defaults below are used instead.
+            If DtTemp.Rows.Count >= 21 Then
                 For Cnt As Integer = 1 To 21
                     contentsData(Cnt) = DtTemp.Rows(Cnt - 1).Item("bl_etc1")
                 Next Cnt
@@ -134,7 +134,7 @@ Partial Public Class frmPrint00
 
             ' Both branches must place the same cells at the same positions. A layout change has
             ' to be made in this branch and in the default branch below.
-            If DtTemp.Rows.Count <> 0 Then
+            If DtTemp.Rows.Count >= 21 Then
                 Dim celltype1 As New TextCellType
                 celltype1.Multiline = True
                 celltype1.WordWrap = True
@@ -452,7 +452,7 @@ Partial Public Class frmPrint00
             Call BorderSet(SS1, 8, 1, 36, 9,,,, True)
             Call BorderSet(SS1, 8, 1, 42, 25,,,, True)
             Call BorderSet(SS1, 8, 1, 42, 28,,,, True)
-            Call BorderSet(SS1, 8, 1, 42, 30,,,, True)
+            Call BorderSet(SS1, 8, 1, 42, 31,,,, True)
 
             ' The last argument tells the two print paths apart. Layout is identical, and only
             ' DataLoad receives the flag.
