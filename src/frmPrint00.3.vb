@@ -75,7 +75,7 @@ Partial Public Class frmPrint00
             Dim SQL As String
             ' Only bl_etc1 is read from each row, and the row order alone decides which caption
             ' lands in which slot.
-            SQL = " select * from baselist where bl_gubun = 'CF' and bl_myung = 'A1_2' order by substring_index(bl_code, 'A1_2_', -3) + 0 "
+            SQL = " select * from baselist where bl_gubun = 'CF' and bl_myung = 'A1_2' order by substring_index(bl_code, 'A1_2_', -1) + 0 "
             Dim rsn As DataTable = modCommon.My_SELECT(modCommon.myCon, SQL, modCommon.WSREC.DBDir)
             Dim strCaption() As String
 
@@ -276,10 +276,10 @@ Partial Public Class frmPrint00
             Else
                 'A1_2_1
                 CellSet(.Cells(9, 0), "나 이", 2, 2, New Font("돋움", 9, FontStyle.Bold)) : .AddSpanCell(9, 0, 4, 5)
-                CellSet(.Cells(9, 5), "60세 미만", 1, 2, Nothing) : .AddSpanCell(9, 5, 1, 25)
-                CellSet(.Cells(10, 5), "60 ~ 69세", 1, 2, Nothing) : .AddSpanCell(10, 5, 1, 25)
-                CellSet(.Cells(11, 5), "70 ~ 79세", 1, 2, Nothing) : .AddSpanCell(11, 5, 1, 25)
-                CellSet(.Cells(12, 5), "80세 이상", 1, 2, Nothing) : .AddSpanCell(12, 5, 1, 25)
+                CellSet(.Cells(9, 5), "60세 미만", 1, 2, Nothing) : .AddSpanCell(9, 5, 1, 23)
+                CellSet(.Cells(10, 5), "60 ~ 69세", 1, 2, Nothing) : .AddSpanCell(10, 5, 1, 23)
+                CellSet(.Cells(11, 5), "70 ~ 79세", 1, 2, Nothing) : .AddSpanCell(11, 5, 1, 23)
+                CellSet(.Cells(12, 5), "80세 이상", 1, 2, Nothing) : .AddSpanCell(12, 5, 1, 23)
                 '점수
                 CellSet(.Cells(9, 28), "0", 2, 2, Nothing) : .AddSpanCell(9, 28, 1, 3)
                 CellSet(.Cells(10, 28), "1", 2, 2, Nothing) : .AddSpanCell(10, 28, 1, 3)
