@@ -579,7 +579,7 @@ Partial Public Class frmPrint00
             If FLACCexp = "" Then
 
                 CellSet(.Cells(36, 2), "3) FLACC(Face Legs Activity Cry Consolability)", 1, 2, New Font("돋움", 8, FontStyle.Bold))
-                .AddSpanCell(36, 2, 1, 12)
+                .AddSpanCell(36, 2, 1, 11)
                 CellSet(.Cells(36, 13), FLACCexp, 1, 2, New Font("돋움", 8, FontStyle.Bold))
                 .AddSpanCell(36, 13, 1, 17)
 
@@ -601,9 +601,9 @@ Partial Public Class frmPrint00
             ' below uses these spans.
             CellSet(.Cells(37, 1), "항 목", 2, 2, Nothing)
             .AddSpanCell(37, 1, 2, 6)
-            CellSet(.Cells(37, 7), "점 수", 2, 2, Nothing)
+            CellSet(.Cells(37, 7), "내 용", 2, 2, Nothing)
             .AddSpanCell(37, 7, 2, 24)
-            CellSet(.Cells(37, 31), "내 용", 2, 2, Nothing)
+            CellSet(.Cells(37, 31), "점 수", 2, 2, Nothing)
             .AddSpanCell(37, 31, 2, 3)
             CellSet(.Cells(37, 34), "선 택", 2, 2, Nothing)
             .AddSpanCell(37, 34, 2, 3)
