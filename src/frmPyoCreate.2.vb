@@ -378,7 +378,8 @@ Partial Public Class frmPyoCreate
 
         If e.Button = Windows.Forms.MouseButtons.Right Then
 
-            TreeView.SelectedNode.BackColor = Color.White
+            TreeView.SelectedNode = e.Node
+            e.Node.BackColor = Color.White
             ColorPicker.Color = New Color
 
         End If
@@ -429,7 +430,7 @@ Partial Public Class frmPyoCreate
 
             Dim name As String = txtHangmok.Text
 
-            TreeView.SelectedNode.Text = name
+            If TreeView.SelectedNode IsNot Nothing Then TreeView.SelectedNode.Text = name
             txtHangmok.Text = ""
 
         End If
