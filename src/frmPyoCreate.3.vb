@@ -45,9 +45,9 @@ Partial Public Class frmPyoCreate
                     AllCounts = AllCounts + iSet(i)
 
                     bFirstSet = True
-                    ' j is bounded by both the top-level node count and this node's child count.
-                    ' Only children whose index passes both bounds are checked for grandchildren.
-                    For j = 0 To iSet.Count - 1
+                    ' j runs over this node's children, and each child is checked for
+                    ' grandchildren.
+                    For j = 0 To .Nodes.Item(i).Nodes.Count - 1
                         If .Nodes.Item(i).Nodes.Count > j Then
                             If .Nodes.Item(i).Nodes.Item(j).Nodes.Count Then
                                 iThirdCount = iThirdCount + 1
@@ -69,19 +69,19 @@ Partial Public Class frmPyoCreate
                 iTimeInputOffset = 1
             End If
 
-            ' The second bound is iThirdCount, so the j <= iThirdCount test below keeps NodeSET
-            ' writes in range.
-            ReDim Preserve NodeSET(Node_0Count - 1, iThirdCount)
+            ' The second bound is AllCounts, which is at least any node's child count, so the
+            ' bound test below keeps NodeSET writes in range.
+            ReDim Preserve NodeSET(Node_0Count - 1, AllCounts)
 
             For i = 0 To Node_0Count - 1
                 If .Nodes.Item(i).Nodes.Count Then
                     iSet(i) = .Nodes.Item(i).Nodes.Count
                     AddCounts = AddCounts + iSet(i)
 
-                    For j = 0 To iSet.Count - 1
+                    For j = 0 To iSet(i) - 1
                         If .Nodes.Item(i).Nodes.Count >= 1 Then
                             If j < iSet(i) Then
-                                If j <= iThirdCount Then
+                                If j <= NodeSET.GetUpperBound(1) Then
                                     NodeSET(i, j) = .Nodes.Item(i).Nodes.Item(j).Nodes.Count
                                     ' A single grandchild shares its parent's row, so only counts
                                     ' above 1 add rows.
@@ -367,22 +367,22 @@ Partial Public Class frmPyoCreate
                         End If
                     ElseIf Strings.Mid(bspr(bsprCont), 1, 1) = "B" Then
                         CellX(sheet, OK, 1).Value = splite1(1)
-                        If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                        If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 1).BackColor = ColorFromArgb_Str(splite1(2))
                         If bsprSt(bsprCont) = "txt" Then
                             .Rows(OK).CellType = txt
                             For j = 2 To .ColumnCount - 1
                                 CellX(sheet, OK, j).CellType = txt
-                                If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                                If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 1).BackColor = ColorFromArgb_Str(splite1(2))
                             Next
                         ElseIf bsprSt(bsprCont) = "cmb" Then
                             .Rows(OK).CellType = cmb
                             For j = 2 To .ColumnCount - 1
                                 If j <= iTimeInputOffset Then
                                     CellX(sheet, OK, j).CellType = cmb
-                                    If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                                    If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 1).BackColor = ColorFromArgb_Str(splite1(2))
                                 Else
                                     CellX(sheet, OK, j).CellType = txt
-                                    If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                                    If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 1).BackColor = ColorFromArgb_Str(splite1(2))
                                 End If
                             Next
                         End If
@@ -391,22 +391,22 @@ Partial Public Class frmPyoCreate
                         If Strings.Mid(bspr(bsprCont), 1, 1) = "C" Then
                             splite1 = Strings.Split(bspr(bsprCont), "; ")
                             CellX(sheet, OK, 2).Value = splite1(1)
-                            If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                            If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                             If bsprSt(bsprCont) = "txt" Then
                                 .Rows(OK).CellType = txt
                                 For j = 3 To .ColumnCount - 1
                                     CellX(sheet, OK, j).CellType = txt
-                                    If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                                    If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                                 Next
                             ElseIf bsprSt(bsprCont) = "cmb" Then
                                 .Rows(OK).CellType = cmb
                                 For j = 3 To .ColumnCount - 1
                                     If j <= iTimeInputOffset Then
                                         CellX(sheet, OK, j).CellType = cmb
-                                        If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                                        If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                                     Else
                                         CellX(sheet, OK, j).CellType = txt
-                                        If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                                        If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                                     End If
                                 Next
                             End If
@@ -414,22 +414,22 @@ Partial Public Class frmPyoCreate
                         End If
                     ElseIf Strings.Mid(bspr(bsprCont), 1, 1) = "C" Then
                         CellX(sheet, OK, 2).Value = splite1(1)
-                        If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                        If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                         If bsprSt(bsprCont) = "txt" Then
                             .Rows(OK).CellType = txt
                             For j = 3 To .ColumnCount - 1
                                 CellX(sheet, OK, j).CellType = txt
-                                If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                                If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                             Next
                         ElseIf bsprSt(bsprCont) = "cmb" Then
                             .Rows(OK).CellType = cmb
                             For j = 3 To .ColumnCount - 1
                                 If j <= iTimeInputOffset Then
                                     CellX(sheet, OK, j).CellType = cmb
-                                    If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                                    If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                                 Else
                                     CellX(sheet, OK, j).CellType = txt
-                                    If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 0).BackColor = ColorFromArgb_Str(splite1(2))
+                                    If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                                 End If
                             Next
                         End If
@@ -439,9 +439,9 @@ Partial Public Class frmPyoCreate
             Next
 
             ' Rows whose label cells are all empty are removed here, which trims the rows
-            ' AddCounts overestimated. The loop's upper bound is evaluated once, when the loop
-            ' starts.
-            For OK = DateOffset To .RowCount - 3
+            ' AddCounts overestimated. The loop's start is evaluated once, and it runs upward
+            ' from the last item row, so removals never shift rows still to be checked.
+            For OK = .RowCount - 3 To DateOffset Step -1
                 If sIN = "80" Then
                     CellX(sheet, OK, 0).CellType = txt
                     CellX(sheet, OK, 1).CellType = txt
