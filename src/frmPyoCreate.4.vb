@@ -80,6 +80,12 @@ Partial Public Class frmPyoCreate
                                 intStartSpanRow = 0
                             End If
                         End If
+                    Else
+                        If (cntSpan > 1) Then
+                            SpreadSheet.Sheets(0).AddSpanCell(intStartSpanRow, Gubun, cntSpan, 1)
+                            cntSpan = 1
+                            intStartSpanRow = 0
+                        End If
                     End If
                 End If
             Next
@@ -358,8 +364,8 @@ Partial Public Class frmPyoCreate
             ' date.
             Select Case TimeGubun
                 Case "1"
-                    ' A single header spans ColumnCount-1 columns from ChkColumn.
-                    .AddSpanCell(0, ChkColumn, 1, .ColumnCount - 1)
+                    ' A single header spans from ChkColumn to the last column.
+                    .AddSpanCell(0, ChkColumn, 1, .ColumnCount - ChkColumn)
                 Case "2"
                     For i As Integer = 1 To 2
                         If ChkColumn = 1 Then
