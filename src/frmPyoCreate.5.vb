@@ -185,6 +185,7 @@ Partial Public Class frmPyoCreate
             ' skipped at the insert, so filled items get mff_num 1..n in tree order.
             For n_cnt = 0 To CInt(wk_ValueName_TD.Count) - 1
                 cellDatas = ""
+                wk_Cell = ""
                 Dim wstr As String = wk_ValueName_TD(n_cnt)
                 Dim arrStr() As String = Split(wstr, ";")
                 'Rev. 2019.03.07 20190/05015 :업데이트메뉴 추가로 인한 항목 비공개 설정 추가
@@ -283,7 +284,7 @@ Partial Public Class frmPyoCreate
                 If CellX(ss1, i, Wk_Row - 1).Value <> "" Then
                     addVal(j_2) = i & "," & (Wk_Row - 1)
                     j_2 = j_2 + 1
-                ElseIf CellX(ss1, i, Wk_Row - 2).Value <> "" Then
+                ElseIf Wk_Row >= 2 AndAlso CellX(ss1, i, Wk_Row - 2).Value <> "" Then
                     addVal(j_2) = i & "," & (Wk_Row - 2)
                     j_2 = j_2 + 1
                 Else
