@@ -229,6 +229,7 @@ Partial Public Class frmPyoCreate
                 ss_cell = ""
                 '전개항목을 전개번호(/a/b/c)와 전개항목명(/ABCD) 로 나누는 과정
                 Dim str_split() As String = Split(strJaehyoung(j), ";")
+                If str_split.Count > 3 Then str_split = {str_split(0), String.Join(";", str_split, 1, str_split.Count - 2), str_split(str_split.Count - 1)}
                 ' This scans data rows from ss_num_chk and leaves out the last two rows. The first
                 ' matching cell wins. With no match, ss_cell stays "" and mff_celllocation keeps
                 ' the previous entry's value.
@@ -324,7 +325,7 @@ CellFound:
                     strCelllLast = rows & "," & (mff_header_col - 1)
                     strAddCells(strCellChk) = strCelllLast
                     strCellChk += 1
-                ElseIf .CellX(rows, mff_header_col - 2).Value <> "" Then
+                ElseIf mff_header_col >= 2 AndAlso .CellX(rows, mff_header_col - 2).Value <> "" Then
                     strCelllLast = rows & "," & (mff_header_col - 2)
                     strAddCells(strCellChk) = strCelllLast
                     strCellChk += 1
