@@ -303,22 +303,22 @@ Partial Public Class frmPyoCreate
                             End If
                         ElseIf x.Count = 2 Then
                             CellX(SpreadSheet.Sheets(0), i, 1).Value = y(1)
-                            If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                            If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 1).BackColor = ColorFromArgb_Str(y(2))
                             If CellType(k) = "txt" Then
                                 SpreadSheet.Sheets(0).Rows(i).CellType = dateCs
                                 For c As Integer = 2 To SpreadSheet.Sheets(0).ColumnCount - 1
                                     CellX(SpreadSheet.Sheets(0), i, c).CellType = dateCs
-                                    If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                                    If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 1).BackColor = ColorFromArgb_Str(y(2))
                                 Next
                             ElseIf CellType(k) = "cmb" Then
                                 SpreadSheet.Sheets(0).Rows(i).CellType = comboCs
                                 For c As Integer = 2 To SpreadSheet.Sheets(0).ColumnCount - 1
                                     If c <= timecol Then
                                         CellX(SpreadSheet.Sheets(0), i, c).CellType = comboCs
-                                        If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                                        If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 1).BackColor = ColorFromArgb_Str(y(2))
                                     Else
                                         CellX(SpreadSheet.Sheets(0), i, c).CellType = dateCs
-                                        If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                                        If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 1).BackColor = ColorFromArgb_Str(y(2))
                                     End If
                                 Next
                             End If
@@ -329,22 +329,22 @@ Partial Public Class frmPyoCreate
                             If x.Count = 3 Then
                                 y = Split(TxtName(k), "; ")
                                 CellX(SpreadSheet.Sheets(0), i, 2).Value = y(1)
-                                If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                                If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                                 If CellType(k) = "txt" Then
                                     SpreadSheet.Sheets(0).Rows(i).CellType = dateCs
                                     For c As Integer = 3 To SpreadSheet.Sheets(0).ColumnCount - 1
                                         CellX(SpreadSheet.Sheets(0), i, c).CellType = dateCs
-                                        If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                                        If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                                     Next
                                 ElseIf CellType(k) = "cmb" Then
                                     SpreadSheet.Sheets(0).Rows(i).CellType = comboCs
                                     For c As Integer = 3 To SpreadSheet.Sheets(0).ColumnCount - 1
                                         If c <= timecol Then
                                             CellX(SpreadSheet.Sheets(0), i, c).CellType = comboCs
-                                            If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                                            If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                                         Else
                                             CellX(SpreadSheet.Sheets(0), i, c).CellType = dateCs
-                                            If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                                            If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                                         End If
                                     Next
                                 End If
@@ -353,22 +353,22 @@ Partial Public Class frmPyoCreate
                         ElseIf x.Count = 3 Then
                             y = Split(TxtName(k), "; ")
                             CellX(SpreadSheet.Sheets(0), i, 2).Value = y(1)
-                            If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                            If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                             If CellType(k) = "txt" Then
                                 SpreadSheet.Sheets(0).Rows(i).CellType = dateCs
                                 For c As Integer = 3 To SpreadSheet.Sheets(0).ColumnCount - 1
                                     CellX(SpreadSheet.Sheets(0), i, c).CellType = dateCs
-                                    If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                                    If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                                 Next
                             ElseIf CellType(k) = "cmb" Then
                                 SpreadSheet.Sheets(0).Rows(i).CellType = comboCs
                                 For c As Integer = 3 To SpreadSheet.Sheets(0).ColumnCount - 1
                                     If c <= timecol Then
                                         CellX(SpreadSheet.Sheets(0), i, c).CellType = comboCs
-                                        If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                                        If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                                     Else
                                         CellX(SpreadSheet.Sheets(0), i, c).CellType = dateCs
-                                        If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 0).BackColor = ColorFromArgb_Str(y(2))
+                                        If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                                     End If
                                 Next
                             End If
@@ -383,7 +383,7 @@ Partial Public Class frmPyoCreate
                 ' The For bound was fixed when the loop began, but RemoveRows shrinks the sheet.
                 ' Re-reading RowCount here keeps the pass away from the writer name and signature
                 ' rows.
-                If i = SpreadSheet.Sheets(0).RowCount - 3 Then
+                If i > SpreadSheet.Sheets(0).RowCount - 3 Then
                     Exit For
                 Else
                     CellX(SpreadSheet.Sheets(0), i, 0).CellType = dateCs
@@ -394,25 +394,28 @@ Partial Public Class frmPyoCreate
                     If CellX(SpreadSheet.Sheets(0), i, 0).Value = "" And CellX(SpreadSheet.Sheets(0), i, 1).Value = "" And CellX(SpreadSheet.Sheets(0), i, 2).Value = "" Then
 
                         SpreadSheet.Sheets(0).RemoveRows(i, 1)
+                        i -= 1
                     End If
                 End If
             ElseIf colWidth = "120" Then
-                If i = SpreadSheet.Sheets(0).RowCount - 3 Then
+                If i > SpreadSheet.Sheets(0).RowCount - 3 Then
                     Exit For
                 Else
                     CellX(SpreadSheet.Sheets(0), i, 0).CellType = dateCs
                     CellX(SpreadSheet.Sheets(0), i, 1).CellType = dateCs
                     If CellX(SpreadSheet.Sheets(0), i, 0).Value = "" And CellX(SpreadSheet.Sheets(0), i, 1).Value = "" Then
                         SpreadSheet.Sheets(0).RemoveRows(i, 1)
+                        i -= 1
                     End If
                 End If
             Else
-                If i = SpreadSheet.Sheets(0).RowCount - 3 Then
+                If i > SpreadSheet.Sheets(0).RowCount - 3 Then
                     Exit For
                 Else
                     CellX(SpreadSheet.Sheets(0), i, 0).CellType = dateCs
                     If CellX(SpreadSheet.Sheets(0), i, 0).Value = "" Then
                         SpreadSheet.Sheets(0).RemoveRows(i, 1)
+                        i -= 1
                     End If
                 End If
             End If
