@@ -25,6 +25,7 @@ Partial Public Class frmPyoCreate
 		' Items must read "name - code": index 0 is shown in the prompt and index 1 is the code
 		' that gets deleted.
 		Dim strArray() As String = Split(cmbPsSearch.SelectedItem, " - ")
+		If strArray.Length < 2 Then Return
 		If modCommon.Msg(strArray(0) & " 서식을 삭제하시겠습니까?", MessageBoxButtons.YesNo, 1, "") = DialogResult.Yes Then deleteForm(strArray(1))
 	End Sub
 	Private Sub deleteForm(ByVal Code As String)
@@ -66,6 +67,7 @@ Partial Public Class frmPyoCreate
 	End Sub
 
 	Private Sub TreeView_DoubleClick(sender As Object, e As EventArgs) Handles TreeView.DoubleClick
+		If TreeView.SelectedNode Is Nothing Then Return
 		txtHangmok.Text = TreeView.SelectedNode.Text
 		' Nothing for a Color structure is Color.Empty.
 		ColorPicker.Color = Nothing
@@ -93,7 +95,7 @@ Partial Public Class frmPyoCreate
 
 			' Only leaf nodes get an icon. Index 1 marks a text field and index 2 marks a list
 			' field.
-			If .SelectedNode.Nodes.Count = 0 Then
+			If .SelectedNode IsNot Nothing AndAlso .SelectedNode.Nodes.Count = 0 Then
 				.SelectedNode.ImageIndex = 1
 				.SelectedNode.SelectedImageIndex = 1
 			End If
@@ -103,7 +105,7 @@ Partial Public Class frmPyoCreate
 		With TreeView
 			.ImageList = ImageList1
 
-			If .SelectedNode.Nodes.Count = 0 Then
+			If .SelectedNode IsNot Nothing AndAlso .SelectedNode.Nodes.Count = 0 Then
 				.SelectedNode.ImageIndex = 2
 				.SelectedNode.SelectedImageIndex = 2
 			End If
@@ -111,6 +113,7 @@ Partial Public Class frmPyoCreate
 	End Sub
 
 	Private Sub CE_ColorChanged(sender As Object, e As EventArgs) Handles ColorPicker.ColorChanged
+		If Me.TreeView.SelectedNode Is Nothing Then Return
 		Me.TreeView.SelectedNode.BackColor = ColorPicker.EditValue
 	End Sub
 End Class
