@@ -76,9 +76,9 @@ Public Class frmWriteList
     End Sub
 
     ''' <summary>
-    ''' Fills cmbCF. Index 0 is always "전체", and every other entry ends in " / code". SearchNew,
-    ''' Search and Search2 map positions 1 to 8 to A1 through G by index, while SearchNewA reads the
-    ''' code after " / ".
+    ''' Fills cmbCF. Index 0 is always "전체", and every other entry ends in " / code". Search and
+    ''' Search2 map positions 1 to 8 to A1 through G by index, while SearchNew and SearchNewA read
+    ''' the code after " / ".
     ''' </summary>
     Private Sub SetCommonForm()
         Dim AddFormIndex As Integer = 1, AddFormQty As Integer = 1
@@ -292,15 +292,18 @@ WHERE ff_dc <> '1' AND ich.ch_jabo < '1' ", sTodate, sTodate)
 ORDER BY ff_ymd DESC, ff_time DESC "
         End If
 
-        Dim dt As DataTable = My_SELECT(MainConnection, sSql, WSREC.DBDir)
-        ' The connection is closed here only after My_SELECT has returned.
-        MainConnection.Close()
+        Dim dt As DataTable
+        Try
+            dt = My_SELECT(MainConnection, sSql, WSREC.DBDir)
+        Finally
+            ' The connection is closed once My_SELECT has returned or thrown.
+            MainConnection.Close()
+        End Try
         Return dt
     End Function
 
     ''' <summary>
-    ''' Synchronous variant on the shared myCon, with the same filters as SearchQuery. The form type
-    ''' is chosen by cmbCF index instead of the code text.
+    ''' Synchronous variant on the shared myCon, with the same filters as SearchQuery.
     ''' </summary>
     Friend Sub SearchNew()
 
@@ -400,10 +403,12 @@ ORDER BY ff_ymd DESC, ff_time DESC "
                     sSql = sSql & " AND it.it_suname = '" & MySqlHelper.EscapeString(Patient) & "' "
                 End If
             End If
-            ' Indexes 1 to 8 are the built-in families; higher indexes use the added-form code
-            ' from AddFormCodeSearch.
-            If cmbCF.SelectedIndex <= 8 Then
-                Select Case cmbCF.SelectedIndex
+            ' The code after " / " picks the built-in family (A1 to G as 1 to 8); any other code
+            ' uses the added-form code from AddFormCodeSearch.
+            Dim CfParts As String() = Split(CStr(cmbCF.SelectedItem), " / ")
+            Dim CfFamily As Integer = Array.IndexOf(New String() {"A1", "A2", "B", "C", "D", "E", "F", "G"}, CfParts(UBound(CfParts))) + 1
+            If CfFamily >= 1 Then
+                Select Case CfFamily
                     Case 1
                         sSql += " AND left(ff_gubun, 2) = 'A1' "
                     Case 2
@@ -619,7 +624,7 @@ ORDER BY ff_ymd DESC, ff_time DESC "
                 sSql = sSql & " AND ff_dc <> '1' ORDER BY ff_ymd desc, ff_time desc "
 
             Else
-                sSql = sSql & " AND ff_gubun = '" & CfSeekList & "' AND ff_dc <> '1' GROUP BY ff_ymd, ff_gubun ORDER BY ff_ymd desc, ff_time desc"
+                sSql = sSql & " AND ff_gubun = '" & CfSeekList & "' AND ff_dc <> '1' GROUP BY ff_chart, ff_ymd, ff_gubun ORDER BY ff_ymd desc, ff_time desc"
             End If
 
         End If
@@ -1018,13 +1023,14 @@ ORDER BY ff_ymd DESC, ff_time DESC "
             GubunCode = CellX(sprList.Sheets(0), eRow, "code").Value
             ' The first row matching date, time and code wins. Failing that, the first row with
             ' the same date and code is taken. With no match CmpRow stays 0.
+            Dim CmpFallback As Boolean = False
             For i As Integer = 0 To HistorySheet.RowCount - 1
                 If (Replace(CellX(HistorySheet, i, "작성일자").Value, "-", "") = CmpWrYmd And (Microsoft.VisualBasic.Left(Replace(CellX(HistorySheet, i, "작성시간").Value, ":", ""), 2) & Mid(Replace(CellX(HistorySheet, i, "작성시간").Value, ":", ""), 5, 2) = CmpWrTime) And CellX(HistorySheet, i, "서식구분").Value = GubunCode) Then
                     CmpRow = i
                     Exit For
-                ElseIf (Replace(CellX(HistorySheet, i, "작성일자").Value, "-", "") = CmpWrYmd And CellX(HistorySheet, i, "서식구분").Value = GubunCode) Then
+                ElseIf (Replace(CellX(HistorySheet, i, "작성일자").Value, "-", "") = CmpWrYmd And CellX(HistorySheet, i, "서식구분").Value = GubunCode) And Not CmpFallback Then
                     CmpRow = i
-                    Exit For
+                    CmpFallback = True
                 End If
             Next i
             .SprHistoryChoiceForm(CmpRow, 1, 0)
