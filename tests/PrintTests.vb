@@ -122,6 +122,21 @@ Public Class PrintTests
         End Try
     End Sub
 
+    ' An older A1_1 text set of 20 rows (frmA1 adds A1_1_21 when it opens) prints with the built-in
+    ' texts.
+    <Fact>
+    Public Sub A1PrintsWithAnOlderTextSet()
+        Dim auto As Integer
+        TestHost.Start()
+        modCommon.My_EXECUTE(modCommon.myCon, "INSERT INTO baselist (bl_gubun, bl_code, bl_myung, bl_user, bl_etc1) SELECT 'CF', CONCAT('A1_1_', seq), 'A1_1', 'PRINTTEST', seq FROM seq_1_to_20", modCommon.WSREC.DBDir)
+        Try
+            Assert.Equal("있음", SaveAndRender("A1", "10000001", "1=1", New Bitmap(20, 10), auto).Cells(9, 10).Text)
+        Finally
+            Remove(auto)
+            modCommon.My_EXECUTE(modCommon.myCon, "DELETE FROM baselist WHERE bl_myung = 'A1_1' AND bl_user = 'PRINTTEST'", modCommon.WSREC.DBDir)
+        End Try
+    End Sub
+
     ' Print=True draws the loaded sheet through fprint / SafePrint into a file in the temp folder.
     <Fact>
     Public Sub PrintTrueWritesTheSheetToAFile()
