@@ -416,7 +416,7 @@ Partial Public Class frmPyoCreate
 
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
 
-        If TreeView.Nodes.Count = 0 Then
+        If TreeView.SelectedNode Is Nothing Then
             Return
         Else
             TreeView.SelectedNode.Nodes.Remove(TreeView.SelectedNode)
