@@ -227,12 +227,12 @@ Partial Public Class frmPyoCreate
 
             For j = 0 To strJaehyoung.Count - 1
                 ss_cell = ""
+                mff_celllocation = ""
                 '전개항목을 전개번호(/a/b/c)와 전개항목명(/ABCD) 로 나누는 과정
                 Dim str_split() As String = Split(strJaehyoung(j), ";")
                 If str_split.Count > 3 Then str_split = {str_split(0), String.Join(";", str_split, 1, str_split.Count - 2), str_split(str_split.Count - 1)}
                 ' This scans data rows from ss_num_chk and leaves out the last two rows. The first
-                ' matching cell wins. With no match, ss_cell stays "" and mff_celllocation keeps
-                ' the previous entry's value.
+                ' matching cell wins. With no match, ss_cell and mff_celllocation stay "".
                 For rows = ss_num_chk To .RowCount - 3
                     For cols = 0 To mff_header_col - 1
                         '만약 첫 번째 변수값이 0글자 이상이고 첫 번째 배열의 값이 행의 셀값과 같으면
