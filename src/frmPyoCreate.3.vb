@@ -120,7 +120,7 @@ Partial Public Class frmPyoCreate
             End Select
 
             ' Each entry has the form "<level letter><top index>; <text>; R,G,B", e.g. "B2;
-            ' Pressure; 255,0,0". It is split on "; " below, so node text must not contain "; ".
+            ' Pressure; 255,0,0". It is split on "; " below, and a "; " in the text is joined back.
             ' An ImageIndex other than 0, 1 or 2 leaves this entry's bsprSt slot Nothing.
             bspr(iFirsts) = "A" & iSeconds & "; " & nd.Text & "; " & nd.BackColor.R & "," & nd.BackColor.G & "," & nd.BackColor.B : iFirsts += 1 '1
             For Each ndIn As TreeNode In nd.Nodes
@@ -282,6 +282,7 @@ Partial Public Class frmPyoCreate
                     CellX(sheet, OK, 0).HorizontalAlignment = CellHorizontalAlignment.Center
                 ElseIf OK <= .RowCount - 3 Then
                     Dim splite1() As String = Strings.Split(bspr(bsprCont), "; ")
+                    If splite1.Count > 3 Then splite1 = {splite1(0), String.Join("; ", splite1, 1, splite1.Count - 2), splite1(splite1.Count - 1)}
 
                     ' An A entry starts a row and pulls the next B, and then the next C, onto the
                     ' same row. Each row therefore holds one top-down chain, and later siblings
@@ -318,6 +319,7 @@ Partial Public Class frmPyoCreate
 
                         If Strings.Mid(bspr(bsprCont), 1, 1) = "B" Then
                             splite1 = Strings.Split(bspr(bsprCont), "; ")
+                            If splite1.Count > 3 Then splite1 = {splite1(0), String.Join("; ", splite1, 1, splite1.Count - 2), splite1(splite1.Count - 1)}
                             CellX(sheet, OK, 1).Value = splite1(1)
                             If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 1).BackColor = ColorFromArgb_Str(splite1(2))
                             If bsprSt(bsprCont) = "txt" Then
@@ -342,6 +344,7 @@ Partial Public Class frmPyoCreate
 
                             If Strings.Mid(bspr(bsprCont), 1, 1) = "C" Then
                                 splite1 = Strings.Split(bspr(bsprCont), "; ")
+                                If splite1.Count > 3 Then splite1 = {splite1(0), String.Join("; ", splite1, 1, splite1.Count - 2), splite1(splite1.Count - 1)}
                                 CellX(sheet, OK, 2).Value = splite1(1)
                                 If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                                 If bsprSt(bsprCont) = "txt" Then
@@ -390,6 +393,7 @@ Partial Public Class frmPyoCreate
 
                         If Strings.Mid(bspr(bsprCont), 1, 1) = "C" Then
                             splite1 = Strings.Split(bspr(bsprCont), "; ")
+                            If splite1.Count > 3 Then splite1 = {splite1(0), String.Join("; ", splite1, 1, splite1.Count - 2), splite1(splite1.Count - 1)}
                             CellX(sheet, OK, 2).Value = splite1(1)
                             If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                             If bsprSt(bsprCont) = "txt" Then
