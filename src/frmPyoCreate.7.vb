@@ -213,6 +213,7 @@ Partial Public Class frmPyoCreate
                 ' when the following entries are one and then two levels deeper, those entries
                 ' too. Entries must arrive parent before child for this packing to work.
                 Dim y() As String = Split(TxtName(k), "; ")
+                If y.Count > 3 Then y = {y(0), String.Join("; ", y, 1, y.Count - 2), y(y.Count - 1)}
                 Dim x() As String = Split(y(0), "/")
 
                 ' The last two rows are reserved for the writer's name and signature, so item rows
@@ -251,6 +252,7 @@ Partial Public Class frmPyoCreate
                             k += 1
 
                             y = Split(TxtName(k), "; ")
+                            If y.Count > 3 Then y = {y(0), String.Join("; ", y, 1, y.Count - 2), y(y.Count - 1)}
                             x = Split(y(0), "/")
                             If x.Count = 2 Then
                                 CellX(SpreadSheet.Sheets(0), i, 1).Value = y(1)
@@ -278,6 +280,7 @@ Partial Public Class frmPyoCreate
                                 x = Split(y(0), "/")
                                 If x.Count = 3 Then
                                     y = Split(TxtName(k), "; ")
+                                    If y.Count > 3 Then y = {y(0), String.Join("; ", y, 1, y.Count - 2), y(y.Count - 1)}
                                     CellX(SpreadSheet.Sheets(0), i, 2).Value = y(1)
                                     If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                                     If CellType(k) = "txt" Then
@@ -328,6 +331,7 @@ Partial Public Class frmPyoCreate
                             x = Split(y(0), "/")
                             If x.Count = 3 Then
                                 y = Split(TxtName(k), "; ")
+                                If y.Count > 3 Then y = {y(0), String.Join("; ", y, 1, y.Count - 2), y(y.Count - 1)}
                                 CellX(SpreadSheet.Sheets(0), i, 2).Value = y(1)
                                 If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                                 If CellType(k) = "txt" Then
@@ -352,6 +356,7 @@ Partial Public Class frmPyoCreate
                             End If
                         ElseIf x.Count = 3 Then
                             y = Split(TxtName(k), "; ")
+                            If y.Count > 3 Then y = {y(0), String.Join("; ", y, 1, y.Count - 2), y(y.Count - 1)}
                             CellX(SpreadSheet.Sheets(0), i, 2).Value = y(1)
                             If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                             If CellType(k) = "txt" Then
