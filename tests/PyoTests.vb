@@ -158,6 +158,36 @@ Public Class PyoTests
         End Try
     End Sub
 
+    ' A later child with several children of its own: every item gets its row, and a coloured
+    ' second-level item that starts its own row is coloured in its own label cell.
+    <Fact>
+    Public Sub Preview_LaterChildWithChildren_ShowsEveryItem_AndColoursItsLabel()
+        TestHost.Start()
+        Dim frm = Open()
+        Dim tree As TreeView = Ctl(frm, "TreeView")
+        Ctl(frm, "txtNum").Text = "1"
+        Raise(frm, "txtNum_KeyDown", New KeyEventArgs(Keys.Enter))
+        Item(frm, tree.Nodes(0), "Skin")
+        ' Three children under Skin, then, with the last one selected, three under it.
+        For Each level In {"B", "C"}
+            Dim parent = tree.SelectedNode
+            For i = 0 To 2
+                Raise(frm, "btnAdd_Click")
+            Next
+            For i = 0 To 2
+                Item(frm, parent.Nodes(i), level & i + 1)
+            Next
+        Next
+        tree.SelectedNode = tree.Nodes(0).Nodes(1)
+        DirectCast(Ctl(frm, "ColorPicker"), DevExpress.XtraEditors.ColorEdit).Color = Color.FromArgb(255, 255, 128)
+        DirectCast(Ctl(frm, "chkTime03"), CheckBox).Checked = True
+        Raise(frm, "btnPreview_Click")
+        Assert.Equal({"작성일자||", "Skin|B1|", "|B2|", "|B3|C1", "||C2", "||C3", "작성자 이름||", "작성자 서명||"}, Labels(frm))
+        Dim sv As SheetView = DirectCast(Ctl(frm, "SpreadSheet"), FpSpread).Sheets(0)
+        Assert.Equal(Color.FromArgb(255, 255, 128).ToArgb(), CellX(sv, 2, 1).BackColor.ToArgb())
+        frm.Close()
+    End Sub
+
     <Fact>
     Public Sub Save_RefusesTakenNameAndUnnamedItem_AndNumbersAfterTheHighestCode()
         TestHost.Start()
