@@ -188,6 +188,34 @@ Public Class PyoTests
         frm.Close()
     End Sub
 
+    ' Item texts holding a semicolon are saved, reopened and modified whole.
+    <Fact>
+    Public Sub SaveReopenModify_KeepItemTextsWithSemicolon()
+        TestHost.Start()
+        Dim name As String = "PyoS" & DateTime.Now.Ticks
+        Try
+            Dim frm = Build()
+            Item(frm, DirectCast(Ctl(frm, "TreeView"), TreeView).Nodes(0).Nodes(0), "BP; mmHg")
+            Raise(frm, "btnPreview_Click")
+            Ctl(frm, "txtSsName").Text = name
+            Raise(frm, "btnSSave_Click")
+            frm.Close()
+            Dim r = Rows(name).Rows(1)
+            Assert.Equal("BP; mmHg|255,255,255|3,1", r("mff_midname") & "|" & r("mff_backcolor") & "|" & r("mff_cell"))
+
+            frm = Reopen(name)
+            Assert.Equal("Vital|BP; mmHg|", Labels(frm)(3))
+            Item(frm, DirectCast(Ctl(frm, "TreeView"), TreeView).Nodes(0).Nodes(1), "Pulse;bpm")
+            Raise(frm, "btnPreview_Click")
+            Raise(frm, "btnSSave_Click")
+            frm.Close()
+            r = Rows(name).Rows(2)
+            Assert.Equal("Pulse;bpm|255,255,255|4,1", r("mff_midname") & "|" & r("mff_backcolor") & "|" & r("mff_cell"))
+        Finally
+            Exec("DELETE FROM makefixedform WHERE mff_name = @p0", name)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Save_RefusesTakenNameAndUnnamedItem_AndNumbersAfterTheHighestCode()
         TestHost.Start()
