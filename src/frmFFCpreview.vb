@@ -745,11 +745,11 @@ Public Class frmFFCpreview
 
             Next
 
-            For Each col As Object In .Columns
-                .AddSpanCell(0, Scol, 1, 3)
-                ' Scol is a ByVal copy, so stepping it by 4 moves the date span onto each group's
-                ' D/E/N triple without affecting the caller.
+            For p As Integer = 1 To Period
+                ' Scol is a ByVal copy, so stepping it by 4 moves the date span onto each later
+                ' group's D/E/N triple without affecting the caller.
                 Scol = Scol + 4
+                .AddSpanCell(0, Scol, 1, 3)
             Next
 
         End With
