@@ -352,7 +352,7 @@ EditSave:
                             If CellX(Spread.Sheets(0), e.Row, i).Tag <> "SaveComplete" Then
                                 ' The clicked column's cell type decides whether the other
                                 ' columns' cells get False or "".
-                                If CellX(Spread.Sheets(0), j, e.Column).CellType.ToString = "CheckBoxCellType" Then
+                                If CellX(Spread.Sheets(0), j, e.Column).CellType?.ToString = "CheckBoxCellType" Then
                                     CellX(Spread.Sheets(0), j, i).Value = False
                                 Else
                                     CellX(Spread.Sheets(0), j, i).Value = ""
