@@ -519,13 +519,12 @@ Partial Public Class frmPyoCreate
                 CellX(SpreadSheet.Sheets(0), 1 + iNum, iCol + 2).Value = "N"
             Next
 
-            ' The column collection only sets how many times this runs. ChkColumn is ByVal, so
-            ' stepping it by 4 changes only the local copy. This loop must stay last, because the
-            ' loops above need the original value.
-            For Each c As Object In .Columns
+            ' One span per group of four. ChkColumn is ByVal, so stepping it by 4 changes only the
+            ' local copy. This loop must stay last, because the loops above need the original value.
+            Do While ChkColumn < .ColumnCount
                 .AddSpanCell(0, ChkColumn, 1, 3)
                 ChkColumn = ChkColumn + 4
-            Next
+            Loop
         End With
     End Sub
 
