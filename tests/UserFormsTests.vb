@@ -29,9 +29,9 @@ Public Class UserFormsTests
         End Using
     End Function
 
-    ' Defines a one-time ("O") form with a text, a check and a combo row through frmFixFormCreate
-    ' and returns its code.
-    Private Shared Function DefineForm(user As pelnodexVarSetup.clsVarSetup.userRecord, name As String) As String
+    ' Defines a one-time ("O") form, or the type of the time box given, with a text, a check and a
+    ' combo row through frmFixFormCreate and returns its code.
+    Private Shared Function DefineForm(user As pelnodexVarSetup.clsVarSetup.userRecord, name As String, Optional timeBox As String = "chkTime03") As String
         Dim frm As New frmFixFormCreate With {.mUsrR = user}
         frm.Show()
         For Each item In {"명료", "기면"}
@@ -48,7 +48,7 @@ Public Class UserFormsTests
         CellX(sv, 1, "대항목").Value = "낙상주의"
         CellX(sv, 2, "대항목").Value = "의식" : CellX(sv, 2, "셀타입").Value = "콤보박스" : CellX(sv, 2, "콤보").Value = mcNum
         Ctl(frm, "txtSsName").Text = name
-        DirectCast(Ctl(frm, "chkTime03"), CheckBox).Checked = True
+        DirectCast(Ctl(frm, timeBox), CheckBox).Checked = True
         Raise(frm, "btnSSave_Click")
         frm.Close()
         Return Scalar("SELECT mff_code FROM makefixform WHERE mff_name = @p0 LIMIT 1", name) & ""
@@ -106,6 +106,32 @@ Public Class UserFormsTests
             Raise(frm, "삭제ToolStripMenuItem2_Click")
             frm.Close()
             Assert.Equal(user.Name, Scalar("SELECT ff_dcuser FROM fixedform WHERE ff_auto = @p0 AND ff_dc = '1'", auto))
+        Finally
+            Drop(code)
+        End Try
+    End Sub
+
+    ' On a daily (D/E/N) form a click on the row-1 box of the separator after the first block,
+    ' whose item cells have no cell type, leaves the preview and the entry form working.
+    <Fact>
+    Public Sub SeparatorBoxClick()
+        Dim user = TestHost.Start()
+        Dim name As String = "UF" & DateTime.Now.Ticks
+        Dim code As String = DefineForm(user, name, "chkTime01")
+        Try
+            Dim def As New frmFixFormCreate With {.mUsrR = user}
+            def.Show()
+            Ctl(def, "cmbPsSearch").Text = name & " / " & code
+            def.btnPreview.PerformClick()
+            Dim pre As frmFFCpreview = TestHost.OpenForm(Of frmFFCpreview)()
+            TestHost.ClickCheck(DirectCast(Ctl(pre, "spr"), FpSpread), 1, pre.Scol + 3)
+            pre.Close()
+            def.Close()
+
+            Dim frm As frmAdd = OpenAdd(user, name, code)
+            Dim scol As Integer = frm.GetType().GetField("Scol", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
+            TestHost.ClickCheck(DirectCast(Ctl(frm, "spr"), FpSpread), 1, scol + 3)
+            frm.Close()
         Finally
             Drop(code)
         End Try
