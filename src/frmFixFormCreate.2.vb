@@ -199,15 +199,15 @@ Partial Public Class frmFixFormCreate
    Private Sub AddSpanCellCol()
       Dim sv As SheetView = spr.Sheets(0)
 
-      ' An empty column-3 cell lets column 2 cover columns 2 to 4. An empty column-4 cell lets
-      ' column 3 cover columns 3 and 4.
+      ' An empty column-3 cell lets column 2 cover columns 2 to 4 (2 and 3 when column 4 holds a
+      ' name). An empty column-4 cell lets column 3 cover columns 3 and 4.
       For i As Integer = 0 To sv.RowCount - 1
          For j As Integer = 3 To 4
             ' In VB a never-edited cell's Value is Nothing, and Nothing = "" is True, so untouched
             ' cells count as blank here and in AddSpanCellRow.
             If modComSpread.CellX(sv, i, j).Value = "" Then
                If j = 3 Then
-                  sv.AddSpanCell(i, j - 1, 1, 3)
+                  sv.AddSpanCell(i, j - 1, 1, If(CStr(modComSpread.CellX(sv, i, 4).Value) = "", 3, 2))
                ElseIf j = 4 Then
                   sv.AddSpanCell(i, j - 1, 1, 2)
                End If
