@@ -704,7 +704,7 @@ Partial Public Class frmPrint00
             BorderSet(sheet, 2, 31, 2, 52, Nothing, False, True, False, False) '우측상단 라인
             BorderSet(sheet, 3, 0, 3, 52, Nothing, False, True, False, False) '테이블 상단
             BorderSet(sheet, 0, 30, 2, 30, Nothing, False, False, True, False) '제목 구분선
-            BorderSet(sheet, 0, 36, 2, 36, Nothing, False, False, True, False) '제목 구분선
+            BorderSet(sheet, 0, 37, 2, 37, Nothing, False, False, True, False) '제목 구분선
             BorderSet(sheet, 0, 44, 2, 44, Nothing, False, False, True, False) '제목 구분선
             BorderSet(sheet, 3, 0, 3, 52, Nothing, False, True, False, False) '제목 최종 하단
             ' The domain top lines use the same starting rows as the labels: 5, 11, 17, 23, 29 and
