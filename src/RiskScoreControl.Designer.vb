@@ -352,7 +352,7 @@ Partial Class RiskScoreControl
         Me.SprYokchang2_Sheet1.Cells.Get(3, 2).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
         Me.SprYokchang2_Sheet1.Cells.Get(3, 2).Locked = True
         Me.SprYokchang2_Sheet1.Cells.Get(3, 2).Tag = "B2_1_26"
-        Me.SprYokchang2_Sheet1.Cells.Get(3, 2).Value = "말로 지시하면 반응하지만, 체위변경을 해달라고 하거나 불편하다고 " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "항상 말할 수 있는 것은 아님. 또는 6~2 사지에 통증이나 불편감을 느끼지 못함."
+        Me.SprYokchang2_Sheet1.Cells.Get(3, 2).Value = "말로 지시하면 반응하지만, 체위변경을 해달라고 하거나 불편하다고 " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "항상 말할 수 있는 것은 아님. 또는 1~2 사지에 통증이나 불편감을 느끼지 못함."
         Me.SprYokchang2_Sheet1.Cells.Get(3, 2).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Me.SprYokchang2_Sheet1.Cells.Get(3, 3).Border = ComplexBorder4
         Me.SprYokchang2_Sheet1.Cells.Get(3, 3).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
@@ -514,7 +514,7 @@ Partial Class RiskScoreControl
         Me.SprYokchang2_Sheet1.Cells.Get(6, 1).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
         Me.SprYokchang2_Sheet1.Cells.Get(6, 1).Locked = True
         Me.SprYokchang2_Sheet1.Cells.Get(6, 1).Tag = "B2_1_6"
-        Me.SprYokchang2_Sheet1.Cells.Get(6, 1).Value = "2. 가끔 젖어있음"
+        Me.SprYokchang2_Sheet1.Cells.Get(6, 1).Value = "2. 자주 젖어있음"
         Me.SprYokchang2_Sheet1.Cells.Get(6, 1).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Me.SprYokchang2_Sheet1.Cells.Get(6, 2).Border = ComplexBorder4
         TextCellType21.Multiline = True
