@@ -76,6 +76,8 @@ Public Class SaveCGTests
                 "1=1;21=1;22=2;23=1;24=3;25=0;27=0;28=3;29=9;30=농업", "27", "lblScoreAll", "(27)")>
     <InlineData("E1", "GDS", "10000002", "spr:sprGds:@4", "1=4", "4", "lblScoreAll", "4.중등도의")>
     <InlineData("F1", "CDR", "10000002", "cell:SprCDR:1,3|cell:SprCDR:2,3|cell:SprCDR:3,3|cell:SprCDR:4,2|cell:SprCDR:5,3|cell:SprCDR:6,3", "1=1;4=0.5;6=1", "1", "lblScoreAll", "CDR 1")>
+    <InlineData("F1", "CDR", "10000002", "cell:SprCDR:1,6|cell:SprCDR:2,1|cell:SprCDR:3,1|cell:SprCDR:4,1|cell:SprCDR:5,1|cell:SprCDR:6,7", "1=4;2=0;6=5", "0.5", "lblScoreAll", "CDR 0.5")>
+    <InlineData("F1", "CDR", "10000002", "cell:SprCDR:1,3|cell:SprCDR:2,3|cell:SprCDR:3,6|cell:SprCDR:4,6|cell:SprCDR:5,7|cell:SprCDR:6,7", "1=1;3=4;6=5", "4", "lblScoreAll", "CDR 4")>
     <InlineData("G1", "폐렴", "10000001", "chk:CommunityPneumoniaCheck|txt:txtOxygen=93|val:ScoreSpread:1:0,1=혼돈|combo:ScoreSpread:1:0,2=1|combo:ScoreSpread:1:1,2=0|combo:ScoreSpread:1:2,2=1|combo:ScoreSpread:1:3,2=0|combo:ScoreSpread:1:4,2=1",
                 "1=0;2=93;3=혼돈;8=1;9=0;12=1", "3", "lblScoreAll", "3")>
     <InlineData("G1", "폐렴", "10000003", "chk:chkA_gita|combo:ScoreSpread:0:0,4=경도|combo:ScoreSpread:0:1,4=중등도|combo:ScoreSpread:0:2,4=경도|combo:ScoreSpread:0:3,4=경도|combo:ScoreSpread:0:4,4=경도|combo:ScoreSpread:0:5,4=경도",
