@@ -84,6 +84,26 @@ Public Class HMTests
         End Try
     End Sub
 
+    ''' <summary>An MMSE wording save stopped by a blank item keeps the stored D1/D2 texts.</summary>
+    <Fact>
+    Public Sub HMChange_MmseSaveWithBlankItem_KeepsStoredTexts()
+        TestHost.Start()
+        Table("INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung, bl_user, bl_etc1) SELECT 'CF', CONCAT('D2_', seq), 'D2', 'HMTEST', CONCAT('항목', seq) FROM seq_0_to_42")
+        Dim count = Function() Table("SELECT * FROM baselist WHERE bl_gubun = 'CF' AND bl_myung IN ('D1', 'D2')").Rows.Count
+        Dim stored = count()
+        Try
+            Using f As New frmHMChange()
+                Ctl(Of CheckBox)(f, "chk1").Checked = True
+                Ctl(Of FpSpread)(f, "SprMMSEChg").Sheets(0).GetCellFromTag(Nothing, "D1_5").Text = ""
+                Raise(f, "btnD1save_Click")
+            End Using
+            Assert.Contains(TestHost.Messages, Function(m) m.StartsWith("입력이 안된"))
+            Assert.Equal(stored, count())
+        Finally
+            Table("DELETE FROM baselist WHERE bl_myung = 'D2' AND bl_user = 'HMTEST'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub YeweChg_ItemSavedForTodayListsAfterReopen_ReplacesAndDeletes()
         Dim user = TestHost.Start()
