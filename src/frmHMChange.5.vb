@@ -212,10 +212,9 @@ Partial Public Class frmHMChange
                 yokchangEtc2(73) = .Cells(Yokchang02.B2_1_T6.Row.Index, Yokchang02.B2_1_T6.Column.Index).Text
 
                 For i = 1 To 73
-                    ' Template 2 has no exempt cell and no Trim, so a cell holding only spaces
-                    ' passes while an empty one is refused. VB's = treats Nothing as equal to "",
-                    ' so a cell with no text at all is refused too.
-                    If yokchangEtc2(i) = "" Then
+                    ' Template 2 has no exempt cell. As in template 1, a cell holding only spaces
+                    ' is refused like an empty one, and so is a cell with no text at all.
+                    If Trim(yokchangEtc2(i)) = "" Then
                         Msg("입력이 안된 부분이 있습니다. 텍스트 입력을 완료하고 저장해주세요!!", MessageBoxButtons.OK, 1, "")
                         Exit Sub
                     End If
