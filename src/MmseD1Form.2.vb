@@ -32,12 +32,11 @@ Partial Public Class MmseD1Form
 
         dt = WS.My_SELECT(WS.myCon, sSql, WS.WSREC.DBDir)
 
-        ' With no matching rows the cells keep whatever text they already had, and no error is
-        ' raised.
-        If dt.Rows.Count <> 0 Then
+        ' With fewer than the 44 rows read below, the cells keep whatever text they already had,
+        ' and no error is raised.
+        If dt.Rows.Count >= 44 Then
             For t = 0 To 43
-                ' Assumes at least 44 matching rows once any exist, since rows 0 to 43 are
-                ' read by index. A NULL bl_etc1 makes CStr throw.
+                ' Rows 0 to 43 are read by index. A NULL bl_etc1 makes CStr throw.
                 myArr(t) = CStr(dt.Rows(t)("bl_etc1"))
             Next
 
