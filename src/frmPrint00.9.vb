@@ -45,9 +45,8 @@ Partial Public Class frmPrint00
         SQL = " SELECT * FROM baselist WHERE bl_gubun = 'CF' AND bl_myung = 'D2'
                 ORDER BY substring_index(bl_code, 'D2_', -1) + 0 "
         SelectDt = modCommon.My_SELECT(modCommon.myCon, SQL, modCommon.WSREC.DBDir)
-        If SelectDt.Rows.Count <> 0 Then
-            ' Once any row comes back, exactly 42 rows are read by position, so the table must
-            ' hold at least 42 D2 rows, or Rows(i) throws before any layout is done.
+        If SelectDt.Rows.Count >= 42 Then
+            ' Exactly 42 rows are read by position. With fewer D2 rows, strTitle stays empty.
             For i As Integer = 0 To 41
                 strTitle(i) = SelectDt.Rows(i).Item("bl_etc1")
             Next
