@@ -55,10 +55,9 @@ Partial Public Class frmPrint00
         ' the label of D1_n.
         Dim SQLs As String = " select * from baselist where bl_gubun = 'CF' and bl_myung = 'D1' order by substring_index(bl_code, 'D1_', -1) + 0 "
         DSs = My_SELECT(myCon, SQLs, WSREC.DBDir)
-        If DSs.Rows.Count <> 0 Then
-            ' Once any D1 row exists, at least 44 rows are required. With fewer rows, Rows(ii)
-            ' throws before anything is laid out. A NULL bl_etc1 also throws on the conversion to
-            ' String.
+        If DSs.Rows.Count >= 44 Then
+            ' 44 rows are read. With fewer D1 rows, D0 stays empty. A NULL bl_etc1 throws on the
+            ' conversion to String.
             For ii As Integer = 0 To 43
                 D0(ii) = DSs.Rows(ii)("bl_etc1")
             Next
@@ -198,7 +197,7 @@ Partial Public Class frmPrint00
             .Cells(57, 1).CellType = ctp
 
             '예전 디비와의 호환성 때문에....
-            If DSs.Rows.Count <> 0 Then
+            If DSs.Rows.Count >= 44 Then
 
                 ' In this branch labels come from D0; the Else branch uses literals. Positions,
                 ' spans and DataCellSet keys must match exactly between the two. D0(0) to D0(12)
@@ -661,8 +660,8 @@ Partial Public Class frmPrint00
             Else
 
 
-                ' Default labels, used when baselist has no D1 rows. They take the place of D0(0)
-                ' onward from the other branch and must keep the same cells, spans and keys.
+                ' Default labels, used when baselist has fewer than 44 D1 rows. They take the place
+                ' of D0(0) onward from the other branch and must keep the same cells, spans and keys.
                 CellSet(.Cells(10, 1), "지남력", 2, 2, New Font("돋움", 9, FontStyle.Bold))
                 Call .AddSpanCell(10, 1, 22, 2)
                 CellSet(.Cells(10, 3), "시간" & vbCrLf & "(5점)", 2, 2, New Font("돋움", 9, FontStyle.Bold))
