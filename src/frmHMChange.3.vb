@@ -234,7 +234,7 @@ Partial Public Class frmHMChange
                     Dim ls() As String
                     ReDim Preserve ls(53)
                     SQL = " SELECT * FROM baselist " &
-                                      "WHERE bl_gubun = 'CF' and bl_myung = 'B1_1' order by substring_index(bl_code, '_', -1) + 0 "
+                                      "WHERE bl_gubun = 'CF' and bl_myung = 'B1_1' order by substring_index(bl_code, '_', -1) + 0, bl_code "
                     Dim Rec As DataTable = pelnodexModCommon.modCommon.My_SELECT(myCon, SQL, pelnodexModCommon.modCommon.WSREC.DBDir)
                     ' An empty B1_1 list does not return, so the B2_1 block below still runs. That
                     ' block returns on its own empty list.
@@ -319,7 +319,7 @@ Partial Public Class frmHMChange
                     Dim ls() As String
                     ReDim Preserve ls(73)
                     SQL = " SELECT * FROM baselist " &
-                                      "WHERE bl_gubun = 'CF' and bl_myung = 'B2_1' order by substring_index(bl_code, '_', -1) + 0 "
+                                      "WHERE bl_gubun = 'CF' and bl_myung = 'B2_1' order by substring_index(bl_code, '_', -1) + 0, bl_code "
                     Dim Rec As DataTable = pelnodexModCommon.modCommon.My_SELECT(myCon, SQL, pelnodexModCommon.modCommon.WSREC.DBDir)
                     If Rec.Rows.Count = 0 Then Return
 
@@ -520,7 +520,7 @@ Partial Public Class frmHMChange
                     ' Rec now holds the D1 list in numeric suffix order. The unordered scan above
                     ' decides only which boxes are checked, never the cell text.
                     Rec = My_SELECT(myCon, SQL, WSREC.DBDir)
-                    If Rec.Rows.Count = 0 Then Return
+                    If Rec.Rows.Count < 44 Then Return
 
                     ' Indexes 0 to 42 fill cells D1_0 to D1_42 one to one, and index 43 is the
                     ' label tested below. At least 44 rows are therefore needed.
@@ -588,7 +588,7 @@ Partial Public Class frmHMChange
                     SQL = " SELECT * FROM baselist " &
                                    "WHERE bl_gubun = 'CF' and bl_myung = 'D2' order by substring_index(bl_code, 'D2_', -1) + 0 "
                     Rec = My_SELECT(myCon, SQL, WSREC.DBDir)
-                    If Rec.Rows.Count = 0 Then Return
+                    If Rec.Rows.Count < 43 Then Return
 
                     For i As Integer = 0 To 42
                         fl1(i) = Rec.Rows(i)("bl_etc1")
@@ -655,7 +655,7 @@ Partial Public Class frmHMChange
                     SQL = " SELECT * FROM baselist " &
                                    "WHERE bl_gubun = 'CF' and bl_myung = 'D2' order by substring_index(bl_code, 'D2_', -1) + 0 "
                     Rec = My_SELECT(myCon, SQL, WSREC.DBDir)
-                    If Rec.Rows.Count = 0 Then Return
+                    If Rec.Rows.Count < 43 Then Return
 
                     For i As Integer = 0 To 42
                         fl1(i) = Rec.Rows(i)("bl_etc1")
@@ -871,10 +871,9 @@ Partial Public Class frmHMChange
                        "WHERE bl_gubun = 'CF' and bl_myung = 'G1' order by substring_index(bl_code, 'G1_', -1) + 0 "
                 Dim Rec As DataTable = My_SELECT(myCon, SQL, WSREC.DBDir)
 
-                ' Unlike the other tabs there is no early Return here; with no rows, nothing is
-                ' written. Any nonzero count must be at least 29, since the loop reads Rows(0) to
-                ' Rows(28).
-                If Rec.Rows.Count <> 0 Then
+                ' Unlike the other tabs there is no early Return here; with fewer than the 29 rows
+                ' the loop reads (Rows(0) to Rows(28)), nothing is written.
+                If Rec.Rows.Count > 28 Then
                     ReDim Preserve strList(28)
                     For i As Integer = 0 To 28
                         strList(i) = Rec.Rows(i)("bl_etc1")
