@@ -37,9 +37,9 @@ Partial Public Class frmPrint00
 
         Dim bl_etc1 As String() = Nothing
 
-        ' The five criterion texts are taken from sorted rows 24 to 28. So any non-empty result
-        ' must have at least 29 rows, or the loop indexes past the end.
-        If dt.Rows.Count <> 0 Then
+        ' The five criterion texts are taken from sorted rows 24 to 28. With fewer than 29 rows,
+        ' the built-in texts further down are used.
+        If dt.Rows.Count > 28 Then
             ' bl_etc1 is still Nothing here, so this just allocates indexes 0 to 4, one per
             ' criterion.
             ReDim Preserve bl_etc1(4)
@@ -167,7 +167,7 @@ Partial Public Class frmPrint00
 
             ' When the lookup returned rows, its texts replace the built-in CURB-65 wording.
             ' Either way, the criteria start on rows 14, 16, 18, 20 and 23.
-            If dt.Rows.Count <> 0 Then
+            If dt.Rows.Count > 28 Then
                 CellSetTxt(.Cells(14, 1), bl_etc1(0), 1, 2, New Font("맑은 고딕", 9, FontStyle.Regular), True)
                 .AddSpanCell(14, 1, 2, 25)
                 CellSetTxt(.Cells(16, 1), bl_etc1(1), 1, 2, New Font("맑은 고딕", 9, FontStyle.Regular), True)
@@ -179,7 +179,7 @@ Partial Public Class frmPrint00
                 CellSetTxt(.Cells(23, 1), bl_etc1(4), 1, 2, New Font("맑은 고딕", 9, FontStyle.Regular), True)
                 .AddSpanCell(23, 1, 2, 25)
             Else
-                ' These are the built-in texts, used only when the lookup returns no rows.
+                ' These are the built-in texts, used only when the lookup returns fewer than 29 rows.
                 CellSetTxt(.Cells(14, 1), "C(Confusion)", 1, 2, New Font("맑은 고딕", 9, FontStyle.Regular), True)
                 .AddSpanCell(14, 1, 2, 25)
                 CellSetTxt(.Cells(16, 1), "U(BUN, Blood Urea Nitrogen): ＞19mg/dL", 1, 2, New Font("맑은 고딕", 9, FontStyle.Regular), True)
