@@ -32,16 +32,15 @@ Partial Public Class frmPrint00
         sSql = " SELECT * FROM baselist WHERE bl_gubun = 'CF' AND bl_myung = 'G1' ORDER BY SUBSTRING_INDEX(bl_code, 'G1_', -1) + 0 "
         dt = My_SELECT(myCon, sSql, WSREC.DBDir)
 
-        ' A nonzero count counts as True. With zero rows, Col stays unallocated and the fixed
-        ' default text further down is used.
-        If dt.Rows.Count Then
+        ' With fewer than the 24 rows read below, Col stays unallocated and the fixed default
+        ' text further down is used.
+        If dt.Rows.Count >= 24 Then
             ' Col has no bounds yet, so this only allocates 24 slots (0 to 23). Nothing is left to
             ' preserve.
             ReDim Preserve Col(23)
 
-            ' This reads exactly rows 0 to 23, so once any G1 row exists the query must return at
-            ' least 24 rows. Each bl_etc1 must also be non-null, because CStr does not accept
-            ' DBNull.
+            ' This reads exactly rows 0 to 23. Each bl_etc1 must also be non-null, because CStr
+            ' does not accept DBNull.
             For i = 0 To 23
                 Col(i) = CStr(dt.Rows(i).Item("bl_etc1"))
             Next i
@@ -162,7 +161,7 @@ Partial Public Class frmPrint00
             BorderSet(Sheet, 8, 1, 36, 1, Nothing, True, False, False, False)
             BorderSet(Sheet, 8, 35, 36, 35, Nothing, False, False, True, False)
             '--------------------------------------
-            If dt.Rows.Count Then
+            If dt.Rows.Count >= 24 Then
                 ' Col index = column group * 6 + criterion row. Indexes 0 to 5 are the indicator
                 ' column, 6 to 11 mild, 12 to 17 moderate and 18 to 23 severe. For example,
                 ' Col(15) is the moderate cell of the fourth criterion, at row 22.
