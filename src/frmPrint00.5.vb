@@ -165,7 +165,7 @@ Partial Public Class frmPrint00
             .Cells(56, 1).CellType = Text
 
             '기동력
-            Sql = " select * from baselist where bl_gubun = 'CF' and bl_myung = 'B1_1' order by substring_index(bl_code, '_', -1) + 0 "
+            Sql = " select * from baselist where bl_gubun = 'CF' and bl_myung = 'B1_1' order by substring_index(bl_code, '_', -1) + 0, bl_code "
             dt = pelnodexModCommon.modCommon.My_SELECT(pelnodexModCommon.modCommon.myCon, Sql, pelnodexModCommon.modCommon.WSREC.DBDir)
 
             ' Tmp starts unallocated. This gives indexes 0 to 53, and index 0 is never used, so
