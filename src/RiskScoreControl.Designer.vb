@@ -373,7 +373,7 @@ Partial Class RiskScoreControl
         Me.SprYokchang2_Sheet1.Cells.Get(3, 4).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Me.SprYokchang2_Sheet1.Cells.Get(3, 5).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.SprYokchang2_Sheet1.Cells.Get(3, 5).Locked = False
-        Me.SprYokchang2_Sheet1.Cells.Get(3, 5).Tag = "기동력과거력3-3"
+        Me.SprYokchang2_Sheet1.Cells.Get(3, 5).Tag = "기동력과거력3-1"
         Me.SprYokchang2_Sheet1.Cells.Get(3, 5).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Me.SprYokchang2_Sheet1.Cells.Get(3, 6).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.SprYokchang2_Sheet1.Cells.Get(3, 6).Locked = False
