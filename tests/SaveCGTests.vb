@@ -123,6 +123,24 @@ Public Class SaveCGTests
         End Try
     End Sub
 
+    ' Unticking the only ticked FLACC row leaves a score of 0, on the main screen and in the record.
+    <Fact>
+    Public Sub C1_FlaccUntickedScoresZero()
+        Dim user = TestHost.Start()
+        If Not TableExist(myCon, "", WSREC.DBDir, "fixedformsign") Then TableCreate(myCon, "", WSREC.DBDir, "fixedformsign")
+        Clean("10000002", "C1")
+        Try
+            Dim main = Open(user, "통증", "10000002")
+            Answer(main, "chk:chkPainEx01|chk:chkFLACC|spr:sprFLACC:1,3|spr:sprFLACC:1,3")
+            Assert.Equal("FLACC 경도 (0) ", main.lblScoreFLACC.Text)
+            main.btnSave.PerformClick()
+            main.Close()
+            Assert.Equal("0", Rows("10000002", "C1").Rows(0)("ff_score") & "")
+        Finally
+            Clean("10000002", "C1")
+        End Try
+    End Sub
+
     ' A doctor (a user whose room is in the doctor table) saving D1 signs as the doctor: ff_text5 and
     ' ffs_sign5. The record shows both again, and a nurse's update keeps them.
     <Fact>
