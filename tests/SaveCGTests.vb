@@ -141,6 +141,29 @@ Public Class SaveCGTests
         End Try
     End Sub
 
+    ' A settings list shorter than the rows its tab reads (D2 without its label row, G1 with only
+    ' the 24 child texts) leaves the designed texts, and the tab opens without an error (an error in
+    ' its Load goes to Application.ThreadException, as on the host).
+    <Theory>
+    <InlineData("tci5", "D2", 0, 42, "sprMMSE2")>
+    <InlineData("폐렴", "G1", 1, 24, "ScoreSpread")>
+    Public Sub ShortSettingsList_TabOpens(tab As String, code As String, first As Integer, count As Integer, spread As String)
+        Dim user = TestHost.Start()
+        My_EXECUTE(myCon, String.Format("INSERT INTO baselist (bl_gubun, bl_code, bl_myung, bl_user, bl_etc1) SELECT 'CF', CONCAT('{0}_', seq), '{0}', 'SAVECG', CONCAT('항목', seq) FROM seq_{1}_to_{2}", code, first, first + count - 1), WSREC.DBDir)
+        Dim errors As New List(Of Exception)
+        Dim onError As Threading.ThreadExceptionEventHandler = Sub(s, e) errors.Add(e.Exception)
+        AddHandler Application.ThreadException, onError
+        Try
+            Dim main = Open(user, tab, "10000001")
+            Assert.Single(main.Controls.Find(spread, True))
+            main.Close()
+            Assert.Empty(errors)
+        Finally
+            RemoveHandler Application.ThreadException, onError
+            My_EXECUTE(myCon, "DELETE FROM baselist WHERE bl_myung = '" & code & "' AND bl_user = 'SAVECG'", WSREC.DBDir)
+        End Try
+    End Sub
+
     ' A doctor (a user whose room is in the doctor table) saving D1 signs as the doctor: ff_text5 and
     ' ffs_sign5. The record shows both again, and a nurse's update keeps them.
     <Fact>
