@@ -76,9 +76,8 @@ Public Class frmWriteList
     End Sub
 
     ''' <summary>
-    ''' Fills cmbCF. Index 0 is always "전체", and every other entry ends in " / code". Search and
-    ''' Search2 map positions 1 to 8 to A1 through G by index, while SearchNew and SearchNewA read
-    ''' the code after " / ".
+    ''' Fills cmbCF. Index 0 is always "전체", and every other entry ends in " / code". The searches
+    ''' read the form type from the code after " / ".
     ''' </summary>
     Private Sub SetCommonForm()
         Dim AddFormIndex As Integer = 1, AddFormQty As Integer = 1
@@ -602,8 +601,10 @@ ORDER BY ff_ymd DESC, ff_time DESC "
                 sSql = sSql & " AND ff_ymd >= '" & WrSdate & "' AND ff_ymd <= '" & WrEdate & "' "
             End If
 
-            If cmbCF.SelectedIndex <= 8 Then
-                Select Case cmbCF.SelectedIndex
+            Dim CfParts As String() = Split(CStr(cmbCF.SelectedItem), " / ")
+            Dim CfFamily As Integer = Array.IndexOf(New String() {"A1", "A2", "B", "C", "D", "E", "F", "G"}, CfParts(UBound(CfParts))) + 1
+            If CfFamily >= 1 Then
+                Select Case CfFamily
                     Case 1
                         sSql += " AND left(ff_gubun, 2) = 'A1' "
                     Case 2
@@ -835,8 +836,10 @@ ORDER BY ff_ymd DESC, ff_time DESC "
                         sSql = sSql & " AND ff_ymd >= '" & WrSdate & "' AND ff_ymd <= '" & WrEdate & "' "
                     End If
 
-                    If cmbCF.SelectedIndex <= 8 Then
-                        Select Case cmbCF.SelectedIndex
+                    Dim CfParts As String() = Split(CStr(cmbCF.SelectedItem), " / ")
+                    Dim CfFamily As Integer = Array.IndexOf(New String() {"A1", "A2", "B", "C", "D", "E", "F", "G"}, CfParts(UBound(CfParts))) + 1
+                    If CfFamily >= 1 Then
+                        Select Case CfFamily
                             Case 1
                                 sSql += " AND left(ff_gubun, 2) = 'A1' "
                             Case 2
