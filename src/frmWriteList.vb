@@ -471,10 +471,10 @@ ORDER BY ff_ymd DESC, ff_time DESC "
                 CfStatus.SuName = dr("it_suname")
                 CfStatus.Sex = dr("it_sex")
                 CfStatus.Age = dr("it_birthday")
-                CfStatus.BsCode = dr("bscode")
+                CfStatus.BsCode = dr("bscode") & ""
                 CfStatus.IbYmd = dr("it_ibymd")
                 CfStatus.Yuhyung = dr("ch_yuhyung")
-                CfStatus.JinChal = dr("bshjinchal")
+                CfStatus.JinChal = dr("bshjinchal") & ""
                 CellX(sprList.Sheets(0), row, "서식종류").Tag = CfStatus
                 CellX(sprList.Sheets(0), row, "서식종류").Value = FormNameSearch(CfStatus.Gubun)
                 CellX(sprList.Sheets(0), row, "작성일자").Value = Microsoft.VisualBasic.Left(CfStatus.WrYmd, 4) & "-" & Mid(CfStatus.WrYmd, 5, 2) & "-" & Mid(CfStatus.WrYmd, 7, 2)
@@ -670,10 +670,10 @@ ORDER BY ff_ymd DESC, ff_time DESC "
                         CfStatus.SuName = dr2("it_suname")
                         CfStatus.Sex = dr2("it_sex")
                         CfStatus.Age = dr2("it_birthday")
-                        CfStatus.BsCode = dr2("bscode")
+                        CfStatus.BsCode = dr2("bscode") & ""
                         CfStatus.IbYmd = dr2("it_ibymd")
                         CfStatus.Yuhyung = dr2("ch_yuhyung")
-                        CfStatus.JinChal = dr2("bshjinchal")
+                        CfStatus.JinChal = dr2("bshjinchal") & ""
                         CellX(sprList.Sheets(0), AddFormIndex, "서식종류").Tag = CfStatus
                         AryGubun(AddFormIndex) = CfStatus.Gubun
                         CellX(sprList.Sheets(0), AddFormIndex, "작성일자").Value = CfStatus.WrYmd
@@ -878,10 +878,10 @@ ORDER BY ff_ymd DESC, ff_time DESC "
                             CfStatus.SuName = dr2("it_suname")
                             CfStatus.Sex = dr2("it_sex")
                             CfStatus.Age = dr2("it_birthday")
-                            CfStatus.BsCode = dr2("bscode")
+                            CfStatus.BsCode = dr2("bscode") & ""
                             CfStatus.IbYmd = dr2("it_ibymd")
                             CfStatus.Yuhyung = dr2("ch_yuhyung")
-                            CfStatus.JinChal = dr2("bshjinchal")
+                            CfStatus.JinChal = dr2("bshjinchal") & ""
                             CellX(sprList.Sheets(0), AddFormIndex, "서식종류").Tag = CfStatus
                             AryGubun(AddFormIndex) = CfStatus.Gubun
                             CellX(sprList.Sheets(0), AddFormIndex, "작성일자").Value = CfStatus.WrYmd
@@ -1163,10 +1163,10 @@ ORDER BY ff_ymd DESC, ff_time DESC "
                     CfStatus.SuName = dr("it_suname")
                     CfStatus.Sex = dr("it_sex")
                     CfStatus.Age = dr("it_birthday")
-                    CfStatus.BsCode = dr("bscode")
+                    CfStatus.BsCode = dr("bscode") & ""
                     CfStatus.IbYmd = dr("it_ibymd")
                     CfStatus.Yuhyung = dr("ch_yuhyung")
-                    CfStatus.JinChal = dr("bshjinchal")
+                    CfStatus.JinChal = dr("bshjinchal") & ""
                     ' The row's ChartStruct is kept in the Tag of the form-type cell.
                     CellX(sprList.Sheets(0), row, "서식종류").Tag = CfStatus
                     CellX(sprList.Sheets(0), row, "서식종류").Value = FormNameSearch(CfStatus.Gubun)
