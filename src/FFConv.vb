@@ -77,7 +77,7 @@ Public Class FFConv
     End Sub
 
     Private Sub GetReSizeImages(auto As Long)
-        Dim sSQL As String = String.Format(" SELECT ff_auto, ff_insign, ff_upsign, ff_dcsign, ff_sign5 FROM FixedForm WHERE ff_auto = {0}", auto)
+        Dim sSQL As String = String.Format(" SELECT ff_auto, ff_insign, ff_upsign, ff_dcsign, ff_sign5 FROM fixedform WHERE ff_auto = {0}", auto)
 
         Using dt As DataTable = My_SELECT(myCon, sSQL, WSREC.DBDir)
             If dt.Rows.Count > 0 Then
@@ -161,7 +161,7 @@ Public Class FFConv
     Private Function GetFixedFormAutos(loopIndex As Int32) As List(Of Long)
         ' There is no offset and no ORDER BY, so each call takes any 100 unmarked rows and batches
         ' advance only through SetSignNull. Rows whose ff_field100 is NULL never match <> '1'.
-        Dim sSQL As String = "SELECT ff_auto FROM FixedForm WHERE ff_field100 <> '1' LIMIT 100"
+        Dim sSQL As String = "SELECT ff_auto FROM fixedform WHERE ff_field100 <> '1' LIMIT 100"
 
         Using dt As DataTable = My_SELECT(myCon, sSQL, WSREC.DBDir)
             Dim autos As New List(Of Int64)
