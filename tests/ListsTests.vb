@@ -115,6 +115,10 @@ Public Class ListsTests
             Assert.Equal("B1", CellX(hist, hist.ActiveRowIndex, "서식구분").Value & "")
             Assert.Equal(#2026-02-10#, DirectCast(Ctl(main, "dtpWrYmd"), DateTimeInput).Value.Date)
             Assert.Equal("tci3", DirectCast(Ctl(main, "TabForm"), DevComponents.DotNetBar.TabControl).SelectedTab.Name)
+
+            ' A patient with no room record dated on or before today is listed too.
+            Exec("DELETE FROM bsh WHERE bsh_chart = @p0", ChartB)
+            Assert.Equal({ChartB & " A1 2026-01-05"}, Search(frm, "00 전체", "", ChartB))
             frm.Close()
         Finally
             main.Close()
@@ -165,6 +169,15 @@ Public Class ListsTests
             DirectCast(Ctl(frm, "dtpListSymd"), DateTimeInput).Value = #2026-01-01#
             DirectCast(Ctl(frm, "dtpListEymd"), DateTimeInput).Value = #2026-01-31#
             Assert.Equal({ChartA & " 욕창 고위험 미작성", ChartD & " 욕창 고위험 미작성"}, rows("chkYC"))
+
+            ' A station without wards lists every ward, with a patient who has no room record yet.
+            myCon.ChangeDatabase(WSREC.DBDir)
+            Exec("DELETE FROM bsh WHERE bsh_chart = @p0", ChartA)
+            frm.Close()
+            Call New clsCform().NsYcListOpen("09")
+            frm = TestHost.OpenForm(Of NsYcHighList)()
+            sv = DirectCast(Ctl(frm, "sprNsYc"), FpSpread).Sheets(0)
+            Assert.Equal({ChartA & " 낙상 고위험 작성완료", ChartB & " 낙상 고위험 미작성"}, rows("chkNS"))
         Finally
             frm.Close()
             myCon.ChangeDatabase(WSREC.DBDir)   ' nsyclist is read in database test
