@@ -25,12 +25,11 @@ Public Class frmA1
         ' row i - 1 holds code A1_1_i.
         SQL = " SELECT * FROM baselist WHERE bl_gubun = 'CF' and bl_myung = 'A1_1' order by substring_index(bl_code, 'A1_1_', -1) + 0 "
         DT = My_SELECT(myCon, SQL, WSREC.DBDir)
-        ' With no rows, the item texts set in the designer stay as they are.
-        If DT.Rows.Count = 0 Then Return
+        ' With fewer than the 20 item rows, the item texts set in the designer stay as they are.
+        If DT.Rows.Count < 20 Then Return
 
         ' Only a table holding exactly the 20 item rows gets the summary row A1_1_21 added. It is
-        ' added once, because afterwards the count is 21. Any other short count skips the insert,
-        ' yet the loop below reads rows 0 to 20 and needs at least 21 rows.
+        ' added once, because afterwards the count is 21, which the loop below reads (rows 0 to 20).
         If DT.Rows.Count = 20 Then
             SQL = "INSERT INTO baselist (bl_gubun, bl_code, bl_myung, bl_etc1) 
                        VALUES (
