@@ -49,8 +49,9 @@ Partial Public Class frmHMChange
                                       "WHERE bl_gubun = 'CF' and bl_myung = 'A1_1' order by substring_index(bl_code, 'A1_1_', -1) + 0 "
                     Dim Rec As DataTable = pelnodexModCommon.modCommon.My_SELECT(myCon, SQL, pelnodexModCommon.modCommon.WSREC.DBDir)
                     ' Return leaves the whole handler, not just this case. Nothing runs after the
-                    ' Select, so the only effect is that the spread keeps its previous text.
-                    If Rec.Rows.Count = 0 Then Return
+                    ' Select, so the only effect is that the spread keeps its previous text. Fewer
+                    ' than the 20 item rows return as well, since the loop below reads 21.
+                    If Rec.Rows.Count < 20 Then Return
                     '만일 변경된 내용이 아직 추가되지 않았다면 추가/대체하면서 출력
                     If Rec.Rows.Count = 20 Then
                         ' The new code ends in suffix 21, the highest in this group. Under the
