@@ -3,7 +3,7 @@ Imports FarPoint.Win.Spread
 Imports pelnodexModCommon
 Imports calviNo
 
-' Form permissions (issue 13): frmCFAuth driven through its own handlers, CFauthController's
+' Form permissions: frmCFAuth driven through its own handlers, CFauthController's
 ' CFAuthChk answers and the default grants CommonFormOpen seeds, on MariaDB.
 Public Class AuthTests
 

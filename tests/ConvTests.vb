@@ -1,4 +1,4 @@
-' Issue 16: signature conversion (clsCform.Conv → FFConv) and pain-data conversion
+' Signature conversion (clsCform.Conv → FFConv) and pain-data conversion
 ' (CommonFormOpen → frmPainConversion).
 Imports System.Drawing.Imaging
 Imports System.IO

@@ -1,4 +1,4 @@
-' Issue 15: the forms frmCommonForm opens: item wording (frmHMChange), fall-risk exception items
+' The forms frmCommonForm opens: item wording (frmHMChange), fall-risk exception items
 ' (frmYeweChg) and the MMSE doctor signature (frmDoctorSign).
 Imports System.Reflection
 Imports FarPoint.Win.Spread

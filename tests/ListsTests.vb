@@ -1,4 +1,4 @@
-' Issue 14: the write list (frmWriteList, opened from frmCommonForm) and the high fall /
+' The write list (frmWriteList, opened from frmCommonForm) and the high fall /
 ' pressure-sore risk list (clsCform.NsYcListOpen -> NsYcHighList, test.nsyclist).
 Imports System.Reflection
 Imports FarPoint.Win.Spread

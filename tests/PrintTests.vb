@@ -1,4 +1,4 @@
-' Issue 10: a saved fixedform record rendered through clsCform.CFormLoad (frmPrint00.*PrintLoad).
+' A saved fixedform record rendered through clsCform.CFormLoad (frmPrint00.*PrintLoad).
 Imports System.Drawing.Imaging
 Imports System.IO
 Imports FarPoint.Win.Spread

@@ -1,4 +1,4 @@
-' Issue 12: checklist/record templates built as a tree in frmPyoCreate (clsCform.PyoCreateOpen),
+' Checklist/record templates built as a tree in frmPyoCreate (clsCform.PyoCreateOpen),
 ' previewed, saved, reopened, modified and deleted in makefixedform.
 Imports System.Reflection
 Imports FarPoint.Win.Spread

@@ -1,4 +1,4 @@
-' Issue 9: save, reload and delete the C1, D1, D2, E1, F1, G1 assessments from frmCommonForm.
+' Save, reload and delete the C1, D1, D2, E1, F1, G1 assessments from frmCommonForm.
 Imports System.Reflection
 Imports FarPoint.Win.Spread
 Imports calviNo

@@ -1,4 +1,4 @@
-' Issue 11: user-defined forms, defined in frmFixFormCreate (makefixform, mffcombo) and filled in
+' User-defined forms, defined in frmFixFormCreate (makefixform, mffcombo) and filled in
 ' frmAdd through clsCform.AddFormFlow (fixedform, fixedformsign).
 Imports System.Reflection
 Imports FarPoint.Win.Spread
