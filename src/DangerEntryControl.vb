@@ -18,15 +18,15 @@ Partial Public Class DangerEntryControl
 
     Private Sub frmA1_2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SpreadSetCursor(Me, True)
-        ' A2ChangeLoad runs after this and reads its cell positions from NSdanger02.
+        ' A1_2ChangeLoad runs after this and reads its cell positions from NSdanger02.
         GetNSdanger02()
-        A2ChangeLoad()
+        A1_2ChangeLoad()
     End Sub
     ''' <summary>
     ''' Fills the answer sheet's label cells from the A1_2 texts in baselist, placing each text at
     ''' the cell position that NSdanger02 gives it.
     ''' </summary>
-    Private Sub A2ChangeLoad()
+    Private Sub A1_2ChangeLoad()
         Dim strSql As String
         Dim dt As DataTable
 
