@@ -444,8 +444,8 @@ Partial Public Class PainAssessmentControl
         chkPeriod06.KeyDown, txtPainPeriod.KeyDown, chkGanhoJJA01.KeyDown, chkGanhoJJA02.KeyDown,
         chkGanhoJJA03.KeyDown, chkGanhoJJA04.KeyDown, chkGanhoJJA05.KeyDown, txtGanhoJJA.KeyDown,
         chkGanhoJJB01.KeyDown, chkGanhoJJB02.KeyDown, chkGanhoJJB03.KeyDown, chkGanhoJJB04.KeyDown,
-        chkGanhoJJB05.KeyDown, chkGanhoJJB06.KeyDown, GainJjbTextBox.KeyDown, GainJjbYakTextBox.KeyDown,
-        GainJjcTextBox.KeyDown
+        chkGanhoJJB05.KeyDown, chkGanhoJJB06.KeyDown, GanhoJjbTextBox.KeyDown, GanhoJjbYakTextBox.KeyDown,
+        GanhoJjcTextBox.KeyDown
 
         If e.KeyCode = Keys.Enter Then SendKeys.Send("{tab}")
 
@@ -534,11 +534,11 @@ Partial Public Class PainAssessmentControl
     End Sub
     Private Sub chkGanhoJJB06_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkGanhoJJB06.CheckedChanged
         If chkGanhoJJB06.Checked Then
-            GainJjbTextBox.Enabled = True
+            GanhoJjbTextBox.Enabled = True
 
         Else
-            GainJjbTextBox.Enabled = False
-            GainJjbTextBox.Text = ""
+            GanhoJjbTextBox.Enabled = False
+            GanhoJjbTextBox.Text = ""
 
         End If
     End Sub
@@ -660,10 +660,10 @@ Partial Public Class PainAssessmentControl
         chkGanhoJJB04.Checked = False
         chkGanhoJJB05.Checked = False
         chkGanhoJJB06.Checked = False
-        GainJjbTextBox.Text = ""
+        GanhoJjbTextBox.Text = ""
 
-        GainJjbYakTextBox.Text = ""
-        GainJjcTextBox.Text = ""
+        GanhoJjbYakTextBox.Text = ""
+        GanhoJjcTextBox.Text = ""
 
         chkPReAction01.Checked = False
         chkPReAction02.Checked = False

@@ -634,10 +634,10 @@ Partial Class PainAssessmentControl
         'PanelEx1
         '
         Me.PanelEx1.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.PanelEx1.Controls.Add(Me.GainJjcTextBox)
-        Me.PanelEx1.Controls.Add(Me.GainJjbYakTextBox)
+        Me.PanelEx1.Controls.Add(Me.GanhoJjcTextBox)
+        Me.PanelEx1.Controls.Add(Me.GanhoJjbYakTextBox)
         Me.PanelEx1.Controls.Add(Me.chkGanhoJJB06)
-        Me.PanelEx1.Controls.Add(Me.GainJjbTextBox)
+        Me.PanelEx1.Controls.Add(Me.GanhoJjbTextBox)
         Me.PanelEx1.Controls.Add(Me.chkGanhoJJB05)
         Me.PanelEx1.Controls.Add(Me.chkGanhoJJB04)
         Me.PanelEx1.Controls.Add(Me.chkGanhoJJB03)
@@ -668,25 +668,25 @@ Partial Class PainAssessmentControl
         Me.PanelEx1.Style.GradientAngle = 90
         Me.PanelEx1.TabIndex = 4
         '
-        'GainJjcTextBox
+        'GanhoJjcTextBox
         '
-        Me.GainJjcTextBox.Border.Class = "TextBoxBorder"
-        Me.GainJjcTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.GainJjcTextBox.Location = New System.Drawing.Point(188, 129)
-        Me.GainJjcTextBox.Name = "txtGanhoJJC"
-        Me.GainJjcTextBox.PreventEnterBeep = True
-        Me.GainJjcTextBox.Size = New System.Drawing.Size(731, 21)
-        Me.GainJjcTextBox.TabIndex = 14
+        Me.GanhoJjcTextBox.Border.Class = "TextBoxBorder"
+        Me.GanhoJjcTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GanhoJjcTextBox.Location = New System.Drawing.Point(188, 129)
+        Me.GanhoJjcTextBox.Name = "txtGanhoJJC"
+        Me.GanhoJjcTextBox.PreventEnterBeep = True
+        Me.GanhoJjcTextBox.Size = New System.Drawing.Size(731, 21)
+        Me.GanhoJjcTextBox.TabIndex = 14
         '
-        'GainJjbYakTextBox
+        'GanhoJjbYakTextBox
         '
-        Me.GainJjbYakTextBox.Border.Class = "TextBoxBorder"
-        Me.GainJjbYakTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.GainJjbYakTextBox.Location = New System.Drawing.Point(188, 93)
-        Me.GainJjbYakTextBox.Name = "txtGanhoJJBYak"
-        Me.GainJjbYakTextBox.PreventEnterBeep = True
-        Me.GainJjbYakTextBox.Size = New System.Drawing.Size(731, 21)
-        Me.GainJjbYakTextBox.TabIndex = 13
+        Me.GanhoJjbYakTextBox.Border.Class = "TextBoxBorder"
+        Me.GanhoJjbYakTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GanhoJjbYakTextBox.Location = New System.Drawing.Point(188, 93)
+        Me.GanhoJjbYakTextBox.Name = "txtGanhoJJBYak"
+        Me.GanhoJjbYakTextBox.PreventEnterBeep = True
+        Me.GanhoJjbYakTextBox.Size = New System.Drawing.Size(731, 21)
+        Me.GanhoJjbYakTextBox.TabIndex = 13
         '
         'chkGanhoJJB06
         '
@@ -698,16 +698,16 @@ Partial Class PainAssessmentControl
         Me.chkGanhoJJB06.TabIndex = 11
         Me.chkGanhoJJB06.Text = "기타"
         '
-        'GainJjbTextBox
+        'GanhoJjbTextBox
         '
-        Me.GainJjbTextBox.Border.Class = "TextBoxBorder"
-        Me.GainJjbTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.GainJjbTextBox.Enabled = False
-        Me.GainJjbTextBox.Location = New System.Drawing.Point(829, 64)
-        Me.GainJjbTextBox.Name = "txtGanhoJJB"
-        Me.GainJjbTextBox.PreventEnterBeep = True
-        Me.GainJjbTextBox.Size = New System.Drawing.Size(90, 21)
-        Me.GainJjbTextBox.TabIndex = 12
+        Me.GanhoJjbTextBox.Border.Class = "TextBoxBorder"
+        Me.GanhoJjbTextBox.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.GanhoJjbTextBox.Enabled = False
+        Me.GanhoJjbTextBox.Location = New System.Drawing.Point(829, 64)
+        Me.GanhoJjbTextBox.Name = "txtGanhoJJB"
+        Me.GanhoJjbTextBox.PreventEnterBeep = True
+        Me.GanhoJjbTextBox.Size = New System.Drawing.Size(90, 21)
+        Me.GanhoJjbTextBox.TabIndex = 12
         '
         'chkGanhoJJB05
         '

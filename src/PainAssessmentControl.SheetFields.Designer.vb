@@ -32,10 +32,10 @@ Partial Class PainAssessmentControl
     Friend WithEvents LabelX9 As DevComponents.DotNetBar.LabelX
     Friend WithEvents chkPReAction01 As DevComponents.DotNetBar.Controls.CheckBoxX
     Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
-    Friend WithEvents GainJjcTextBox As DevComponents.DotNetBar.Controls.TextBoxX
-    Friend WithEvents GainJjbYakTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents GanhoJjcTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents GanhoJjbYakTextBox As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents chkGanhoJJB06 As DevComponents.DotNetBar.Controls.CheckBoxX
-    Friend WithEvents GainJjbTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents GanhoJjbTextBox As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents chkGanhoJJB05 As DevComponents.DotNetBar.Controls.CheckBoxX
     Friend WithEvents chkGanhoJJB04 As DevComponents.DotNetBar.Controls.CheckBoxX
     Friend WithEvents chkGanhoJJB03 As DevComponents.DotNetBar.Controls.CheckBoxX

@@ -40,7 +40,7 @@ Partial Public Class frmCommonForm
     Private Shared Function C1Texts(c As PainAssessmentControl) As Dictionary(Of Integer, TextBox)
         Return New Dictionary(Of Integer, TextBox) From {
             {2, c.txtPainEx}, {15, c.txtPainLo}, {30, c.txtPainYS}, {32, c.txtPainFreq}, {39, c.txtGanhoJJA},
-            {46, c.GainJjbTextBox}, {47, c.GainJjbYakTextBox}, {48, c.GainJjcTextBox}, {50, c.txtPReAction}}
+            {46, c.GanhoJjbTextBox}, {47, c.GanhoJjbYakTextBox}, {48, c.GanhoJjcTextBox}, {50, c.txtPReAction}}
     End Function
 
     ''' <summary>The number ("1".."n") of the checked box of a choice, "" when none is.</summary>
