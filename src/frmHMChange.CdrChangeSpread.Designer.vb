@@ -516,7 +516,7 @@ Partial Class frmHMChange
         '
         Me.pnlE1Main.CanvasColor = System.Drawing.SystemColors.Control
         Me.pnlE1Main.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.OfficeMobile2014
-        Me.pnlE1Main.Controls.Add(Me.GdChangeSpread)
+        Me.pnlE1Main.Controls.Add(Me.GdsChangeSpread)
         Me.pnlE1Main.DisabledBackColor = System.Drawing.Color.Empty
         Me.pnlE1Main.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlE1Main.Location = New System.Drawing.Point(1, 64)
@@ -531,14 +531,14 @@ Partial Class frmHMChange
         Me.pnlE1Main.Style.GradientAngle = 90
         Me.pnlE1Main.TabIndex = 529
         '
-        'GdChangeSpread
+        'GdsChangeSpread
         '
-        Me.GdChangeSpread.AccessibleDescription = "sprGDSchg, Sheet1, Row 0, Column 0, 1. 인지장애 없음"
-        Me.GdChangeSpread.Location = New System.Drawing.Point(0, 0)
-        Me.GdChangeSpread.Name = "sprGDSchg"
-        Me.GdChangeSpread.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprGDSchg_Sheet1})
-        Me.GdChangeSpread.Size = New System.Drawing.Size(1144, 762)
-        Me.GdChangeSpread.TabIndex = 0
+        Me.GdsChangeSpread.AccessibleDescription = "sprGDSchg, Sheet1, Row 0, Column 0, 1. 인지장애 없음"
+        Me.GdsChangeSpread.Location = New System.Drawing.Point(0, 0)
+        Me.GdsChangeSpread.Name = "sprGDSchg"
+        Me.GdsChangeSpread.Sheets.AddRange(New FarPoint.Win.Spread.SheetView() {Me.sprGDSchg_Sheet1})
+        Me.GdsChangeSpread.Size = New System.Drawing.Size(1144, 762)
+        Me.GdsChangeSpread.TabIndex = 0
         '
         'sprGDSchg_Sheet1
         '

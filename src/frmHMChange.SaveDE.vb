@@ -274,7 +274,7 @@ Partial Public Class frmHMChange
         ' This must run before the reads below, which take their positions from GDScellChg.
         Call GetGDSChgTag()
 
-        With GdChangeSpread.Sheets(0)
+        With GdsChangeSpread.Sheets(0)
             ' The map names start at E1_1 but the slots start at 0, so each text is stored one
             ' code lower. For example, cell E1_1 is saved as bl_code 'E1_0' and cell E1_54 as
             ' 'E1_53'.

@@ -7,7 +7,7 @@ Partial Class frmHMChange
     Public WithEvents btnB1Cancel As DevComponents.DotNetBar.ButtonX
     Public WithEvents btnB1Save As DevComponents.DotNetBar.ButtonX
     Friend WithEvents LabelX8 As DevComponents.DotNetBar.LabelX
-    Friend WithEvents GdChangeSpread As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents GdsChangeSpread As FarPoint.Win.Spread.FpSpread
     Friend WithEvents sprGDSchg_Sheet1 As FarPoint.Win.Spread.SheetView
     Friend WithEvents pnlE1Main As DevComponents.DotNetBar.PanelEx
     Friend WithEvents pnlE1Top As DevComponents.DotNetBar.PanelEx

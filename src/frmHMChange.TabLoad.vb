@@ -732,7 +732,7 @@ Partial Public Class frmHMChange
                 For i As Integer = 0 To 53
                     gds(i) = Rec.Rows(i)("bl_etc1")
                 Next
-                With GdChangeSpread.Sheets(0)
+                With GdsChangeSpread.Sheets(0)
                     ' Cell names are one-based and array indexes are zero-based: E1_n takes gds(n
                     ' - 1). So E1_1 gets gds(0) and E1_54 gets gds(53), and the loop above needs
                     ' at least 54 rows.

@@ -3,12 +3,12 @@ Partial Public Class frmHMChange
     Inherits DevComponents.DotNetBar.OfficeForm
 
     ''' <summary>
-    ''' Resolves each tagged cell on the first sheet of GdChangeSpread into GDScellChg, tags E1_1
+    ''' Resolves each tagged cell on the first sheet of GdsChangeSpread into GDScellChg, tags E1_1
     ''' through E1_54. A tag that is renamed or removed in the designer is not reported here. The
     ''' matching field simply gets no cell, and that only shows up where the field is used.
     ''' </summary>
     Sub GetGDSChgTag()
-        With Me.GdChangeSpread.Sheets(0)
+        With Me.GdsChangeSpread.Sheets(0)
             ' The first argument is the start cell of the search. Nothing makes every lookup scan
             ' the whole sheet from the beginning, so the order of these lines does not matter.
             GDScellChg.E1_1 = .GetCellFromTag(Nothing, "E1_1")

@@ -152,7 +152,7 @@ Partial Class frmHMChange
         Me.PanelEx4.ResumeLayout(False)
         Me.TabControlPanel6.ResumeLayout(False)
         Me.pnlE1Main.ResumeLayout(False)
-        CType(Me.GdChangeSpread, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GdsChangeSpread, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.sprGDSchg_Sheet1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.pnlE1Top.ResumeLayout(False)
         Me.TabControlPanel5.ResumeLayout(False)
