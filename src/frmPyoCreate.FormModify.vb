@@ -187,8 +187,7 @@ Partial Public Class frmPyoCreate
                 cellDatas = ""
                 wk_Cell = ""
                 Dim wstr As String = wk_ValueName_TD(n_cnt)
-                Dim arrStr() As String = Split(wstr, ";")
-                If arrStr.Count > 3 Then arrStr = {arrStr(0), String.Join(";", arrStr, 1, arrStr.Count - 2), arrStr(arrStr.Count - 1)}
+                Dim arrStr() As String = SplitEntry(wstr, ";")
                 'Rev. 2019.03.07 20190/05015 :업데이트메뉴 추가로 인한 항목 비공개 설정 추가
                 If arrStr(0)?.ToString() <> "" Then
                     ' An unset TreeNode BackColor is Color.Empty, whose R, G and B are all 0, so

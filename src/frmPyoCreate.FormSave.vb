@@ -229,8 +229,7 @@ Partial Public Class frmPyoCreate
                 ss_cell = ""
                 mff_celllocation = ""
                 '전개항목을 전개번호(/a/b/c)와 전개항목명(/ABCD) 로 나누는 과정
-                Dim str_split() As String = Split(strJaehyoung(j), ";")
-                If str_split.Count > 3 Then str_split = {str_split(0), String.Join(";", str_split, 1, str_split.Count - 2), str_split(str_split.Count - 1)}
+                Dim str_split() As String = SplitEntry(strJaehyoung(j), ";")
                 ' This scans data rows from ss_num_chk and leaves out the last two rows. The first
                 ' matching cell wins. With no match, ss_cell and mff_celllocation stay "".
                 For rows = ss_num_chk To .RowCount - 3
@@ -399,5 +398,13 @@ CellFound:
         AllCounts = 0
         AddCounts = 0
     End Sub
+
+    ' Splits a tree entry "<code><sep><text><sep>R,G,B" into its three fields; a separator typed
+    ' inside the text stays in the text.
+    Private Function SplitEntry(entry As String, sep As String) As String()
+        Dim fields() As String = Split(entry, sep)
+        If fields.Count > 3 Then fields = {fields(0), String.Join(sep, fields, 1, fields.Count - 2), fields(fields.Count - 1)}
+        Return fields
+    End Function
 
 End Class

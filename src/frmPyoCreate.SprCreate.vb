@@ -281,8 +281,7 @@ Partial Public Class frmPyoCreate
                     CellX(sheet, OK, 0).VerticalAlignment = CellVerticalAlignment.Center
                     CellX(sheet, OK, 0).HorizontalAlignment = CellHorizontalAlignment.Center
                 ElseIf OK <= .RowCount - 3 Then
-                    Dim splite1() As String = Strings.Split(bspr(bsprCont), "; ")
-                    If splite1.Count > 3 Then splite1 = {splite1(0), String.Join("; ", splite1, 1, splite1.Count - 2), splite1(splite1.Count - 1)}
+                    Dim splite1() As String = SplitEntry(bspr(bsprCont), "; ")
 
                     ' An A entry starts a row and pulls the next B, and then the next C, onto the
                     ' same row. Each row therefore holds one top-down chain, and later siblings
@@ -318,8 +317,7 @@ Partial Public Class frmPyoCreate
                         bsprCont = bsprCont + 1
 
                         If Strings.Mid(bspr(bsprCont), 1, 1) = "B" Then
-                            splite1 = Strings.Split(bspr(bsprCont), "; ")
-                            If splite1.Count > 3 Then splite1 = {splite1(0), String.Join("; ", splite1, 1, splite1.Count - 2), splite1(splite1.Count - 1)}
+                            splite1 = SplitEntry(bspr(bsprCont), "; ")
                             CellX(sheet, OK, 1).Value = splite1(1)
                             If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 1).BackColor = ColorFromArgb_Str(splite1(2))
                             If bsprSt(bsprCont) = "txt" Then
@@ -343,8 +341,7 @@ Partial Public Class frmPyoCreate
                             bsprCont = bsprCont + 1
 
                             If Strings.Mid(bspr(bsprCont), 1, 1) = "C" Then
-                                splite1 = Strings.Split(bspr(bsprCont), "; ")
-                                If splite1.Count > 3 Then splite1 = {splite1(0), String.Join("; ", splite1, 1, splite1.Count - 2), splite1(splite1.Count - 1)}
+                                splite1 = SplitEntry(bspr(bsprCont), "; ")
                                 CellX(sheet, OK, 2).Value = splite1(1)
                                 If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                                 If bsprSt(bsprCont) = "txt" Then
@@ -392,8 +389,7 @@ Partial Public Class frmPyoCreate
                         bsprCont = bsprCont + 1
 
                         If Strings.Mid(bspr(bsprCont), 1, 1) = "C" Then
-                            splite1 = Strings.Split(bspr(bsprCont), "; ")
-                            If splite1.Count > 3 Then splite1 = {splite1(0), String.Join("; ", splite1, 1, splite1.Count - 2), splite1(splite1.Count - 1)}
+                            splite1 = SplitEntry(bspr(bsprCont), "; ")
                             CellX(sheet, OK, 2).Value = splite1(1)
                             If splite1(2) <> "0,0,0" Then CellX(sheet, OK, 2).BackColor = ColorFromArgb_Str(splite1(2))
                             If bsprSt(bsprCont) = "txt" Then

@@ -212,8 +212,7 @@ Partial Public Class frmPyoCreate
                 ' k walks TxtName independently of i. One sheet row takes a top-level entry plus,
                 ' when the following entries are one and then two levels deeper, those entries
                 ' too. Entries must arrive parent before child for this packing to work.
-                Dim y() As String = Split(TxtName(k), "; ")
-                If y.Count > 3 Then y = {y(0), String.Join("; ", y, 1, y.Count - 2), y(y.Count - 1)}
+                Dim y() As String = SplitEntry(TxtName(k), "; ")
                 Dim x() As String = Split(y(0), "/")
 
                 ' The last two rows are reserved for the writer's name and signature, so item rows
@@ -251,8 +250,7 @@ Partial Public Class frmPyoCreate
                             ' and it starts the next sheet row.
                             k += 1
 
-                            y = Split(TxtName(k), "; ")
-                            If y.Count > 3 Then y = {y(0), String.Join("; ", y, 1, y.Count - 2), y(y.Count - 1)}
+                            y = SplitEntry(TxtName(k), "; ")
                             x = Split(y(0), "/")
                             If x.Count = 2 Then
                                 CellX(SpreadSheet.Sheets(0), i, 1).Value = y(1)
@@ -279,8 +277,7 @@ Partial Public Class frmPyoCreate
                                 y = Split(TxtName(k), "; ")
                                 x = Split(y(0), "/")
                                 If x.Count = 3 Then
-                                    y = Split(TxtName(k), "; ")
-                                    If y.Count > 3 Then y = {y(0), String.Join("; ", y, 1, y.Count - 2), y(y.Count - 1)}
+                                    y = SplitEntry(TxtName(k), "; ")
                                     CellX(SpreadSheet.Sheets(0), i, 2).Value = y(1)
                                     If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                                     If CellType(k) = "txt" Then
@@ -330,8 +327,7 @@ Partial Public Class frmPyoCreate
                             y = Split(TxtName(k), "; ")
                             x = Split(y(0), "/")
                             If x.Count = 3 Then
-                                y = Split(TxtName(k), "; ")
-                                If y.Count > 3 Then y = {y(0), String.Join("; ", y, 1, y.Count - 2), y(y.Count - 1)}
+                                y = SplitEntry(TxtName(k), "; ")
                                 CellX(SpreadSheet.Sheets(0), i, 2).Value = y(1)
                                 If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                                 If CellType(k) = "txt" Then
@@ -355,8 +351,7 @@ Partial Public Class frmPyoCreate
                                 k += 1
                             End If
                         ElseIf x.Count = 3 Then
-                            y = Split(TxtName(k), "; ")
-                            If y.Count > 3 Then y = {y(0), String.Join("; ", y, 1, y.Count - 2), y(y.Count - 1)}
+                            y = SplitEntry(TxtName(k), "; ")
                             CellX(SpreadSheet.Sheets(0), i, 2).Value = y(1)
                             If y(2) <> "0,0,0" Then CellX(SpreadSheet.Sheets(0), i, 2).BackColor = ColorFromArgb_Str(y(2))
                             If CellType(k) = "txt" Then
