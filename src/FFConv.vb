@@ -94,8 +94,7 @@ Public Class FFConv
                 Dim convup As Byte() = SignToBytes(upsign)
                 Dim convdc As Byte() = SignToBytes(dcsign)
 
-                ' Missing data counts as length 0. A 1-byte sign gives Nothing (0 against 1) and
-                ' still causes an insert.
+                ' Missing data counts as length 0.
                 Dim inLen As Integer = If(insign Is Nothing, 0, insign.Length)
                 Dim inconvLen As Integer = If(convin Is Nothing, 0, convin.Length)
 
@@ -129,8 +128,8 @@ Public Class FFConv
     End Sub
 
     ''' <summary>
-    ''' Returns GZip data or Nothing. Null input, 0- or 1-byte input, and images ImgLoad cannot read
-    ''' all give Nothing.
+    ''' Returns GZip data, or Nothing for null or 0-byte input. A 1-byte input and data ImgLoad
+    ''' cannot read are kept as they are, compressed, since the source column is cleared after.
     ''' </summary>
     Private Function SignToBytes(sign As Byte()) As Byte()
 
@@ -155,7 +154,7 @@ Public Class FFConv
             End Using
         End If
 
-        Return Nothing
+        Return If(sign Is Nothing OrElse sign.Length = 0, Nothing, ConvenientLib.Compressions.Utils.GZipUtils.Compress(sign))
     End Function
 
     Private Function GetFixedFormAutos(loopIndex As Int32) As List(Of Long)

@@ -53,6 +53,8 @@ Public Class ConvTests
         TestHost.Start()
         Dim small As Byte() = Png(60, 20)
         Dim auto As Integer = OldRow("CONVS001", "", Png(300, 150), small)
+        ' Bytes the image loader cannot read, and a single byte, are kept, not lost.
+        Dim odd As Integer = OldRow("CONVS004", "", {1, 2, 3}, {9})
 
         Assert.True(clsCform.Conv())
 
@@ -66,6 +68,9 @@ Public Class ConvTests
             Assert.Equal(New Size(100, 50), img.Size)
         End Using
         Assert.Equal(small, ConvenientLib.Compressions.Utils.GZipUtils.Decompress(signs.Rows(0)("ffs_sign5")))
+        signs = SignRows(odd)
+        Assert.Equal(New Byte() {1, 2, 3}, ConvenientLib.Compressions.Utils.GZipUtils.Decompress(signs.Rows(0)("ffs_insign")))
+        Assert.Equal(New Byte() {9}, ConvenientLib.Compressions.Utils.GZipUtils.Decompress(signs.Rows(0)("ffs_sign5")))
 
         Dim host As New clsCform
         Dim spr As New FpSpread
@@ -73,6 +78,7 @@ Public Class ConvTests
         host.CFormLoad(spr, 0, host.cfDataReadFromDR(ff), "A1")
         Assert.IsAssignableFrom(Of Image)(spr.Sheets(0).GetCellFromTag(Nothing, "서명").Value)
         Sql("DELETE FROM fixedform WHERE ff_auto = @p0; DELETE FROM fixedformsign WHERE ffs_ffauto = @p0", auto)
+        Sql("DELETE FROM fixedform WHERE ff_auto = @p0; DELETE FROM fixedformsign WHERE ffs_ffauto = @p0", odd)
     End Sub
 
     ' A row without images is only marked; a row already marked '1' is left as it is.
