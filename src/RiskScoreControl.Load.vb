@@ -49,8 +49,8 @@ Partial Public Class RiskScoreControl
                 For i = 68 To 73
 
                     sRecSql = " REPLACE INTO baselist(bl_gubun, bl_code, bl_myung, bl_etc1) "
-                    ' BvTitle has not been read from the table at this point, so slots 68 to
-                    ' 73 are whatever the array holds now.
+                    ' The table holds no titles yet, so each row takes the sheet's own title text.
+                    BvTitle(i) = SprYokchang2.Sheets(0).GetCellFromTag(Nothing, "B2_1_T" & j).Text
                     sRecSql = sRecSql & " VALUES('CF', 'B2_1_T" & j & "', 'B2_1', '" & BvTitle(i) & "' ) "
 
                     j = j + 1
