@@ -53,8 +53,8 @@ Partial Public Class RiskAssessmentForm
                     Dim ib As Integer = 1
                     For Cnt As Integer = 48 To 53
                         strQuery = " REPLACE INTO baselist(bl_gubun, bl_code, bl_myung, bl_etc1) "
-                        ' B1_1(48..53) are still Nothing at this point, so each T row is stored
-                        ' with an empty bl_etc1.
+                        ' The table holds no titles yet, so each T row takes the sheet's own title text.
+                        B1_1(Cnt) = .SprYokchang.Sheets(0).GetCellFromTag(Nothing, "B1_1_T" & ib).Text
                         strQuery = strQuery & " VALUES('CF', 'B1_1_T" & ib & "', 'B1_1', '" & B1_1(Cnt) & "' ) "
                         ib = ib + 1
                         modCommon.My_EXECUTE(modCommon.myCon, strQuery, modCommon.WSREC.DBDir)
